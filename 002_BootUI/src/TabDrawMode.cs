@@ -1,0 +1,11 @@
+namespace Boot.UI
+{
+	/// <summary>
+	/// Fill styles for drawing tabs: plain or gradient.
+	/// </summary>
+	public enum TabDrawMode
+	{
+		Normal,
+		Gradient,
+	}
+}

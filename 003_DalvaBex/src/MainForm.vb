@@ -1,0 +1,291 @@
+Imports System.Data.OleDb
+Imports RicherComponents.Controls.RichListViewNS
+
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Public ctrDay As cfrmDay
+    Public ctrProject As cfrmProject
+
+    Friend WithEvents cmsAction_NewAction As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsAction_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsAction_Delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsAction_NewCMemo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsAction_GotoProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsAction_Change2TodayDue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_New As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_Delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_Progress As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_Waiting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_Reserved As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_Completed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_CreateCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_SetColor_UserColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProject_SetColor_DefaultColor As System.Windows.Forms.ToolStripMenuItem
+
+    ''' <summary>
+    ''' Handles the project list's right-click menu; every branch works on
+    ''' rlvRightMenu.SelectedItems, so that list must be set before the menu opens.
+    ''' </summary>
+    Private Sub cmsProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim cms As ToolStripMenuItem
+        Dim RLI1 As RLVItem, RLI2 As RLVItem, RLI3 As RLVItem, RLI4 As RLVItem
+        Dim strProjectSaveName As String
+        Dim RLI As RLVItem
+        Dim ColorDialog1 As ColorDialog
+        cms = sender
+
+        Select Case cms.Name
+            Case "cmsProject_New"
+                ProjectToolStripMenuItem_Click(sender, e)
+            Case "cmsProject_Edit"
+                rlvRightMenu.RListview_Base_DoubleClick(Me, e)
+            Case "cmsProject_Delete"
+                rlvRightMenu.DeleteSelecetdItemInList_DB(True)
+
+            ' The four status branches differ only in code, icon key and default colour, and each
+            ' keeps exactly one status item checked; change all four together.
+            Case "cmsProject_Progress"
+                cmsProject_Progress.Checked = True
+                cmsProject_Waiting.Checked = False
+                cmsProject_Reserved.Checked = False
+                cmsProject_Completed.Checked = False
+
+                For Each RLI1 In rlvRightMenu.SelectedItems
+                    ' Column 0 holds a two-letter type prefix followed by the record number, so
+                    ' "PR12" gives project 12; a non-numeric remainder makes CInt throw.
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI1.SubItems(0).Text.Substring(2, RLI1.SubItems(0).Text.Length - 2)), 1)
+                    ' Column 9 keeps the status code (1 Progress, 2 Waiting, 3 Reserved, 4
+                    ' Completed) that the colour commands read back later.
+                    RLI1.SubItems(9).Text = "1"
+                    RLI1.SubItems(9).ImageIndex = rlvRightMenu.ImageList.Images.IndexOfKey("Progress")
+                    ' A Tag of -1 means the row uses its status's default colour; any other Tag is
+                    ' a user ARGB colour and is left as it is when the status changes.
+                    If CInt(RLI1.Tag) = -1 Then
+                        RLI1.SubItems(1).ForeColor = pf_PrjProgressColor
+                    End If
+                Next
+                ' Only the screen on view is refreshed; the project detail pane takes the new
+                ' status directly.
+                If IngDisplay = MyDisplay.NOW_PROJECT Then
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(1)
+                End If
+                ' The Day screen's waiting-for and today lists are rebuilt, since the rows changed
+                ' above are only those in the right-click list.
+                If IngDisplay = MyDisplay.NOW_DAY Then
+                    cSetItemToList.Action.AddDayWForList(ctrDay.rlstWFor, ModRecur.MyType.GE, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowWFin)
+                    cSetItemToList.Action.AddTodayList(ctrDay.rlstDay, ctrDay.rlstWFor, ModRecur.MyType.AT, True, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", ctrDay.cmbContext.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowNAin)
+                End If
+
+            Case "cmsProject_Waiting"
+                cmsProject_Progress.Checked = False
+                cmsProject_Waiting.Checked = True
+                cmsProject_Reserved.Checked = False
+                cmsProject_Completed.Checked = False
+
+                For Each RLI2 In rlvRightMenu.SelectedItems
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI2.SubItems(0).Text.Substring(2, RLI2.SubItems(0).Text.Length - 2)), 2)
+                    RLI2.SubItems(9).Text = "2"
+                    RLI2.SubItems(9).ImageIndex = rlvRightMenu.ImageList.Images.IndexOfKey("Waiting")
+                    If CInt(RLI2.Tag) = -1 Then
+                        RLI2.SubItems(1).ForeColor = pf_PrjWFColor
+                    End If
+                Next
+                If IngDisplay = MyDisplay.NOW_PROJECT Then
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(2)
+                End If
+                If IngDisplay = MyDisplay.NOW_DAY Then
+                    cSetItemToList.Action.AddDayWForList(ctrDay.rlstWFor, ModRecur.MyType.GE, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowWFin)
+                    cSetItemToList.Action.AddTodayList(ctrDay.rlstDay, ctrDay.rlstWFor, ModRecur.MyType.AT, True, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", ctrDay.cmbContext.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowNAin)
+                End If
+
+            Case "cmsProject_Reserved"
+                cmsProject_Progress.Checked = False
+                cmsProject_Waiting.Checked = False
+                cmsProject_Reserved.Checked = True
+                cmsProject_Completed.Checked = False
+
+                For Each RLI3 In rlvRightMenu.SelectedItems
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI3.SubItems(0).Text.Substring(2, RLI3.SubItems(0).Text.Length - 2)), 3)
+                    RLI3.SubItems(9).Text = "3"
+                    RLI3.SubItems(9).ImageIndex = rlvRightMenu.ImageList.Images.IndexOfKey("Stop")
+                    If CInt(RLI3.Tag) = -1 Then
+                        RLI3.SubItems(1).ForeColor = pf_PrjReservedColor
+                    End If
+                Next
+
+                If IngDisplay = MyDisplay.NOW_PROJECT Then
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(3)
+                End If
+                If IngDisplay = MyDisplay.NOW_DAY Then
+                    cSetItemToList.Action.AddDayWForList(ctrDay.rlstWFor, ModRecur.MyType.GE, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowWFin)
+                    cSetItemToList.Action.AddTodayList(ctrDay.rlstDay, ctrDay.rlstWFor, ModRecur.MyType.AT, True, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", ctrDay.cmbContext.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowNAin)
+                End If
+
+            Case "cmsProject_Completed"
+                cmsProject_Progress.Checked = False
+                cmsProject_Waiting.Checked = False
+                cmsProject_Reserved.Checked = False
+                cmsProject_Completed.Checked = True
+
+                For Each RLI4 In rlvRightMenu.SelectedItems
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI4.SubItems(0).Text.Substring(2, RLI4.SubItems(0).Text.Length - 2)), 4)
+                    RLI4.SubItems(9).Text = "4"
+                    RLI4.SubItems(9).ImageIndex = rlvRightMenu.ImageList.Images.IndexOfKey("Complete")
+                    If CInt(RLI4.Tag) = -1 Then
+                        RLI4.SubItems(1).ForeColor = pf_PrjCompletedColor
+                    End If
+                Next
+
+                If IngDisplay = MyDisplay.NOW_PROJECT Then
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(4)
+                End If
+                If IngDisplay = MyDisplay.NOW_DAY Then
+                    cSetItemToList.Action.AddDayWForList(ctrDay.rlstWFor, ModRecur.MyType.GE, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowWFin)
+                    cSetItemToList.Action.AddTodayList(ctrDay.rlstDay, ctrDay.rlstWFor, ModRecur.MyType.AT, True, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", ctrDay.cmbContext.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowNAin)
+                End If
+
+            Case "cmsProject_CreateCopy"
+                ' InputBox returns an empty string on Cancel, so Cancel and a blank name both end
+                ' here without copying.
+                strProjectSaveName = InputBox(strLng_Message(53), strLng_Menu(34), mProject.PrTitle)
+                If strProjectSaveName.Trim = "" Then
+                    Exit Sub
+                Else
+                    ' Only the first selected project is copied, even when several are selected.
+                    cMyMethod.SaveData.CopyProject(CInt(rlvRightMenu.SelectedItems(0).SubItems(0).Text.Substring(2, rlvRightMenu.SelectedItems(0).SubItems(0).Text.Length - 2)), strProjectSaveName)
+
+                    ' The project screen is switched to its list tab so the rebuilt list below is
+                    ' what shows.
+                    If ctrProject.IngProjectList = False Then
+                        ctrProject.IngProjectList = True
+                        ctrProject.lblTab1.ForeColor = Color.Black
+                        ctrProject.lblTab2.ForeColor = Color.Gray
+                        ctrProject.lblTab1.Cursor = Cursors.Default
+                        ctrProject.lblTab2.Cursor = Cursors.Hand
+                    End If
+                    ' Uses the same "PR" + number form as column 0.
+                    rlvRightMenu.SelectedItemTypeNo = "PR" & mProject.PrNo.ToString
+                    cSetItemToList.Project.AddProjectList(rlvRightMenu, ModRecur.MyType.AT, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrProject.cmbCat.Text), False, 0)
+                End If
+            Case "cmsProject_SetColor_UserColor"
+                ColorDialog1 = New ColorDialog()
+                ' The dialog starts from the first selected row's colour: its status default when
+                ' Tag is -1, or else its stored ARGB value.
+                If CInt(rlvRightMenu.SelectedItems(0).Tag) = -1 Then
+                    Select Case CInt(rlvRightMenu.SelectedItems(0).SubItems(9).Text)
+                        Case 1
+                            ColorDialog1.Color = pf_PrjProgressColor
+                        Case 2
+                            ColorDialog1.Color = pf_PrjWFColor
+                        Case 3
+                            ColorDialog1.Color = pf_PrjReservedColor
+                        Case 4
+                            ColorDialog1.Color = pf_PrjCompletedColor
+                    End Select
+
+                Else
+                    ColorDialog1.Color = Color.FromArgb(CInt(rlvRightMenu.SelectedItems(0).Tag))
+                End If
+
+                ' On Cancel nothing changes; on OK the one chosen colour goes to every selected
+                ' row.
+                If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    For Each RLI In rlvRightMenu.SelectedItems
+                        RLI.SubItems(1).ForeColor = ColorDialog1.Color
+                        ' Tag and the database both hold ToArgb, the value Color.FromArgb reads
+                        ' back when the dialog opens again.
+                        RLI.Tag = ColorDialog1.Color.ToArgb
+
+                        cMyMethod.SaveData.UpdateProjectColor(CInt(RLI.SubItems(0).Text.Substring(2, RLI.SubItems(0).Text.Length - 2)), ColorDialog1.Color.ToArgb)
+                    Next
+
+                End If
+            Case "cmsProject_SetColor_DefaultColor"
+                ' Declared as Object, so the member calls below are late-bound.
+                Dim zO As Object
+
+                For Each zO In rlvRightMenu.SelectedItems
+                    ' A status outside 1 to 4 leaves the text colour unchanged, but Tag and the
+                    ' database are still reset to -1.
+                    Select Case CInt(zO.SubItems(9).Text)
+                        Case 1
+                            zO.SubItems(1).ForeColor = pf_PrjProgressColor
+                        Case 2
+                            zO.SubItems(1).ForeColor = pf_PrjWFColor
+                        Case 3
+                            zO.SubItems(1).ForeColor = pf_PrjReservedColor
+                        Case 4
+                            zO.SubItems(1).ForeColor = pf_PrjCompletedColor
+                    End Select
+                    zO.Tag = -1
+                    cMyMethod.SaveData.UpdateProjectColor(CInt(zO.SubItems(0).Text.Substring(2, zO.SubItems(0).Text.Length - 2)), -1)
+                Next
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Handles the action list's right-click menu for next actions, waiting-fors, calendar memos
+    ''' and reminders.
+    ''' </summary>
+    Private Sub cmsAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim cms As ToolStripMenuItem
+        Dim RLI As RLVItem
+        Dim saveString As String, sqlQuery As String, sqlQuery2 As String
+        cms = sender
+
+        Select Case cms.Name
+            Case "cmsAction_NewAction"
+                NextActionToolStripMenuItem_Click(Me, e)
+            Case "cmsAction_NewCMemo"
+                CalendarMemoToolStripMenuItem_Click(Me, e)
+            Case "cmsAction_Edit"
+                rlvRightMenu.RListview_Base_DoubleClick(Me, e)
+            Case "cmsAction_Delete"
+                rlvRightMenu.DeleteSelecetdItemInList_DB(True)
+
+            Case "cmsAction_GotoProject"
+                ' Column 10 holds the action's project number; only the first selected row is
+                ' used.
+                ctrProject.SetProjectFromOutside(CInt(rlvRightMenu.SelectedItems(0).SubItems(10).Text), mAction.NaNo)
+            Case "cmsAction_Change2TodayDue"
+                ' Every selected row is moved to today, whatever its type.
+                For Each RLI In rlvRightMenu.SelectedItems
+                    ' The two-letter prefix picks the table and date column, and the digits after
+                    ' it give the record number; for example "CM57" updates CalMemoTable row 57.
+                    saveString = RLI.SubItems(0).Text.Substring(0, 2)
+                    sqlQuery2 = RLI.SubItems(0).Text.Substring(2, RLI.SubItems(0).Text.Length - 2)
+                    ' Rows whose prefix is not NA, WF, CM or SM are skipped without a query.
+                    Select Case saveString
+                        Case "NA"
+                            ' A next action also gets its dated flag set, so the new due date
+                            ' counts; the other types only get a new date.
+                            sqlQuery = "UPDATE ActionTable Set NaDatedChk = " & True & ", NaDueDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where NaNo =" & CInt(sqlQuery2)
+                            sqlCmd = New OleDbCommand(sqlQuery, dbCon)
+                            sqlCmd.ExecuteNonQuery()
+                        Case "WF"
+                            sqlQuery = "UPDATE ActionTable Set NaWFDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where NaNo =" & CInt(sqlQuery2)
+                            sqlCmd = New OleDbCommand(sqlQuery, dbCon)
+                            sqlCmd.ExecuteNonQuery()
+                        Case "CM"
+                            sqlQuery = "UPDATE CalMemoTable Set CmDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where CmNo =" & CInt(sqlQuery2)
+                            sqlCmd = New OleDbCommand(sqlQuery, dbCon)
+                            sqlCmd.ExecuteNonQuery()
+                        Case "SM"
+                            sqlQuery = "UPDATE SMaybeTable Set SmRemindDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where SmNo =" & CInt(sqlQuery2)
+                            sqlCmd = New OleDbCommand(sqlQuery, dbCon)
+                            sqlCmd.ExecuteNonQuery()
+                    End Select
+                Next
+                ' The lists are rebuilt from the database once, after all updates, rather than
+                ' once per row.
+                UpdateList_EachScreen()
+                ' From here on rlvRightMenu is Nothing; it must be assigned again before another
+                ' menu command runs, since every branch dereferences it.
+                rlvRightMenu = Nothing
+
+        End Select
+    End Sub
+
+End Class
