@@ -54,7 +54,7 @@ Partial Public Class MainForm
 #Region "Handle Events - Screen captured Mouse, Keyboard Events etc"
 
     'Processing Contextmenu that was selected from process menu strip.
-    Private Sub cmsProcess_Click(sender As Object, e As EventArgs)
+    Private Sub cmsProcess_Click(sender As Object, e As EventArgs) Handles cmsProcess_New.Click, cmsProcess_Edit.Click, cmsProcess_Delete.Click, cmsProcess_Prcs_Planning.Click, cmsProcess_Prcs_Action_DoNow.Click, cmsProcess_Prcs_Action_Defer.Click, cmsProcess_Prcs_Action_Delegate.Click, cmsProcess_Prcs_Ref_Note.Click, cmsProcess_Prcs_Ref_CMemo.Click, cmsProcess_Prcs_Incubate.Click, cmsProcess_Prcs_Trash.Click
 
         Dim ctl As ToolStripMenuItem
         ctl = CType(sender, ToolStripMenuItem)
@@ -152,19 +152,19 @@ Partial Public Class MainForm
     End Sub
 
 #Region "Tab Selected Event"
-    Private Sub stAction_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stAction_ActivatedTab(sender As Object, e As EventArgs) Handles stAction.ActivatedTab
         ' IngDisplay is set before the refresh so that menu handlers such as cmsProcess_Click act
         ' on the view now shown.
         IngDisplay = MyDisplay.NOW_ACTION
         ctrAction.rlstAction.Focus()
         ctrAction.UpdateScreen()
     End Sub
-    Private Sub stContact_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stContact_ActivatedTab(sender As Object, e As EventArgs) Handles stContact.ActivatedTab
         IngDisplay = MyDisplay.NOW_CONTACT
         ctrContact.txtFilter.Focus()
         ctrContact.UpdateScreen()
     End Sub
-    Private Sub stDay_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stDay_ActivatedTab(sender As Object, e As EventArgs) Handles stDay.ActivatedTab
         IngDisplay = MyDisplay.NOW_DAY
         ' UpdateScreen is skipped until PreparingFinished is set, so activating the Day tab during
         ' startup draws nothing.
@@ -172,42 +172,42 @@ Partial Public Class MainForm
             ctrDay.UpdateScreen()
         End If
     End Sub
-    Private Sub stHabit_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stHabit_ActivatedTab(sender As Object, e As EventArgs) Handles stHabit.ActivatedTab
         IngDisplay = MyDisplay.NOW_HABIT
         ctrHabit.UpdateScreen()
     End Sub
-    Private Sub stInbox_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stInbox_ActivatedTab(sender As Object, e As EventArgs) Handles stInbox.ActivatedTab
         IngDisplay = MyDisplay.NOW_INBOX
         ctrInbox.txtCollect.Focus()
         ctrInbox.UpdateScreen()
     End Sub
-    Private Sub stJournal_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stJournal_ActivatedTab(sender As Object, e As EventArgs) Handles stJournal.ActivatedTab
         IngDisplay = MyDisplay.NOW_JOURNAL
         ctrJournal.UpdateScreen()
     End Sub
-    Private Sub stMonth_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stMonth_ActivatedTab(sender As Object, e As EventArgs) Handles stMonth.ActivatedTab
         IngDisplay = MyDisplay.NOW_MONTH
         ctrMonth.UpdateScreen()
     End Sub
-    Private Sub stNote_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stNote_ActivatedTab(sender As Object, e As EventArgs) Handles stNote.ActivatedTab
         IngDisplay = MyDisplay.NOW_REFNOTE
         ctrNote.txtFilter.Focus()
         ctrNote.UpdateScreen()
     End Sub
-    Private Sub stProject_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stProject_ActivatedTab(sender As Object, e As EventArgs) Handles stProject.ActivatedTab
         IngDisplay = MyDisplay.NOW_PROJECT
         ctrProject.UpdateScreen()
     End Sub
-    Private Sub stSearch_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stSearch_ActivatedTab(sender As Object, e As EventArgs) Handles stSearch.ActivatedTab
         IngDisplay = MyDisplay.NOW_SEARCH
         ' The Search view only takes focus here and is not refreshed on activation.
         ctrSearch.txtFind.Focus()
     End Sub
-    Private Sub stSMaybe_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stSMaybe_ActivatedTab(sender As Object, e As EventArgs) Handles stSMaybe.ActivatedTab
         IngDisplay = MyDisplay.NOW_SM
         ctrSMaybe.UpdateScreen()
     End Sub
-    Private Sub stWeek_ActivatedTab(sender As Object, e As EventArgs)
+    Private Sub stWeek_ActivatedTab(sender As Object, e As EventArgs) Handles stWeek.ActivatedTab
         IngDisplay = MyDisplay.NOW_WEEK
         ctrWeek.UpdateScreen()
     End Sub
@@ -217,7 +217,7 @@ Partial Public Class MainForm
 
 #Region "Menu Strip Event"
 
-    Private Sub OpenDatabaseToolStripMenuItem1_Click_1(sender As Object, e As EventArgs)
+    Private Sub OpenDatabaseToolStripMenuItem1_Click_1(sender As Object, e As EventArgs) Handles OpenDatabaseToolStripMenuItem.Click
         Dim cDBI As DBInfo
         Dim myFileDlg As New OpenFileDialog
         Dim mStrFile As String, mStrFileName As String
@@ -305,9 +305,9 @@ Partial Public Class MainForm
 
         ' Redraw Current List.
         Select Case IngDisplay
-            Case ctrDay.Uc_ScheduleList1.cNoW, _
-                 ctrWeek.Uc_ScheduleList1.cNoW, _
-                 ctrMonth.Uc_ScheduleList1.cNoW, _
+            Case ctrDay.cNoW, _
+                 ctrWeek.cNoW, _
+                 ctrMonth.cNoW, _
                  ctrAction.cNoW, _
                  ctrProject.cNoW, _
                  ctrContact.cNoW, _
@@ -321,20 +321,20 @@ Partial Public Class MainForm
         ' The title shows the opened file name, and it is updated only after a successful open.
         Me.Text = "DalvaBex II 2.14 Beta" & " (" & p_DB_FileName & ")"
     End Sub
-    Private Sub BlankDBToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BlankDBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BlankDBToolStripMenuItem.Click
         Dim frmNewDB As New frmCreateNewDB
         frmNewDB.ShowDialog()
     End Sub
-    Private Sub DBInfoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DBInfoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DBInfoToolStripMenuItem.Click, DBInfo_ToolStripButton.Click
         Dim fDBInfo As New frmDBINFO
         fDBInfo.ShowDialog()
     End Sub
-    Private Sub BackupDBToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BackupDBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackupDBToolStripMenuItem.Click, Backup_ToolStripButton.Click
         Dim cbackup As New frmDBBackup(True)
         cbackup.ShowDialog()
     End Sub
 
-    Private Sub RestoreDBToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RestoreDBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RestoreDBToolStripMenuItem.Click, Restore_ToolStripButton.Click
         Dim mStrFileBK As String
         Dim myFileDlg As New OpenFileDialog
         With myFileDlg
@@ -430,9 +430,9 @@ Partial Public Class MainForm
 
             ' Redraw Current List.
             Select Case IngDisplay
-                Case ctrDay.Uc_ScheduleList1.cNoW, _
-                     ctrWeek.Uc_ScheduleList1.cNoW, _
-                     ctrMonth.Uc_ScheduleList1.cNoW, _
+                Case ctrDay.cNoW, _
+                     ctrWeek.cNoW, _
+                     ctrMonth.cNoW, _
                      ctrAction.cNoW, _
                      ctrProject.cNoW, _
                      ctrContact.cNoW, _
@@ -449,97 +449,97 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub ContactImportExportToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ContactImportExportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContactImportExportToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub CSVFileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CSVFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CSVFileToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
 
     End Sub
-    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         'Ending Program
         MenuStrip1.Focus()
         ExitDalvaBex()
     End Sub
 
-    Private Sub DayViewToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DayViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DayViewToolStripMenuItem.Click
         ' These indexes must match the page order in sTab. Project is page 3 and Next Action is
         ' page 4, which is not the menu order.
         sTab.SelectedIndex() = 0
     End Sub
 
-    Private Sub WeekViewToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub WeekViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WeekViewToolStripMenuItem.Click
         sTab.SelectedIndex() = 1
     End Sub
 
-    Private Sub MonthViewToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub MonthViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MonthViewToolStripMenuItem.Click
         sTab.SelectedIndex() = 2
     End Sub
 
-    Private Sub NextActionListToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub NextActionListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NextActionListToolStripMenuItem.Click
         sTab.SelectedIndex() = 4
     End Sub
 
-    Private Sub ProjectListToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ProjectListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProjectListToolStripMenuItem.Click
         sTab.SelectedIndex() = 3
     End Sub
 
-    Private Sub ContactListToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ContactListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContactListToolStripMenuItem.Click
         sTab.SelectedIndex() = 5
     End Sub
 
-    Private Sub JournalToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub JournalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JournalToolStripMenuItem.Click
         sTab.SelectedIndex() = 6
     End Sub
 
-    Private Sub HabitToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HabitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HabitToolStripMenuItem.Click
         sTab.SelectedIndex() = 7
     End Sub
 
-    Private Sub RefeerenceNoteToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RefeerenceNoteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefeerenceNoteToolStripMenuItem.Click
         sTab.SelectedIndex() = 8
     End Sub
 
-    Private Sub InboxListToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub InboxListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InboxListToolStripMenuItem.Click
         sTab.SelectedIndex() = 9
     End Sub
 
-    Private Sub SomedayMaybeListToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SomedayMaybeListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SomedayMaybeListToolStripMenuItem.Click
         sTab.SelectedIndex() = 10
     End Sub
 
-    Private Sub AnniversaryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AnniversaryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AnniversaryToolStripMenuItem.Click, SDay_ToolStripButton.Click
         Dim fs As New frmPopSDay
         fs.ShowDialog()
     End Sub
 
-    Private Sub CategoryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CategoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CategoryToolStripMenuItem.Click, Cat_ToolStripButton.Click
         Dim fs As New frmPopCategory("GE")
         fs.ShowDialog()
     End Sub
 
-    Private Sub TemplateToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TemplateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TemplateToolStripMenuItem.Click, Template_ToolStripButton.Click
         Dim fs As New frmPopTempChkList
         fs.ShowDialog()
     End Sub
-    Private Sub ChangePasswordToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ChangePasswordToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangePasswordToolStripMenuItem.Click
         Dim fs As New frmSetPass
         fs.ShowDialog()
     End Sub
 
-    Private Sub FindToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FindToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FindToolStripMenuItem.Click, Search_ToolStripButton.Click
         sTab.SelectedIndex() = 11
     End Sub
 
-    Private Sub InstallToUSBDriveToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub InstallToUSBDriveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InstallToUSBDriveToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub LanguageToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LanguageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LanguageToolStripMenuItem.Click
         Dim cfrmSelectLang As New frmSelectLang
 
         If cfrmSelectLang.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
@@ -554,13 +554,13 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OptionsToolStripMenuItem.Click, Pref_ToolStripButton.Click
         MenuStrip1.Focus()
         Dim fs As New FrmPref
         fs.ShowDialog()
     End Sub
 
-    Private Sub Private_ToolStripSplitButton_ButtonClick(sender As Object, e As EventArgs)
+    Private Sub Private_ToolStripSplitButton_ButtonClick(sender As Object, e As EventArgs) Handles Private_ToolStripButton.ButtonClick
 
         ' Showing private entries needs the data file password, but hiding them never does. A
         ' failed or cancelled password leaves the state and screen unchanged.
@@ -582,7 +582,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ShowPrivateItem(sender As Object, e As EventArgs)
+    Private Sub ShowPrivateItem(sender As Object, e As EventArgs) Handles ShowPrivateToolStripMenuItem.Click, ShowPrivateToolStripMenuItem1.Click
 
         If cMyMethod.GetData.CheckPassword(pf_MyDBInfo.DBPassword, pf_MyDBInfo.DBPassHint, strLng_Message(30), "") Then
             p_HidePrivateCurrent = False
@@ -593,7 +593,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub HidePrivateItem(sender As Object, e As EventArgs)
+    Private Sub HidePrivateItem(sender As Object, e As EventArgs) Handles HidePrivateToolStripMenuItem.Click, HidePrivateToolStripMenuItem1.Click
 
         p_HidePrivateCurrent = True
         SetPrivateGUI()
@@ -602,16 +602,16 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ContentsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ContentsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContentsToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub CheckForUpdatesToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CheckForUpdatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
 
         System.Diagnostics.Process.Start("http://homepage.example")
 
     End Sub
-    Private Sub AboutDalvaBexToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AboutDalvaBexToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutDalvaBexToolStripMenuItem.Click
         Dim fs As New frmAbout
         fs.ShowDialog()
     End Sub
@@ -643,14 +643,14 @@ Partial Public Class MainForm
     End Sub
 
     ' Setting for Timer
-    Private Sub TimerAlarm_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerAlarm_Tick(sender As Object, e As EventArgs) Handles TimerAlarm.Tick
         ' Each tick rewrites both labels using the formats from settings, so a format change shows
         ' at the next tick.
         ToolStripStatusLabel_Date.Text = Now.ToString(cMyMethod.Setting.GetDateFormat(DateFormat.JST))
         ToolStripStatusLabel_Time.Text = Now.ToString(cMyMethod.Setting.GetDateFormat(DateFormat.T))
     End Sub
 
-    Private Sub ToolStripStatusLabel4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripStatusLabel4_Click(sender As Object, e As EventArgs) Handles ToolStripStatusLabel4.Click
         ' The label only opens the page when it has visible text.
         If ToolStripStatusLabel4.Text.Trim <> "" Then
             Process.Start("http://homepage.example")

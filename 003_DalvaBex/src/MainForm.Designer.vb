@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MainForm
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1337,4 +1353,122 @@ Partial Class MainForm
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents imgMainTab As System.Windows.Forms.ImageList
+    Friend WithEvents stDay As Boot.UI.SimpleTabPage
+    Friend WithEvents stWeek As Boot.UI.SimpleTabPage
+    Friend WithEvents stMonth As Boot.UI.SimpleTabPage
+    Friend WithEvents stProject As Boot.UI.SimpleTabPage
+    Friend WithEvents stAction As Boot.UI.SimpleTabPage
+    Friend WithEvents stContact As Boot.UI.SimpleTabPage
+    Friend WithEvents stJournal As Boot.UI.SimpleTabPage
+    Friend WithEvents stHabit As Boot.UI.SimpleTabPage
+    Friend WithEvents stNote As Boot.UI.SimpleTabPage
+    Friend WithEvents stInbox As Boot.UI.SimpleTabPage
+    Friend WithEvents stSMaybe As Boot.UI.SimpleTabPage
+    Friend WithEvents stSearch As Boot.UI.SimpleTabPage
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsMenu As System.Windows.Forms.ToolStrip
+    Friend WithEvents NewItem_ToolStripButton As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents InboxItemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NextActionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContactToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CalendarMemoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SomedayMaybeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Backup_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Restore_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DBInfo_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SDay_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cat_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Template_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Pref_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Search_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AboutDalvaBexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Help_MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonthViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NextActionListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WeekViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProjectListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContactListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DayViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JournalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents View_MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HabitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefeerenceNoteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InboxListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SomedayMaybeListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents File_MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenDatabaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewDBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlankDBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetDBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DBInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupDBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestoreDBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContactImportExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CSVFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Manage_MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnniversaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CategoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TemplateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tools_MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FindToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InstallToUSBDriveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LanguageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents cmsNotify As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmsNotify_ShowLM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsNotify_ExitLM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerAlarm As System.Windows.Forms.Timer
+    Friend WithEvents cmsAction As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsProject As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsProject_SetColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsSimple As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmsSimple_New As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsSimple_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsSimple_Delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsProcess As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsProcess_Prcs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsProcess_Prcs_Action As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsProcess_Prcs_Ref As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripSeparator
 End Class

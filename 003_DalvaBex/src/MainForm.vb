@@ -28,7 +28,7 @@ Partial Public Class MainForm
     ''' Handles the project list's right-click menu; every branch works on
     ''' rlvRightMenu.SelectedItems, so that list must be set before the menu opens.
     ''' </summary>
-    Private Sub cmsProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmsProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsProject_New.Click, cmsProject_Edit.Click, cmsProject_Delete.Click, cmsProject_Progress.Click, cmsProject_Waiting.Click, cmsProject_Reserved.Click, cmsProject_Completed.Click, cmsProject_SetColor_UserColor.Click, cmsProject_SetColor_DefaultColor.Click
         Dim cms As ToolStripMenuItem
         Dim RLI1 As RLVItem, RLI2 As RLVItem, RLI3 As RLVItem, RLI4 As RLVItem
         Dim strProjectSaveName As String
@@ -229,7 +229,7 @@ Partial Public Class MainForm
     ''' Handles the action list's right-click menu for next actions, waiting-fors, calendar memos
     ''' and reminders.
     ''' </summary>
-    Private Sub cmsAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmsAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsAction_NewAction.Click, cmsAction_NewCMemo.Click, cmsAction_Edit.Click, cmsAction_Delete.Click, cmsAction_GotoProject.Click, cmsAction_Change2TodayDue.Click
         Dim cms As ToolStripMenuItem
         Dim RLI As RLVItem
         Dim saveString As String, sqlQuery As String, sqlQuery2 As String

@@ -22,6 +22,35 @@ Module Program
         NOW_SM
         NOW_HABIT
         NOW_SEARCH
+        Day = NOW_DAY
+        DayS = NOW_DAY
+        Week = NOW_WEEK
+        WeekS = NOW_WEEK
+        Month = NOW_MONTH
+        MonthS = NOW_MONTH
+        Action = NOW_ACTION
+        Project = NOW_PROJECT
+        Contact = NOW_CONTACT
+        Journal = NOW_JOURNAL
+        Note = NOW_REFNOTE
+        Inbox = NOW_INBOX
+        SMaybe = NOW_SM
+        Someday = NOW_SM
+        Habit = NOW_HABIT
+        Search = NOW_SEARCH
+    End Enum
+    Public Enum RowSelection
+        FIRST_ROW = 1
+        SELECTED
+        SELECTED_WITHOUT_DETAILS_UPADT
+        LEAVE_SELETED_ROW_AS_IS
+    End Enum
+    Public Enum DateFormat
+        T = 0
+        JST = 3
+    End Enum
+    Public Enum MsgReturnNo
+        msgReturn46 = 46
     End Enum
     Public Enum curState
         NOW_ADDING

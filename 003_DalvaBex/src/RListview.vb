@@ -836,6 +836,13 @@ Public Class RListview : Inherits RichListView
         Note
         Habit
         Custom
+        Actions = Action
+        Projects = Project
+        Contacts = Contact
+        SomeDay = SMaybe
+        Notes = Note
+        Habits = Habit
+        Day
     End Enum
     ''' <summary>
     ''' Chooses which MainForm strip the right-click shows and which of its items are adjusted.
@@ -856,6 +863,12 @@ Public Class RListview : Inherits RichListView
         yyyymmdd
         yymmdd
         mmdd
+        form0000_00_00 = yyyymmdd
+        form00_00_00 = yymmdd
+        form00_00 = mmdd
+        YMDType = yyyymmdd
+        MDYType = yymmdd
+        DMYType = mmdd
     End Enum
     Public Enum ColorMode
         ActionPlain

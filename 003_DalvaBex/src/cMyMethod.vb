@@ -33,6 +33,12 @@ Public NotInheritable Class cMyMethod
 
 #Region "Change"
   Public NotInheritable Class Change
+    Public Enum pf_nDateType
+      YYYYMMDD = 1
+      YYMMDD = 2
+      MMDD = 3
+    End Enum
+
     ''' <summary>Date to the DB str.</summary>
     ''' <param name="MyDate">My date.</param>
     ''' <returns>Recored Date String</returns>
@@ -1081,7 +1087,7 @@ Public NotInheritable Class cMyMethod
     ''' <param name="CatType">Cat Type.</param>
     ''' <param name="Mode">Adding 'Other' text when mode = 1.</param>
     ''' <remarks>Reserved.</remarks>
-    Public Shared Sub SetCatList(ByVal MyList As RListviewBase, ByVal CatType As String, ByVal Mode As Integer)
+    Public Shared Sub SetCatList(ByVal MyList As RListview, ByVal CatType As String, ByVal Mode As Integer)
       Dim itm As RicherComponents.Controls.RichListViewNS.RLVItem
       Dim CatTemp As String = ""
       Dim CatNoTemp As String = ""

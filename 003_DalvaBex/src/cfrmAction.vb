@@ -1,4 +1,5 @@
 Partial Public Class cfrmAction
+    Friend Const cNoW As MyDisplay = MyDisplay.NOW_ACTION
     ''' <summary>
     ''' True shows the action list tab; False shows the recent-days tab. Every refresh picks its
     ''' query from this flag and, when False, uses NumericUpDown1 as the number of days.

@@ -1,4 +1,5 @@
 Public Class cfrmContact
+    Friend Const cNoW As MyDisplay = MyDisplay.NOW_CONTACT
     Dim mChangeCat As Boolean = False
 
     Public Property ChangeCat() As Boolean

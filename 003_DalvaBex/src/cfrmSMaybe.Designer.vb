@@ -44,7 +44,7 @@ Partial Class cfrmSMaybe
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.btnList = New System.Windows.Forms.Button()
         Me.pnlSMList = New System.Windows.Forms.Panel()
-        Me.rlstSM = New Boot.UI.RListview()
+        Me.rlstSM = New RListview()
         Me.Uc_DetailSM2 = New DalvaBex.uc_DetailSM()
         Me.Uc_DetailSM1 = New DalvaBex.uc_DetailSM()
         Me.Uc_WorkFlow1 = New DalvaBex.uc_WorkFlow()
@@ -248,7 +248,7 @@ Partial Class cfrmSMaybe
         Me.rlstSM.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.rlstSM.CMenuType = Boot.UI.RListview.ContextMenuType.SMaybe
+        Me.rlstSM.CMenuType = RListview.ContextMenuType.SMaybe
         RLVColumn1.EmbeddedControlTemplateType = Nothing
         RLVColumn1.ImageIndex = -1
         RLVColumn1.Name = "IDNo"
@@ -292,13 +292,13 @@ Partial Class cfrmSMaybe
         Me.rlstSM.Columns.AddRange(New RicherComponents.Controls.RichListViewNS.RLVColumn() {RLVColumn1, RLVColumn2, RLVColumn3, RLVColumn4, RLVColumn5, RLVColumn6, RLVColumn7})
         Me.rlstSM.DataMember = Nothing
         Me.rlstSM.DataSource = Nothing
-        Me.rlstSM.DateFormat = Boot.UI.RListview.DateFormating.yyyymmdd
+        Me.rlstSM.DateFormat = RListview.DateFormating.yyyymmdd
         Me.rlstSM.DrawSortArrows = False
         Me.rlstSM.DrawToEnd = True
         Me.rlstSM.HorizontalGridLineSize = 0
         Me.rlstSM.HotTrackingColor = System.Drawing.SystemColors.HotTrack
         Me.rlstSM.ItemHeight = 20
-        Me.rlstSM.ItemType = Boot.UI.RListview.MyListType.SMaybe
+        Me.rlstSM.ItemType = RListview.MyListType.SMaybe
         Me.rlstSM.Location = New System.Drawing.Point(3, 32)
         Me.rlstSM.MultiSelect = True
         Me.rlstSM.Name = "rlstSM"
@@ -374,7 +374,7 @@ Partial Class cfrmSMaybe
 
     End Sub
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
-    Friend WithEvents rlstSM As Boot.UI.RListview
+    Friend WithEvents rlstSM As RListview
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents cmbCat As System.Windows.Forms.ComboBox
     Friend WithEvents btnDel As System.Windows.Forms.Button

@@ -4,6 +4,7 @@ Imports System.Windows.Forms
 
 
 Public Class cfrmSMaybe
+    Friend Const cNoW As MyDisplay = MyDisplay.NOW_SM
 
 #Region "Properties have to call from outside"
     Private mChangeCat As Boolean = False

@@ -1,6 +1,7 @@
 Imports RicherComponents.Controls
 
 Public Class cfrmWeek
+    Friend Const cNoW As MyDisplay = MyDisplay.NOW_WEEK
     ''' <summary>
     ''' Other screens set these flags. They are applied and reset on the next UpdateScreen.
     ''' </summary>

@@ -32,7 +32,7 @@ Partial Class frmPopCategory
         Me.rdoContact = New System.Windows.Forms.RadioButton
         Me.rdoNote = New System.Windows.Forms.RadioButton
         Me.rdoSM = New System.Windows.Forms.RadioButton
-        Me.RListviewBase1 = New RListviewBase
+        Me.RListviewBase1 = New RListview
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.btnItemDel = New System.Windows.Forms.Button
         Me.btnItemAdd = New System.Windows.Forms.Button
@@ -227,7 +227,7 @@ Partial Class frmPopCategory
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents RListviewBase1 As DalvaBex.RListviewBase
+    Friend WithEvents RListviewBase1 As DalvaBex.RListview
     Friend WithEvents rdoGeneral As System.Windows.Forms.RadioButton
     Friend WithEvents rdoContext As System.Windows.Forms.RadioButton
     Friend WithEvents rdoContact As System.Windows.Forms.RadioButton

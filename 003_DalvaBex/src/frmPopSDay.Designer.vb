@@ -39,8 +39,8 @@ Partial Class frmPopSDay
         Me.btnItemAdd = New System.Windows.Forms.Button
         Me.txtDetail = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.rlstbSdayItem = New DalvaBex.RListviewBase
-        Me.rlstbSdayCat = New DalvaBex.RListviewBase
+        Me.rlstbSdayItem = New DalvaBex.RListview
+        Me.rlstbSdayCat = New DalvaBex.RListview
         Me.TableLayoutPanel2.SuspendLayout()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -280,8 +280,8 @@ Partial Class frmPopSDay
     Friend WithEvents btnItemAdd As System.Windows.Forms.Button
     Friend WithEvents btnExport As System.Windows.Forms.Button
     Friend WithEvents btnImport As System.Windows.Forms.Button
-    Friend WithEvents rlstbSdayCat As DalvaBex.RListviewBase
-    Friend WithEvents rlstbSdayItem As DalvaBex.RListviewBase
+    Friend WithEvents rlstbSdayCat As DalvaBex.RListview
+    Friend WithEvents rlstbSdayItem As DalvaBex.RListview
     Friend WithEvents txtDetail As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
 End Class

@@ -42,8 +42,8 @@ Partial Class frmPopTempChkList
         Me.btnAdd = New System.Windows.Forms.Button()
         Me.btnOK = New System.Windows.Forms.Button()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
-        Me.rlvChkListItem = New DalvaBex.RListviewBase()
-        Me.rlvChkList = New DalvaBex.RListviewBase()
+        Me.rlvChkListItem = New DalvaBex.RListview()
+        Me.rlvChkList = New DalvaBex.RListview()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.pnMoveButton.SuspendLayout()
         Me.TableLayoutPanel2.SuspendLayout()
@@ -311,8 +311,8 @@ Partial Class frmPopTempChkList
     Friend WithEvents btnAdd As System.Windows.Forms.Button
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
-    Friend WithEvents rlvChkList As DalvaBex.RListviewBase
-    Friend WithEvents rlvChkListItem As DalvaBex.RListviewBase
+    Friend WithEvents rlvChkList As DalvaBex.RListview
+    Friend WithEvents rlvChkListItem As DalvaBex.RListview
     Friend WithEvents pnMoveButton As System.Windows.Forms.Panel
     Friend WithEvents btnMoveDown As System.Windows.Forms.Button
     Friend WithEvents btnMoveUp As System.Windows.Forms.Button
