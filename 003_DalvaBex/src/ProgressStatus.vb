@@ -8,4 +8,13 @@ Module ProgressStatus
         Reserved = 3
         Complete = 4
     End Enum
+    ''' <summary>
+    ''' The same codes under the names the project list's colouring reads.
+    ''' </summary>
+    Public Enum PrjProgress
+        Progress = ProjectStatus.Progress
+        WaitFor = ProjectStatus.Waiting
+        Reserved = ProjectStatus.Reserved
+        Completed = ProjectStatus.Complete
+    End Enum
 End Module

@@ -350,6 +350,14 @@ Public Class RListview : Inherits RichListView
         RaiseEvent ItemDeleted()
     End Sub
     ''' <summary>
+    ''' Takes the selected rows out of the list only; the callers delete their records themselves.
+    ''' </summary>
+    Public Sub RemoveSelectedItem()
+        For Each oSelectedItem As RLVItem In Me.SelectedItems
+            Me.Items.Remove(oSelectedItem)
+        Next
+    End Sub
+    ''' <summary>
     ''' Reselects a row after the list is refilled. On an empty list it only raises
     ''' NeedToUpdateDetails, unless LEAVE_SELETED_ROW_AS_IS is passed. FIRST_ROW and SELECTED index
     ''' Items.Item(0), so they need at least one row.
@@ -836,13 +844,13 @@ Public Class RListview : Inherits RichListView
         Note
         Habit
         Custom
+        Day
         Actions = Action
         Projects = Project
         Contacts = Contact
         SomeDay = SMaybe
         Notes = Note
         Habits = Habit
-        Day
     End Enum
     ''' <summary>
     ''' Chooses which MainForm strip the right-click shows and which of its items are adjusted.

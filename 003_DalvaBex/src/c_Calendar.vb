@@ -381,8 +381,8 @@ Public Class c_Calendar
         curYear = mCurrentDate.Year
         If mCurrentDate.Month = 12 Then
             curMonth = 1
-            ' This matches the year spinner's maximum of 2021.
-            If mCurrentDate.Year < 2021 Then
+            ' This matches the year spinner's maximum of 2050.
+            If mCurrentDate.Year < 2050 Then
                 curYear = mCurrentDate.Year + 1
             End If
         Else
@@ -430,6 +430,23 @@ Public Class c_Calendar
 
             RaiseEvent DateSelected()
         End If
+    End Sub
+
+    Private Sub DayClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim lblClicked As c_Calendar_DayLabel = DirectCast(sender, c_Calendar_DayLabel)
+        Dim tmpDate As Date = New Date(mCurrentDate.Year, mCurrentDate.Month, 1)
+        ' A spill-over day (DayOutForeColor) belongs to the previous month when it sits in the
+        ' first two rows and to the next month when it sits further down, as DrawCalendar fills them.
+        If lblClicked.ForeColor = DayOutForeColor Then
+            If CInt(lblClicked.Tag) < 14 Then
+                tmpDate = tmpDate.AddMonths(-1)
+            Else
+                tmpDate = tmpDate.AddMonths(1)
+            End If
+        End If
+        Me.CurrentDate = New Date(tmpDate.Year, tmpDate.Month, CInt(lblClicked.Text))
+
+        RaiseEvent DateSelected()
     End Sub
 
     Private Sub c_Calendar_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize

@@ -476,7 +476,7 @@ Partial Public Class frmPopContact
     ''' Name1 A, Name2 B and company C the choices are "A, B", "B A", "C", "A, B (C)" and "C (A,
     ''' B)".
     ''' </summary>
-    Private Sub SetShownNameCombo()
+    Private Sub SetShownNameCombo() Handles txtCompany.Leave, txtName1.Leave, txtName2.Leave
         cmbShowName.Items.Clear()
         ' When all three are blank the list stays empty and the shown name is cleared, and
         ' btnSave_Click then refuses to save.
