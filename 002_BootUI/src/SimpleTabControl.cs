@@ -622,9 +622,7 @@ namespace Boot.UI
 				this._OnlyTabsArea = new Rectangle( 2 , this.UpperSpace , this.Width - tabSpace , TabHeight );
 
 				this._PanelArea = new Rectangle( 1 , this.TabHeight + this.UpperSpace + 1 , this.Width - 2 , this.Height - this.UpperSpace - this.TabHeight - 1 - 1 );
-				// The items panel is only moved once its handle exists. EndInit and later resizes
-				// apply the bounds after that.
-				if( itemsPanel != null && itemsPanel.IsHandleCreated )
+				if( itemsPanel != null )
 					this.itemsPanel.Bounds = this._PanelArea;
 				this._SelectableArea = new Rectangle( 0 , 0 , this.Width , this.TabHeight + this.UpperSpace );
 				
@@ -646,7 +644,7 @@ namespace Boot.UI
 
 				this._PanelArea = new Rectangle( 1 , 1 , this.Width - 2 , this.Height - this.UpperSpace - TabHeight - 1 - 1 );
 				this._OnlyTabsArea = new Rectangle( 2 , this._PanelArea.Bottom , this.Width - tabSpace , TabHeight );
-				if( itemsPanel != null && itemsPanel.IsHandleCreated )
+				if( itemsPanel != null )
 					this.itemsPanel.Bounds = this._PanelArea;
 				this._SelectableArea = new Rectangle( 0 , 0 , this.Width , this.TabHeight + this.UpperSpace );
 			}
@@ -1275,6 +1273,9 @@ namespace Boot.UI
 		{ 
 			this.initing = false;
 			CalculateVariables();
+			// Every page starts at the panel's size, whatever size the designer gave it.
+			foreach( SimpleTabPage page in this.Tabs )
+				page.Bounds = new Rectangle( new Point( 0 , 0 ) , this.PanelArea.Size );
 			if( this.SelectedItem != null )
 			{
 				AnimationMode tempAnimMode = this.AnimationMode;

@@ -288,4 +288,121 @@ Partial Public Class MainForm
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Puts each view on its tab page and prepares it while the splash shows the progress; the
+    ''' window appears once every view is ready.
+    ''' </summary>
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ctrDay = New cfrmDay
+        ctrWeek = New cfrmWeek
+        ctrMonth = New cfrmMonth
+        ctrProject = New cfrmProject
+        ctrAction = New cfrmAction
+        ctrContact = New cfrmContact
+        ctrJournal = New cfrmJournal
+        ctrHabit = New cfrmHabit
+        ctrNote = New cfrmNote
+        ctrInbox = New cfrmInbox
+        ctrSMaybe = New cfrmSMaybe
+        ctrSearch = New cfrmSearch
+
+        ' The views are in the order of the pages in sTab.
+        Dim Views() As Control = {ctrDay, ctrWeek, ctrMonth, ctrProject, ctrAction, ctrContact, ctrJournal, ctrHabit, ctrNote, ctrInbox, ctrSMaybe, ctrSearch}
+        For i As Integer = 0 To Views.Length - 1
+            Views(i).Dock = DockStyle.Fill
+            sTab.Tabs(i).Controls.Add(Views(i))
+            CallByName(Views(i), "Loading", CallType.Method)
+            frmSplash.SetProg((i + 1) * 90 \ Views.Length)
+        Next
+
+        SetPrivateGUI()
+        TimerAlarm.Start()
+        PreparingFinished = True
+        IngDisplay = MyDisplay.NOW_DAY
+        ctrDay.UpdateScreen()
+        frmSplash.SetProg(100)
+        Me.Opacity = 1
+    End Sub
+
+    Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ExitDalvaBex()
+    End Sub
+
+    ''' <summary>
+    ''' Makes the backup the preferences ask for on exit, closes the data file and ends the program.
+    ''' </summary>
+    Public Sub ExitDalvaBex()
+        If pf_DBBackupOnExit Then
+            Dim fBackup As New frmDBBackup(False)
+            fBackup.Show()
+        End If
+        NotifyIcon1.Visible = False
+        CloseDataFile()
+        End
+    End Sub
+
+    ' New items from the New button and the right-click menus: each dialog saves its item, then the
+    ' view on screen is listed again.
+    Public Sub InboxItemToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InboxItemToolStripMenuItem.Click
+        Using frm As New frmPopInbox(True)
+            frm.ShowDialog()
+        End Using
+        UpdateList_EachScreen()
+    End Sub
+    Public Sub NextActionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextActionToolStripMenuItem.Click
+        Using frm As New frmPopAction(True, "NA", True)
+            frm.ShowDialog()
+        End Using
+        UpdateList_EachScreen()
+    End Sub
+    Public Sub ProjectToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProjectToolStripMenuItem.Click
+        Using frm As New frmPopProject(True, False)
+            frm.ShowDialog()
+        End Using
+        UpdateList_EachScreen()
+    End Sub
+    Public Sub ContactToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContactToolStripMenuItem.Click
+        Using frm As New frmPopContact(True)
+            frm.ShowDialog()
+        End Using
+        UpdateList_EachScreen()
+    End Sub
+    Public Sub CalendarMemoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CalendarMemoToolStripMenuItem.Click
+        Using frm As New frmPopCalMemo(True, "")
+            frm.ShowDialog()
+        End Using
+        UpdateList_EachScreen()
+    End Sub
+    Public Sub MemoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoToolStripMenuItem.Click
+        Using frm As New frmPopNote(True)
+            frm.ShowDialog()
+        End Using
+        UpdateList_EachScreen()
+    End Sub
+    Public Sub SomedayMaybeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SomedayMaybeToolStripMenuItem.Click
+        Using frm As New frmPopSMaybe(True)
+            frm.ShowDialog()
+        End Using
+        UpdateList_EachScreen()
+    End Sub
+
+    ''' <summary>
+    ''' The right-click menu of the contact, note and habit lists.
+    ''' </summary>
+    Private Sub cmsSimple_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsSimple_New.Click, cmsSimple_Edit.Click, cmsSimple_Delete.Click
+        Select Case CType(sender, ToolStripMenuItem).Name
+            Case "cmsSimple_New"
+                Select Case IngDisplay
+                    Case MyDisplay.NOW_CONTACT
+                        ContactToolStripMenuItem_Click(sender, e)
+                    Case MyDisplay.NOW_REFNOTE
+                        MemoToolStripMenuItem_Click(sender, e)
+                End Select
+            Case "cmsSimple_Edit"
+                rlvRightMenu.RListview_Base_DoubleClick(Me, e)
+            Case "cmsSimple_Delete"
+                rlvRightMenu.DeleteSelecetdItemInList_DB(True)
+        End Select
+    End Sub
+
 End Class

@@ -345,8 +345,8 @@ Public Class c_CalHabit
         Dim myear As Integer = Me.CurrentDate.Year
         If Me.mCurrentDate.Month = 12 Then
             mmonth = 1
-            ' Year 2021 matches udYear.Maximum. From December 2021 this goes to January 2021.
-            If Me.mCurrentDate.Year < 2021 Then
+            ' Year 2050 matches udYear.Maximum. From December 2050 this goes to January 2050.
+            If Me.mCurrentDate.Year < 2050 Then
                 myear = Me.mCurrentDate.Year + 1
             End If
         Else

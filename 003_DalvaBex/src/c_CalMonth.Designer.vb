@@ -39,7 +39,7 @@ Partial Class c_CalMonth
         'udYear
         '
         Me.udYear.Location = New System.Drawing.Point(4, 4)
-        Me.udYear.Maximum = New Decimal(New Integer() {2021, 0, 0, 0})
+        Me.udYear.Maximum = New Decimal(New Integer() {2050, 0, 0, 0})
         Me.udYear.Minimum = New Decimal(New Integer() {1912, 0, 0, 0})
         Me.udYear.Name = "udYear"
         Me.udYear.Size = New System.Drawing.Size(65, 21)

@@ -322,8 +322,8 @@ Public Class c_CalMonth
         Dim intMonth As Integer
         If CurrentDate.Month = 12 Then
             intMonth = 1
-            ' Stays at 2021 to match udYear's Maximum. December 2021 goes to January 2021.
-            If CurrentDate.Year < 2021 Then
+            ' Stays at 2050 to match udYear's Maximum. December 2050 goes to January 2050.
+            If CurrentDate.Year < 2050 Then
                 intYear = CurrentDate.Year + 1
             End If
         Else
