@@ -407,7 +407,6 @@ Partial Class frmPopContact
         Me.txtOtherAdd.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtOtherAdd.Size = New System.Drawing.Size(290, 71)
         Me.txtOtherAdd.TabIndex = 1
-        Me.txtOtherAdd.Text = "address1" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "address2"
         '
         'grpAnn
         '
