@@ -99,6 +99,13 @@ Public Class FrmPref
     Friend Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         SavePreference()
 
+        ' The calendars take the first day of the week now; the week view applies its flag on
+        ' its next UpdateScreen.
+        MainForm.ctrWeek.ChangeWeekOrder = True
+        MainForm.ctrDay.C_Calendar1.WeekStart = CType(pf_FirstDay - 1, c_Calendar.MyWeekStart)
+        MainForm.ctrMonth.C_CalMonth1.WeekStart = CType(pf_FirstDay - 1, c_CalMonth.MyWeekStart)
+        MainForm.ctrHabit.C_CalHabit1.WeekStart = CType(pf_FirstDay - 1, c_CalHabit.MyWeekStart)
+
         ' Redraw the view on screen with the new settings.
         UpdateList_EachScreen()
 

@@ -28,7 +28,7 @@ Partial Public Class MainForm
     ''' Handles the project list's right-click menu; every branch works on
     ''' rlvRightMenu.SelectedItems, so that list must be set before the menu opens.
     ''' </summary>
-    Private Sub cmsProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsProject_New.Click, cmsProject_Edit.Click, cmsProject_Delete.Click, cmsProject_Progress.Click, cmsProject_Waiting.Click, cmsProject_Reserved.Click, cmsProject_Completed.Click, cmsProject_SetColor_UserColor.Click, cmsProject_SetColor_DefaultColor.Click
+    Private Sub cmsProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsProject_New.Click, cmsProject_Edit.Click, cmsProject_Delete.Click, cmsProject_Progress.Click, cmsProject_Waiting.Click, cmsProject_Reserved.Click, cmsProject_Completed.Click, cmsProject_SetColor_UserColor.Click, cmsProject_SetColor_DefaultColor.Click, cmsProject_CreateCopy.Click
         Dim cms As ToolStripMenuItem
         Dim RLI1 As RLVItem, RLI2 As RLVItem, RLI3 As RLVItem, RLI4 As RLVItem
         Dim strProjectSaveName As String
@@ -397,6 +397,11 @@ Partial Public Class MainForm
                         ContactToolStripMenuItem_Click(sender, e)
                     Case MyDisplay.NOW_REFNOTE
                         MemoToolStripMenuItem_Click(sender, e)
+                    Case MyDisplay.NOW_HABIT
+                        Using frm As New frmPopHabit(True)
+                            frm.ShowDialog()
+                        End Using
+                        UpdateList_EachScreen()
                 End Select
             Case "cmsSimple_Edit"
                 rlvRightMenu.RListview_Base_DoubleClick(Me, e)

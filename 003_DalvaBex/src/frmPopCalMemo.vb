@@ -38,6 +38,15 @@ Public Class frmPopCalMemo
 
         If isNewItem Then
             SetClear()
+            ' As for a new action, the calendars on view give the date.
+            Select Case IngDisplay
+                Case MyDisplay.Day
+                    dtpDate.Value = MainForm.ctrDay.C_Calendar1.CurrentDate
+                Case MyDisplay.Week
+                    dtpDate.Value = MainForm.ctrWeek.C_Calendar1.CurrentDate
+                Case MyDisplay.Month
+                    dtpDate.Value = MainForm.ctrMonth.C_CalMonth1.CurrentDate
+            End Select
             If ItemText <> "" Then
                 Uc_RichTextbox1.RTF_String = ItemText
             End If

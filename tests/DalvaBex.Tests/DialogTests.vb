@@ -43,10 +43,12 @@ Public Class DialogTests
         Assert.True(Program.pf_Time24)
     End Sub
 
-    ' An empty memo is not saved; a memo with text is added as one row.
+    ' An empty memo is not saved; a memo with text is added as one row. Made from the inbox view,
+    ' a new memo takes today's date.
     <Fact>
     Public Sub NewCalendarMemoIsStored()
         TestData.NewDataFile()
+        Program.IngDisplay = Program.MyDisplay.NOW_INBOX
         Using f As New frmPopCalMemo(True)
             f.btnSave_Click(Nothing, EventArgs.Empty)
             Assert.Equal(0, TestData.Count("SELECT COUNT(*) FROM CalMemoTable"))
