@@ -51,7 +51,7 @@ Public Class frmCreateNewDB
                 SelectedDBPath = System.IO.Path.GetDirectoryName(ofdOpen.FileName)
 
             Else
-                Me.Dispose()
+                Me.Close()
             End If
         Catch ex As Exception
             MsgError("Can't Load the Database")
@@ -60,7 +60,7 @@ Public Class frmCreateNewDB
 
         ' An existing file is overwritten only after the user agrees; declining closes the dialog.
         If My.Computer.FileSystem.FileExists(SelectedDBNamePath) Then
-            If Not MsgQuestion(strLng_Message(49) & vbCrLf & SelectedDBNamePath) Then Me.Dispose()
+            If Not MsgQuestion(strLng_Message(49) & vbCrLf & SelectedDBNamePath) Then Me.Close()
         End If
     End Sub
 
@@ -145,6 +145,6 @@ Public Class frmCreateNewDB
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -63,7 +63,7 @@ Public Class frmDBBackup
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Dispose()
+        Me.Close()
         Me.DialogResult = DialogResult.Cancel
     End Sub
 
@@ -83,7 +83,7 @@ Public Class frmDBBackup
         BackupProcess(txtBackUpPath.Text)
         MsgNotice(strLng_Message(38) & vbCrLf & vbCrLf & txtBackUpPath.Text & "\" & BackupFileName)
         OpenDataFile()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub ESC_Key(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

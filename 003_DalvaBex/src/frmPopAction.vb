@@ -808,9 +808,9 @@ Public Class frmPopAction
         Else
             mAction.UpdateData()
         End If
-        ' The item is saved first so it has a number to pass on. DoEvents lets the disposed dialog
+        ' The item is saved first so it has a number to pass on. DoEvents lets the closed dialog
         ' be processed before the project view opens.
-        Me.Dispose()
+        Me.Close()
         Application.DoEvents()
         MainForm.ctrProject.SetProjectFromOutside(llblPrj.Tag, mAction.NaNo)
 

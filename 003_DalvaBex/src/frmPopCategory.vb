@@ -172,7 +172,7 @@ Public Class frmPopCategory
 
         ' The result is always Cancel, so callers cannot tell from it whether anything changed.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnItemAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnItemAdd.Click

@@ -174,7 +174,7 @@ Public Class frmPopCategory_Delete
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

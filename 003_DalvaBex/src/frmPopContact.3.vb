@@ -377,13 +377,13 @@ Partial Public Class frmPopContact
             End If
 
             ' The listener gets the key "CO" followed by the contact number and the action
-            ' "ADD_EDIT". RaiseEvent runs the handlers before Dispose below.
+            ' "ADD_EDIT". RaiseEvent runs the handlers before Close below.
             RaiseEvent RetunResult(Me, "CO" & mContact.CoNo, "ADD_EDIT")
 
         End With
 
         ' The form closes only after the data and photo are saved and the event is raised.
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
@@ -391,7 +391,7 @@ Partial Public Class frmPopContact
 
         ' Cancel raises no event, so the listener sees no change.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
@@ -399,7 +399,7 @@ Partial Public Class frmPopContact
         ' This form deletes nothing itself. It only reports the key and "DELETE" to the listener
         ' before closing.
         RaiseEvent RetunResult(Me, "CO" & mContact.CoNo, "DELETE")
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub chkAnn1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAnn1.CheckedChanged

@@ -84,19 +84,19 @@ Public Class frmPopInbox
             RaiseEvent RetunResult(Me, "IB" & mInbox.IbNo, "ADD_EDIT")
         End With
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         ' Delete removes nothing here. It only raises "DELETE" with the item key, and the listener
         ' does the deletion.
         RaiseEvent RetunResult(Me, "IB" & mInbox.IbNo, "DELETE")
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub ESC_Key(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

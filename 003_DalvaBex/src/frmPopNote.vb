@@ -166,7 +166,7 @@ Public Class frmPopNote
         '#########################################################################################################
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         ' No event is raised on cancel; the caller sees only the Cancel result.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
@@ -177,7 +177,7 @@ Public Class frmPopNote
 
         RaiseEvent RetunResult(Me, "NT" & Program.mNote.NtNo.ToString, "DELETE")
         ' Only reports DELETE through the event and closes; the caller must remove the note.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 

@@ -334,8 +334,8 @@ Public Class frmPopProject
         RaiseEvent RetunResult(Me, "PR" & Program.mProject.PrNo.ToString, "ADD_EDIT")
         Me.DialogResult = DialogResult.OK
 
-        ' DialogResult is set before Dispose so a caller of ShowDialog sees OK.
-        Me.Dispose()
+        ' DialogResult is set before Close so a caller of ShowDialog sees OK.
+        Me.Close()
     End Sub
     Private Sub BeforeSave()
         With Program.mProject
@@ -391,13 +391,13 @@ Public Class frmPopProject
     End Sub
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         RaiseEvent RetunResult(Me, "PR" & Program.mProject.PrNo.ToString, "CANCEL")
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         ' Only reports the request through the event. This dialog deletes nothing itself.
         RaiseEvent RetunResult(Me, "PR" & Program.mProject.PrNo.ToString, "DELETE")
-        Me.Dispose()
+        Me.Close()
 
     End Sub
     Private Sub btnColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnColor.Click

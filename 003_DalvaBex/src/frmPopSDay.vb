@@ -410,7 +410,7 @@ Public Class frmPopSDay
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
-        Me.Dispose()
+        Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
 
         Call UpdateList_EachScreen()

@@ -60,12 +60,12 @@ Public Class frmPopSDay_Cat
         ' Raised before Dispose so handlers run while the form still exists; for a new entry,
         ' ItemNo is the number from GetNewNo.
         RaiseEvent RetunCat(ItemNo)
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmPopSDay_Cat_Activated(sender As Object, e As EventArgs) Handles Me.Activated

@@ -292,7 +292,7 @@ Public Class frmPopSDay_Item
         ' Raised with "NEW_DEIT" for both new and edited items, before Dispose, so handlers still
         ' see a live form; callers must match this exact string.
         RaiseEvent RetunItem("NEW_DEIT", ItemNo)
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmPopSDay_Item_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -309,7 +309,7 @@ Public Class frmPopSDay_Item
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
@@ -317,7 +317,7 @@ Public Class frmPopSDay_Item
         ' RetunItem with "DELETE".
         RaiseEvent RetunItem("DELETE", ItemNo)
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub ESC_Key(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

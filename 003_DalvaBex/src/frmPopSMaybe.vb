@@ -138,7 +138,7 @@ Public Class frmPopSMaybe
         ' Now, call any handlers
         RaiseEvent RetunResult(Me, "SM" & mSMaybe.SmNo.ToString, "ADD_EDIT")
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -148,11 +148,11 @@ Public Class frmPopSMaybe
         ' Now, call any handlers
         RaiseEvent RetunResult(Me, "SM" & mSMaybe.SmNo.ToString, "DELETE")
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Dispose()
+        Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
@@ -192,7 +192,7 @@ Public Class frmPopSMaybe
         Call BeforeSave()
 
         mSMaybe.UpdateData()
-        Me.Dispose()
+        Me.Close()
         ' Lets pending messages run so the dialog is closed before the main form takes over the
         ' item.
         System.Windows.Forms.Application.DoEvents()

@@ -299,7 +299,7 @@ Public Class frmPopTempChkList
     End Sub
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
-        Me.Dispose()
+        Me.Close()
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
 
     End Sub

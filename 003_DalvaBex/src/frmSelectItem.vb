@@ -225,7 +225,7 @@ Public Class frmSelectItem
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub ESC_Key(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

@@ -35,11 +35,11 @@ Public Class frmSelectLang
         ' KeyPreview lets the form see Escape (27) first.
         If Asc(e.KeyChar) = 27 Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -58,7 +58,7 @@ Public Class inVisibleCapWin
             RaiseEvent RetunValue(Me, True, cap)
             Me.TopMost = False
             Me.Visible = False
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
         End Try
     End Sub
@@ -81,7 +81,7 @@ Public Class inVisibleCapWin
             Me.TopMost = False
             Me.Visible = False
             RaiseEvent RetunValue(Me, False, Nothing)
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
  
