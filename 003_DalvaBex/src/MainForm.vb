@@ -343,47 +343,32 @@ Partial Public Class MainForm
 
     ' New items from the New button and the right-click menus: each dialog saves its item, then the
     ' view on screen is listed again.
-    Public Sub InboxItemToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InboxItemToolStripMenuItem.Click
-        Using frm As New frmPopInbox(True)
+    Private Sub ShowNewItemDialog(ByVal frm As Form)
+        Using frm
             frm.ShowDialog()
         End Using
         UpdateList_EachScreen()
+    End Sub
+    Public Sub InboxItemToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InboxItemToolStripMenuItem.Click
+        ShowNewItemDialog(New frmPopInbox(True))
     End Sub
     Public Sub NextActionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextActionToolStripMenuItem.Click
-        Using frm As New frmPopAction(True, "NA", True)
-            frm.ShowDialog()
-        End Using
-        UpdateList_EachScreen()
+        ShowNewItemDialog(New frmPopAction(True, "NA", True))
     End Sub
     Public Sub ProjectToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProjectToolStripMenuItem.Click
-        Using frm As New frmPopProject(True, False)
-            frm.ShowDialog()
-        End Using
-        UpdateList_EachScreen()
+        ShowNewItemDialog(New frmPopProject(True, False))
     End Sub
     Public Sub ContactToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContactToolStripMenuItem.Click
-        Using frm As New frmPopContact(True)
-            frm.ShowDialog()
-        End Using
-        UpdateList_EachScreen()
+        ShowNewItemDialog(New frmPopContact(True))
     End Sub
     Public Sub CalendarMemoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CalendarMemoToolStripMenuItem.Click
-        Using frm As New frmPopCalMemo(True, "")
-            frm.ShowDialog()
-        End Using
-        UpdateList_EachScreen()
+        ShowNewItemDialog(New frmPopCalMemo(True, ""))
     End Sub
     Public Sub MemoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoToolStripMenuItem.Click
-        Using frm As New frmPopNote(True)
-            frm.ShowDialog()
-        End Using
-        UpdateList_EachScreen()
+        ShowNewItemDialog(New frmPopNote(True))
     End Sub
     Public Sub SomedayMaybeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SomedayMaybeToolStripMenuItem.Click
-        Using frm As New frmPopSMaybe(True)
-            frm.ShowDialog()
-        End Using
-        UpdateList_EachScreen()
+        ShowNewItemDialog(New frmPopSMaybe(True))
     End Sub
 
     ''' <summary>
@@ -398,10 +383,7 @@ Partial Public Class MainForm
                     Case MyDisplay.NOW_REFNOTE
                         MemoToolStripMenuItem_Click(sender, e)
                     Case MyDisplay.NOW_HABIT
-                        Using frm As New frmPopHabit(True)
-                            frm.ShowDialog()
-                        End Using
-                        UpdateList_EachScreen()
+                        ShowNewItemDialog(New frmPopHabit(True))
                 End Select
             Case "cmsSimple_Edit"
                 rlvRightMenu.RListview_Base_DoubleClick(Me, e)
