@@ -121,9 +121,7 @@ Public Class cfrmInbox
     End Sub
 
     Private Sub Uc_WorkFlow1_ProcessCompletedAndDeletedData() Handles Uc_WorkFlow1.ProcessCompletedProcess
-        ' The processed item must not reappear when mode 1 reloads the list. uc_WorkFlow has
-        ' already deleted its row, so this delete, kept as in cfrmSMaybe, finds nothing more.
-        mInbox.DeleteDataByNo(mInbox.IbNo)
+        ' uc_WorkFlow has already deleted the processed row, so the list reloads without it.
         SetInboxScreen(1)
     End Sub
 
