@@ -44,6 +44,28 @@ Friend Module TestRows
         timer.Start()
     End Sub
 
+    ''' <summary>
+    ''' Types a file name into the next open-file dialog and presses Open, then closes the message
+    ''' box that follows, if any, until the returned timer is disposed.
+    ''' </summary>
+    Friend Function AnswerFileDialog(ByVal fileName As String) As IDisposable
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick,
+            Sub()
+                For Each shown As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
+                    Select Case shown.GetType().Name
+                        Case "DialogForm"
+                            shown.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                            shown.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                        Case "MessageBoxForm"
+                            shown.Close()
+                    End Select
+                Next
+            End Sub
+        timer.Start()
+        Return timer
+    End Function
+
     ''' <summary>A left click at the right end of a shown row (away from the check boxes).</summary>
     Friend Sub ClickRow(ByVal lst As RListview, ByVal item As RicherComponents.Controls.RichListViewNS.RLVItem)
         lst.ClearSelection()
