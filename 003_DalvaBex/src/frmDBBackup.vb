@@ -102,7 +102,7 @@ Public Class frmDBBackup
         My.Computer.FileSystem.CopyFile(p_DB_FileFullName, MyBackupPath & "\" & BackupFileName, True)
 
         '保留設定數值
-        Dim ReNewArray As System.IO.FileInfo() = My.Computer.FileSystem.GetDirectoryInfo(pf_DBBackupPath).GetFiles("*.gbk")
+        Dim ReNewArray As System.IO.FileInfo() = My.Computer.FileSystem.GetDirectoryInfo(MyBackupPath).GetFiles("*.gbk")
 
         If ReNewArray.Length > pf_DBBackupNumber Then
             RichListView1.Items.Clear()

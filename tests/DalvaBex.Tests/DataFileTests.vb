@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.IO
 Imports DalvaBex
 
@@ -62,5 +63,30 @@ Public Class DataFileTests
         Assert.True(File.Exists(Path.Combine(folder, "x.ini")))
         Assert.Equal("True", modINIFile.GetIniFileString("SYSTEM", "Time24", "", ini))
         Assert.Equal("20", modINIFile.GetIniFileString("SYSTEM", "DBBackupNumber", "20", ini))
+    End Sub
+
+    ' A manual backup goes to the folder chosen in the dialog, which need not be the default
+    ' backup folder; the oldest backups beyond pf_DBBackupNumber are removed from that folder.
+    <Fact>
+    Public Sub BackupToChosenFolderKeepsTheNewestThere()
+        TestData.NewDataFile()
+        Dim chosen As String = Path.Combine(Program.p_DB_FilePath, "Chosen")
+        Directory.CreateDirectory(chosen)
+        For year As Integer = 2020 To 2021
+            Dim old As String = Path.Combine(chosen, "old" & year & ".gbk")
+            File.WriteAllText(old, "")
+            File.SetLastWriteTime(old, New Date(year, 1, 1))
+        Next
+        Program.pf_DBBackupPath = Path.Combine(Program.p_DB_FilePath, "Missing")
+        Program.pf_DBBackupNumber = 2
+
+        Using backup As New frmDBBackup(True)
+            backup.BackupProcess(chosen)
+        End Using
+
+        Dim kept As String() = Directory.GetFiles(chosen, "*.gbk").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray()
+        Assert.Equal(2, kept.Length)
+        Assert.StartsWith("LMBackup_Test_", kept(0))
+        Assert.Equal("old2021.gbk", kept(1))
     End Sub
 End Class
