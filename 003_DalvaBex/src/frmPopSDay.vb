@@ -142,8 +142,8 @@ Public Class frmPopSDay
     End Sub
 
     ''' <summary>
-    ''' RetunItem also calls this with Nothing for both arguments, so it must read only the current
-    ''' selection and never source or args.
+    ''' RetunItem and btnDel_Click also call this with Nothing for both arguments, so it must read
+    ''' only the current selection and never source or args.
     ''' </summary>
     Private Sub rlstbSdayCat_AfterSelect(ByVal source As System.Object, ByVal args As RLVItemSelectionEventArgs) Handles rlstbSdayCat.AfterSelect
 
@@ -302,6 +302,7 @@ Public Class frmPopSDay
 
             ' The list rows are removed only after all database deletes have run.
             Me.rlstbSdayCat.RemoveSelectedItem()
+            Call rlstbSdayCat_AfterSelect(Nothing, Nothing)
 
         End If
 

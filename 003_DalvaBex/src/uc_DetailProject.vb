@@ -121,6 +121,14 @@ Public Class uc_DetailProject
     End Sub
 
     ''' <summary>
+    ''' A tick in the project's action list stores the completion; the progress computed from the
+    ''' actions is shown again as SetDetail shows it.
+    ''' </summary>
+    Private Sub rlstActInPrj_ActionCheckChanged() Handles rlstActInPrj.ActionCheckChanged
+        If mProject.PrAutoCalc Then lblProgress.Text = GetData.CalculateProjectProgress(CInt(Me.Tag)).ToString & " %"
+    End Sub
+
+    ''' <summary>
     ''' Stores a new status (1 Progress, 2 Waiting, 3 Reserved, 4 Completed) for the project shown
     ''' and shows it. Only PrStatus is written, so calling this after the project menu has already
     ''' stored the same status for the selected rows writes the same value again and changes

@@ -58,4 +58,29 @@ Public Class DialogTests
         Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM CalMemoTable"))
         Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM CalMemoTable WHERE CmMemo LIKE 'Dentist at 10%'"))
     End Sub
+
+    ' Deleting a special-day category while another stays leaves no items of it listed.
+    <Fact>
+    Public Sub DeletedSpecialDayCategoryLeavesNoItemsListed()
+        TestData.NewDataFile()
+        For Each title As String In {"Birthdays", "Holidays"}
+            Using cat As New frmPopSDay_Cat(1)
+                cat.txtTitle.Text = title
+                Raise(cat.btnSave, "OnClick", EventArgs.Empty)
+            End Using
+        Next
+        Using item As New frmPopSDay_Item(1, "Birthdays")
+            item.txtTitle.Text = "Grandma"
+            Raise(item.btnSave, "OnClick", EventArgs.Empty)
+        End Using
+        Using f As New frmPopSDay
+            f.Show()
+            Assert.Equal(1, f.rlstbSdayItem.Items.Count)
+
+            Raise(f.btnDel, "OnClick", EventArgs.Empty)
+            Assert.Equal(1, f.rlstbSdayCat.Items.Count)
+            Assert.Equal(0, f.rlstbSdayItem.Items.Count)
+            Assert.Equal(0, TestData.Count("SELECT COUNT(*) FROM SDayItemTable"))
+        End Using
+    End Sub
 End Class

@@ -85,18 +85,43 @@ Public Class ViewTests
         End Using
     End Sub
 
+    Private Shared Function AddProject(ByVal autoCalc As Boolean) As cProject
+        Dim prj As New cProject With {.PrCreateDate = Now.Date, .PrTitle = "Move house", .PrStatus = 1, .PrMemo = "", .PrMemoRTF = "",
+            .PrOutcome = "", .PrOutcomeRTF = "", .PrCat = 1, .PrStartDate = Now.Date, .PrEndDate = Now.Date.AddDays(30),
+            .PrColor = -1, .PrContLink = "None", .PrAttachLink = "None", .PrAutoCalc = autoCalc}
+        prj.AddData(True)
+        Return prj
+    End Function
+
     <Fact>
     Public Sub ProjectStatusChangeIsStored()
         TestData.NewDataFile()
-        Dim prj As New cProject With {.PrCreateDate = Now.Date, .PrTitle = "Move house", .PrStatus = 1, .PrMemo = "", .PrMemoRTF = "",
-            .PrOutcome = "", .PrOutcomeRTF = "", .PrCat = 1, .PrStartDate = Now.Date, .PrEndDate = Now.Date.AddDays(30),
-            .PrColor = -1, .PrContLink = "None", .PrAttachLink = "None"}
-        prj.AddData(True)
+        Dim prj As cProject = AddProject(False)
         Using ctrProject As New cfrmProject
             ctrProject.Loading()
             ctrProject.Uc_DetailProject1.ChangeStatusTo(4)
         End Using
         Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM ProjectTable WHERE PrNo = " & prj.PrNo & " AND PrStatus = 4"))
+    End Sub
+
+    ' A tick in the project's action list stores the completion and shows the progress anew.
+    <Fact>
+    Public Sub TickingAProjectActionShowsTheNewProgress()
+        TestData.NewDataFile()
+        Dim prj As cProject = AddProject(True)
+        For Each title As String In {"Pack books", "Hire a van"}
+            Dim act As cAction = AddAction(title, Now.Date)
+            act.NaPrjLinkNo = prj.PrNo
+            act.UpdateData()
+        Next
+        Using ctrProject As New cfrmProject
+            ctrProject.Loading()
+            Dim detail As uc_DetailProject = ctrProject.Uc_DetailProject1
+            Assert.Equal("0 %", detail.lblProgress.Text)
+
+            detail.rlstActInPrj.Items(0).Checked = True
+            Assert.Equal("50 %", detail.lblProgress.Text)
+        End Using
     End Sub
 
     ' MainForm's tab handlers set IngDisplay to the NOW_ names and UpdateList_EachScreen reads the
