@@ -66,6 +66,26 @@ Friend Module TestRows
         Return timer
     End Function
 
+    ''' <summary>
+    ''' Presses the button with this text (Yes, OK …) on the next message box that is shown.
+    ''' </summary>
+    Friend Sub WhenMessageBoxShown(ByVal buttonText As String)
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick,
+            Sub()
+                Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                If box Is Nothing Then Return
+                timer.Dispose()
+                box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = buttonText).PerformClick()
+            End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>The item keys (type and number, as "NA12") of a list's rows, in order.</summary>
+    Friend Function Keys(ByVal lst As RListview) As String()
+        Return lst.Items.Select(Function(i) i.SubItems(0).Text).ToArray()
+    End Function
+
     ''' <summary>A left click at the right end of a shown row (away from the check boxes).</summary>
     Friend Sub ClickRow(ByVal lst As RListview, ByVal item As RicherComponents.Controls.RichListViewNS.RLVItem)
         lst.ClearSelection()

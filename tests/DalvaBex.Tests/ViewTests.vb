@@ -2,10 +2,6 @@ Imports System.Linq
 Imports DalvaBex
 
 Public Class ViewTests
-    Private Shared Function Keys(ByVal lst As RListview) As String()
-        Return lst.Items.Select(Function(i) i.SubItems(0).Text).ToArray()
-    End Function
-
     Private Shared Function AddNote(ByVal memo As String) As cNote
         Dim note As New cNote With {.NtCreateDate = Now.Date, .NtModifiedDate = Now, .NtCat = 3, .NtMemo = memo, .NtMemoRTF = "", .NtAttachLink = "None"}
         note.AddData(True)
@@ -146,5 +142,132 @@ Public Class ViewTests
         IngDisplay = MyDisplay.NOW_INBOX
         UpdateList_EachScreen()
         Assert.Equal(1, main.ctrInbox.rlstInbox.Items.Count)
+    End Sub
+
+    ' A tick in the Next Action list stores the action as completed; the list's delete, once
+    ' confirmed, removes its row.
+    <Fact>
+    Public Sub NextActionTickIsStoredAndDeleteRemovesTheRow()
+        TestData.NewDataFile()
+        Dim act As cAction = AddAction("Water the plants", Now.Date)
+        Using host As New Form With {.Width = 900, .Height = 600}, ctrAction As New cfrmAction With {.Dock = DockStyle.Fill}
+            host.Controls.Add(ctrAction)
+            host.Show()
+            ctrAction.Loading()
+
+            ctrAction.rlstAction.Items.First(Function(i) i.SubItems(0).Text = "NA" & act.NaNo).Checked = True
+            Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM ActionTable WHERE NaNo = " & act.NaNo & " AND NaCompleteChk = True"))
+
+            WhenMessageBoxShown("Yes")
+            Raise(ctrAction.btnDel, "OnClick", EventArgs.Empty)
+            Assert.Equal(0, TestData.Count("SELECT COUNT(*) FROM ActionTable"))
+            Assert.DoesNotContain("NA" & act.NaNo, Keys(ctrAction.rlstAction))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SearchListsExactlyTheItemsThatHoldTheWord()
+        TestData.NewDataFile()
+        Dim act As cAction = AddAction("Ask about the kayak", Now.Date)
+        Dim note As cNote = AddNote("Kayak paddle length")
+        Dim item As cInbox = AddInbox("Sell the old kayak")
+        AddAction("Book a table", Now.Date)
+        Using ctrSearch As New cfrmSearch
+            ctrSearch.Loading()
+            ctrSearch.txtFind.Text = "kayak"
+            Raise(ctrSearch.txtFind, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.Equal({"NA" & act.NaNo, "NT" & note.NtNo, "IB" & item.IbNo}, Keys(ctrSearch.RListview1))
+
+            ctrSearch.txtFind.Text = "canoe"
+            Raise(ctrSearch.txtFind, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.Empty(ctrSearch.RListview1.Items)
+        End Using
+    End Sub
+
+    ' A special day of a category shown on the calendar is listed on its date, every year.
+    <Fact>
+    Public Sub SpecialDayIsListedInTheDayViewOnItsDateOnly()
+        TestData.NewDataFile()
+        DialogTests.AddSpecialDay("Birthdays", "Grandma", 3, 14)
+        Using ctrDay As New cfrmDay
+            ctrDay.Loading()
+            Dim SpecialDays = Function() ctrDay.rlstDay.Items.Where(Function(i) i.SubItems(0).Text.StartsWith("SD")).Select(Function(i) i.SubItems(2).Text).ToArray()
+            ctrDay.C_Calendar1.CurrentDate = New Date(Now.Year, 3, 14)
+            ctrDay.UpdateScreen()
+            Assert.Equal({"Grandma"}, SpecialDays())
+
+            ctrDay.C_Calendar1.CurrentDate = New Date(Now.Year, 3, 15)
+            ctrDay.UpdateScreen()
+            Assert.Empty(SpecialDays())
+        End Using
+    End Sub
+
+    ' A habit for every day of a week has one day row per day; a tick on today's item is stored.
+    <Fact>
+    Public Sub HabitHasARowForEachDayAndStoresADaysTick()
+        TestData.NewDataFile()
+        Using dlg As New frmPopHabit(True)
+            dlg.txtTitle.Text = "Morning run"
+            dlg.txtItems.Text = "Run 5 km"
+            dlg.dtpEnd.Value = Now.Date.AddDays(6)
+            dlg.btnSave_Click(Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal(7, TestData.Count("SELECT COUNT(*) FROM HabitItemTable"))
+        Assert.Equal(7, TestData.Count("SELECT COUNT(DISTINCT HiDate) FROM HabitItemTable"))
+
+        Dim today As String = cMyMethod.Change.DateToDBStr(Now.Date)
+        Using host As New Form With {.Width = 900, .Height = 600}, ctrHabit As New cfrmHabit With {.Dock = DockStyle.Fill}
+            host.Controls.Add(ctrHabit)
+            host.Show()
+            ctrHabit.Loading()
+            ctrHabit.UpdateScreen()
+            Dim cell As c_CalHabit_Day = ctrHabit.C_CalHabit1.tlpCalendar.Controls.OfType(Of c_CalHabit_Day)().First(Function(d) d.CurrentDate = Now.Date)
+            cell.lvDetail.Items(0).Checked = True
+        End Using
+        Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM HabitItemTable WHERE HiCheck = True AND HiDate = '" & today & "'"))
+        Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM HabitItemTable WHERE HiCheck = True"))
+    End Sub
+
+    <Fact>
+    Public Sub JournalListsItsEntriesAndShowsTheSelectedText()
+        TestData.NewDataFile()
+        For Each entry As String() In {New String() {"20261201", "Snow at last" & vbCrLf & "The lake froze."}, New String() {"20261202", "Quiet day"}}
+            Dim cmd As New OleDb.OleDbCommand("INSERT INTO JournalTable (JoDate, JoMemo) VALUES (?, ?)", Program.dbCon)
+            cmd.Parameters.Add("JoDate", OleDb.OleDbType.VarWChar, 8).Value = entry(0)
+            cmd.Parameters.Add("JoMemo", OleDb.OleDbType.VarWChar).Value = entry(1)
+            cmd.ExecuteNonQuery()
+        Next
+        Using host As New Form, ctrJournal As New cfrmJournal With {.Dock = DockStyle.Fill}
+            host.Controls.Add(ctrJournal)
+            host.Show()
+            ctrJournal.Loading()
+            ctrJournal.UpdateScreen()
+            Assert.Equal(2, ctrJournal.lstJournal.Items.Count)
+
+            ctrJournal.lstJournal.Items(0).Selected = True
+            Assert.Equal("Snow at last" & vbCrLf & "The lake froze.", ctrJournal.txtMemo.Text)
+        End Using
+    End Sub
+
+    ' Hide Private takes a private inbox item off the list; Show Private, behind the password
+    ' prompt (the test data file has none), lists it again.
+    <Fact>
+    Public Sub PrivateInboxItemIsHiddenAndShownAgain()
+        TestData.NewDataFile()
+        Dim main As MainForm = DalvaBex.My.MyProject.Forms.MainForm
+        main.ctrSearch = New cfrmSearch
+        main.ctrInbox = New cfrmInbox
+        main.ctrInbox.Loading()
+        IngDisplay = MyDisplay.NOW_INBOX
+        Dim secret As cInbox = AddInbox("Plan the surprise party")
+        secret.IbPrivateChk = True
+        secret.UpdateData()
+
+        main.HidePrivateToolStripMenuItem.PerformClick()
+        Assert.Empty(main.ctrInbox.rlstInbox.Items)
+
+        WhenDialogShown(Of frmLogin)(Sub(dlg) dlg.btnOK.PerformClick())
+        main.ShowPrivateToolStripMenuItem.PerformClick()
+        Assert.Equal({"IB" & secret.IbNo}, Keys(main.ctrInbox.rlstInbox))
     End Sub
 End Class

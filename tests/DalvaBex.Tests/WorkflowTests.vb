@@ -66,6 +66,29 @@ Public Class WorkflowTests
         End Using
     End Sub
 
+    ' A someday/maybe item from the New menu is listed in its view; processed into a next action
+    ' through the view's workflow, it leaves SMaybeTable.
+    <Fact>
+    Public Sub SomedayItemIsListedAndBecomesNextAction()
+        TestData.NewDataFile()
+        Dim main As MainForm = DalvaBex.My.MyProject.Forms.MainForm
+        main.ctrSMaybe = New cfrmSMaybe
+        main.ctrSMaybe.Loading()
+        IngDisplay = MyDisplay.NOW_SM
+        WhenDialogShown(Of frmPopSMaybe)(Sub(dlg)
+                                             dlg.Uc_RichTextbox1.TEXT_String = "Learn to sail"
+                                             dlg.btnSave.PerformClick()
+                                         End Sub)
+        main.SomedayMaybeToolStripMenuItem_Click(Nothing, EventArgs.Empty)
+        Assert.Equal({"SM" & mSMaybe.SmNo}, Keys(main.ctrSMaybe.rlstSM))
+
+        WhenDialogShown(Of frmPopAction)(Sub(dlg) dlg.btnSave.PerformClick())
+        main.ctrSMaybe.Uc_WorkFlow1.btnActReminder_Click(Nothing, EventArgs.Empty)
+        Assert.Equal(0, TestData.Count("SELECT COUNT(*) FROM SMaybeTable"))
+        Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM ActionTable WHERE NaTitle = 'Learn to sail'"))
+        Assert.Empty(main.ctrSMaybe.rlstSM.Items)
+    End Sub
+
     <Fact>
     Public Sub ContactShownNameChoicesFollowTheNameBoxes()
         TestData.NewDataFile()
