@@ -80,12 +80,7 @@ Public Class uc_DetailProject
             lblCat.Text = GetData.GetCatNameByCatNo(.PrCat)
             lblDuring.Text = .PrStartDate.ToShortDateString & " ~ " & .PrEndDate.ToShortDateString
 
-            ' With PrAutoCalc the progress comes from the project's actions, as in the list.
-            If .PrAutoCalc Then
-                lblProgress.Text = GetData.CalculateProjectProgress(.PrNo).ToString & " %"
-            Else
-                lblProgress.Text = .PrProgress.ToString & " %"
-            End If
+            ShowProgress()
 
             SetStatus(.PrStatus)
 
@@ -121,11 +116,21 @@ Public Class uc_DetailProject
     End Sub
 
     ''' <summary>
-    ''' A tick in the project's action list stores the completion; the progress computed from the
-    ''' actions is shown again as SetDetail shows it.
+    ''' With PrAutoCalc the progress of mProject comes from its actions, as in the list.
+    ''' </summary>
+    Private Sub ShowProgress()
+        If mProject.PrAutoCalc Then
+            lblProgress.Text = GetData.CalculateProjectProgress(mProject.PrNo).ToString & " %"
+        Else
+            lblProgress.Text = mProject.PrProgress.ToString & " %"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A tick in the project's action list stores the completion, so the progress is shown anew.
     ''' </summary>
     Private Sub rlstActInPrj_ActionCheckChanged() Handles rlstActInPrj.ActionCheckChanged
-        If mProject.PrAutoCalc Then lblProgress.Text = GetData.CalculateProjectProgress(CInt(Me.Tag)).ToString & " %"
+        ShowProgress()
     End Sub
 
     ''' <summary>
