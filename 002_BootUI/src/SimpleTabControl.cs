@@ -812,7 +812,7 @@ namespace Boot.UI
 					return;
 				if( value > this.Tabs.Count - 1 )
 					return;
-				if( !this.Tabs[ value ].IsNeedToDraw )
+				if( value > -1 && !this.Tabs[ value ].IsNeedToDraw )
 					return;
 				this.SetInnerSelected( value );
 				this.OnSelectedIndexChanged();
@@ -875,6 +875,8 @@ namespace Boot.UI
 				if( this._UpperSpace == value )
 					return;
 				this._UpperSpace = value;
+				this.CalculateVariables();
+				this.Tabs.Calculated = false;
 				this.Invalidate();
 			}
 		}
@@ -883,7 +885,7 @@ namespace Boot.UI
 		/// Gets or sets height of tabs.
 		/// </summary>
 		[Browsable(true)]
-		[DefaultValue(25)]
+		[DefaultValue(20)]
 		[Category("Apperance")]
 		public int TabHeight
 		{
@@ -896,6 +898,8 @@ namespace Boot.UI
 				if( this._TabHeight == value )
 					return;
 				this._TabHeight = value;
+				this.CalculateVariables();
+				this.Tabs.Calculated = false;
 				this.Invalidate();
 			}
 		}
@@ -1091,6 +1095,7 @@ namespace Boot.UI
 				if( this._FixTabWidth == value )
 					return;
 				this._FixTabWidth = value;
+				this.Tabs.Calculated = false;
 				this.Invalidate();
 			}
 		}
@@ -1166,6 +1171,7 @@ namespace Boot.UI
 			set
 			{
 				this.selectedFont = value;
+				this.Tabs.Calculated = false;
 				this.Invalidate();
 			}
 		}
@@ -1184,6 +1190,8 @@ namespace Boot.UI
 				if( this._DrawLeftRightBack == value )
 					return;
 				this._DrawLeftRightBack = value;
+				this.CalculateVariables();
+				this.Tabs.Calculated = false;
 				this.Invalidate();
 			}
 		}

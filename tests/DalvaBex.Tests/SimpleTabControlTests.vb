@@ -27,6 +27,12 @@ Public Class SimpleTabControlTests
         Assert.True(stMonth.Visible)
         Assert.False(stDay.Visible)
         Assert.Equal(New Object() {stMonth}, activated.ToArray())
+        ' A taller tab row moves the pages' panel down: 5 upper space + 30 + 1.
+        sTab.TabHeight = 30
+        Assert.Equal(36, stMonth.Parent.Top)
+        sTab.SelectedItem = Nothing
+        Assert.Null(sTab.SelectedItem)
+        Assert.False(stMonth.Visible)
         sTab.Dispose()
     End Sub
 End Class
