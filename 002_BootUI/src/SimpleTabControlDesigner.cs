@@ -142,6 +142,7 @@ namespace Boot.UI
 
 				// Remove this item from the control
 				tabControl.Tabs.Remove(item);
+				host.DestroyComponent(item);
 
 				// Notify the IComponentChangeService
 				// that a change has occurred
