@@ -181,6 +181,7 @@ namespace Boot.UI
 			ImageList_DrawIndirect(ref ildp);
 
 			g.ReleaseHdc(hdc);
+			il.Dispose();
 		}
 
 		public static string ToErrorString(Exception ex)
