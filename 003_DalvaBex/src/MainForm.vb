@@ -204,23 +204,23 @@ Partial Public Class MainForm
                 End If
             Case "cmsProject_SetColor_DefaultColor"
                 ' Declared as Object, so the member calls below are late-bound.
-                Dim zO As Object
+                Dim objItem As Object
 
-                For Each zO In rlvRightMenu.SelectedItems
+                For Each objItem In rlvRightMenu.SelectedItems
                     ' A status outside 1 to 4 leaves the text colour unchanged, but Tag and the
                     ' database are still reset to -1.
-                    Select Case CInt(zO.SubItems(9).Text)
+                    Select Case CInt(objItem.SubItems(9).Text)
                         Case 1
-                            zO.SubItems(1).ForeColor = pf_PrjProgressColor
+                            objItem.SubItems(1).ForeColor = pf_PrjProgressColor
                         Case 2
-                            zO.SubItems(1).ForeColor = pf_PrjWFColor
+                            objItem.SubItems(1).ForeColor = pf_PrjWFColor
                         Case 3
-                            zO.SubItems(1).ForeColor = pf_PrjReservedColor
+                            objItem.SubItems(1).ForeColor = pf_PrjReservedColor
                         Case 4
-                            zO.SubItems(1).ForeColor = pf_PrjCompletedColor
+                            objItem.SubItems(1).ForeColor = pf_PrjCompletedColor
                     End Select
-                    zO.Tag = -1
-                    cMyMethod.SaveData.UpdateProjectColor(CInt(zO.SubItems(0).Text.Substring(2, zO.SubItems(0).Text.Length - 2)), -1)
+                    objItem.Tag = -1
+                    cMyMethod.SaveData.UpdateProjectColor(CInt(objItem.SubItems(0).Text.Substring(2, objItem.SubItems(0).Text.Length - 2)), -1)
                 Next
         End Select
     End Sub
@@ -232,7 +232,7 @@ Partial Public Class MainForm
     Private Sub cmsAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsAction_NewAction.Click, cmsAction_NewCMemo.Click, cmsAction_Edit.Click, cmsAction_Delete.Click, cmsAction_GotoProject.Click, cmsAction_Change2TodayDue.Click
         Dim cms As ToolStripMenuItem
         Dim RLI As RLVItem
-        Dim saveString As String, sqlQuery As String, sqlQuery2 As String
+        Dim strType As String, sqlQuery As String, strNo As String
         cms = sender
 
         Select Case cms.Name
@@ -254,26 +254,26 @@ Partial Public Class MainForm
                 For Each RLI In rlvRightMenu.SelectedItems
                     ' The two-letter prefix picks the table and date column, and the digits after
                     ' it give the record number; for example "CM57" updates CalMemoTable row 57.
-                    saveString = RLI.SubItems(0).Text.Substring(0, 2)
-                    sqlQuery2 = RLI.SubItems(0).Text.Substring(2, RLI.SubItems(0).Text.Length - 2)
+                    strType = RLI.SubItems(0).Text.Substring(0, 2)
+                    strNo = RLI.SubItems(0).Text.Substring(2, RLI.SubItems(0).Text.Length - 2)
                     ' Rows whose prefix is not NA, WF, CM or SM are skipped without a query.
-                    Select Case saveString
+                    Select Case strType
                         Case "NA"
                             ' A next action also gets its dated flag set, so the new due date
                             ' counts; the other types only get a new date.
-                            sqlQuery = "UPDATE ActionTable Set NaDatedChk = " & True & ", NaDueDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where NaNo =" & CInt(sqlQuery2)
+                            sqlQuery = "UPDATE ActionTable Set NaDatedChk = " & True & ", NaDueDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where NaNo =" & CInt(strNo)
                             sqlCmd = New OleDbCommand(sqlQuery, dbCon)
                             sqlCmd.ExecuteNonQuery()
                         Case "WF"
-                            sqlQuery = "UPDATE ActionTable Set NaWFDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where NaNo =" & CInt(sqlQuery2)
+                            sqlQuery = "UPDATE ActionTable Set NaWFDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where NaNo =" & CInt(strNo)
                             sqlCmd = New OleDbCommand(sqlQuery, dbCon)
                             sqlCmd.ExecuteNonQuery()
                         Case "CM"
-                            sqlQuery = "UPDATE CalMemoTable Set CmDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where CmNo =" & CInt(sqlQuery2)
+                            sqlQuery = "UPDATE CalMemoTable Set CmDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where CmNo =" & CInt(strNo)
                             sqlCmd = New OleDbCommand(sqlQuery, dbCon)
                             sqlCmd.ExecuteNonQuery()
                         Case "SM"
-                            sqlQuery = "UPDATE SMaybeTable Set SmRemindDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where SmNo =" & CInt(sqlQuery2)
+                            sqlQuery = "UPDATE SMaybeTable Set SmRemindDate = " & cMyMethod.Change.DateToDBStr(Now.Date) & " Where SmNo =" & CInt(strNo)
                             sqlCmd = New OleDbCommand(sqlQuery, dbCon)
                             sqlCmd.ExecuteNonQuery()
                     End Select

@@ -459,23 +459,23 @@ Public Class RListview : Inherits RichListView
         Select Case strType
             Case "CO", "CD"
                 If Not mContact.CoNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                Using frmNewPath As New frmPopContact(False)
-                    AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                    frmNewPath.ShowDialog()
+                Using frmEdit As New frmPopContact(False)
+                    AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                    frmEdit.ShowDialog()
                 End Using
 
             Case "NA"
                 If Not mAction.NaNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                Using frmNewPath As New frmPopAction(False, "NA", Me.mShowPrjLinkOnActEdit, "", "None", False, False)
-                    AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                    frmNewPath.ShowDialog()
+                Using frmEdit As New frmPopAction(False, "NA", Me.mShowPrjLinkOnActEdit, "", "None", False, False)
+                    AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                    frmEdit.ShowDialog()
                 End Using
 
             Case "WF"
                 If Not mAction.NaNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                Using frmNewPath As New frmPopAction(False, "WF", True, "", "None", False, False)
-                    AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                    frmNewPath.ShowDialog()
+                Using frmEdit As New frmPopAction(False, "WF", True, "", "None", False, False)
+                    AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                    frmEdit.ShowDialog()
                 End Using
 
             Case "PR"
@@ -486,38 +486,38 @@ Public Class RListview : Inherits RichListView
                     MainForm.ctrProject.SetProjectFromOutside(mProject.PrNo, 0)
                 Else
                     If Not mProject.PrNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                    Using frmNewPath As New frmPopProject(False, False, "", "None")
-                        AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                        frmNewPath.ShowDialog()
+                    Using frmEdit As New frmPopProject(False, False, "", "None")
+                        AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                        frmEdit.ShowDialog()
                     End Using
                 End If
 
             Case "CM"
                 If Not mCalMemo.CmNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                Using frmNewPath As New frmPopCalMemo(False, "")
-                    AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                    frmNewPath.ShowDialog()
+                Using frmEdit As New frmPopCalMemo(False, "")
+                    AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                    frmEdit.ShowDialog()
                 End Using
 
             Case "NT"
                 If Not mNote.NtNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                Using frmNewPath As New frmPopNote(False, "", "None")
-                    AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                    frmNewPath.ShowDialog()
+                Using frmEdit As New frmPopNote(False, "", "None")
+                    AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                    frmEdit.ShowDialog()
                 End Using
 
             Case "IB"
                 If Not mInbox.IbNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                Using frmNewPath As New frmPopInbox(False)
-                    AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                    frmNewPath.ShowDialog()
+                Using frmEdit As New frmPopInbox(False)
+                    AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                    frmEdit.ShowDialog()
                 End Using
 
             Case "SM"
                 If Not mSMaybe.SmNo = CInt(MyItemIDNo.Substring(2, MyItemIDNo.Length - 2)) Then Set_m_Data(MyItemIDNo)
-                Using frmNewPath As New frmPopSMaybe(False, "", "None")
-                    AddHandler frmNewPath.RetunResult, AddressOf ReturnProcess
-                    frmNewPath.ShowDialog()
+                Using frmEdit As New frmPopSMaybe(False, "", "None")
+                    AddHandler frmEdit.RetunResult, AddressOf ReturnProcess
+                    frmEdit.ShowDialog()
                 End Using
 
             Case "SD"

@@ -888,18 +888,18 @@ Public NotInheritable Class cMyMethod
     ''' <remarks>Reserved.</remarks>
     Public Shared Sub CopyProject(ByVal MyPrjNo As Integer, ByVal MyPrjTitle As String)
       Dim oldpStartDate As Date
-      Dim intDaysBetweenWFDate_pEndDate As Integer
+      Dim intDaysFromStart As Integer
 
       mProject.Set_m_DataByNo(MyPrjNo)
       'Set old pStartDate.
       oldpStartDate = mProject.PrStartDate
       'Days from old pStartDate to old pEndDate.
-      intDaysBetweenWFDate_pEndDate = DateDiff(DateInterval.Day, mProject.PrStartDate, mProject.PrEndDate)
+      intDaysFromStart = DateDiff(DateInterval.Day, mProject.PrStartDate, mProject.PrEndDate)
 
       'Set start date and end date.
       mProject.PrTitle = MyPrjTitle
       mProject.PrStartDate = Now.Date
-      mProject.PrEndDate = Now.Date.AddDays(intDaysBetweenWFDate_pEndDate)
+      mProject.PrEndDate = Now.Date.AddDays(intDaysFromStart)
       mProject.PrStatus = 1
       mProject.PrProgress = 0
       mProject.AddData(True)
@@ -913,15 +913,15 @@ Public NotInheritable Class cMyMethod
 
         If mAction.NaDatedChk Then
           'Calculate days from pStartDate to NADuteDate.
-          intDaysBetweenWFDate_pEndDate = DateDiff(DateInterval.Day, oldpStartDate, mAction.NaDueDate)
+          intDaysFromStart = DateDiff(DateInterval.Day, oldpStartDate, mAction.NaDueDate)
           'Set action due date according to this.
-          mAction.NaDueDate = Now.Date.AddDays(intDaysBetweenWFDate_pEndDate)
+          mAction.NaDueDate = Now.Date.AddDays(intDaysFromStart)
         End If
         If mAction.NaWFChk Then
           'Calculate days from pStartDate to naWFDate.
-          intDaysBetweenWFDate_pEndDate = DateDiff(DateInterval.Day, oldpStartDate, mAction.NaWFDate)
+          intDaysFromStart = DateDiff(DateInterval.Day, oldpStartDate, mAction.NaWFDate)
           'Set action WF date according to this.
-          mAction.NaWFDate = Now.Date.AddDays(intDaysBetweenWFDate_pEndDate)
+          mAction.NaWFDate = Now.Date.AddDays(intDaysFromStart)
         End If
 
         'Save action and update it.

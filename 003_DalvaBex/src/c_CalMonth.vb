@@ -58,16 +58,16 @@ Public Class c_CalMonth
 
         InitializeComponent()
 
-        ' Controls.Add takes column then row, so r is the column and c is the grid row.
+        ' Controls.Add takes column then row.
         Dim Seq As Integer = 0
-        For c As Integer = 1 To 6
-            For r As Integer = 0 To 6
-                tlpCalendar.Controls.Add(cDay(Seq), r, c)
+        For row As Integer = 1 To 6
+            For col As Integer = 0 To 6
+                tlpCalendar.Controls.Add(cDay(Seq), col, row)
                 cDay(Seq).Dock = DockStyle.Fill
                 cDay(Seq).Text = Seq.ToString
                 Seq += 1
-            Next r
-        Next c
+            Next col
+        Next row
 
 
         For i As Integer = 0 To 6

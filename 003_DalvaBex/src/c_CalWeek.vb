@@ -195,11 +195,11 @@ Public Class c_CalWeek
         Dim myFirstDate As Date
         ' DatePart with its default first day of Sunday gives 1 to 7, so this is 0 for Sunday up
         ' to 6 for Saturday, the same numbering as DayOfWeek.
-        Dim myWeekDate As Integer = Microsoft.VisualBasic.DateAndTime.DatePart(DateInterval.Weekday, mCurrentDate) - 1
+        Dim myWeekDay As Integer = Microsoft.VisualBasic.DateAndTime.DatePart(DateInterval.Weekday, mCurrentDate) - 1
         ' Each case steps back to the first day of the week. For a Wednesday (3), a Sunday start
         ' goes back 3 days and a Monday start goes back 2. A Sunday with a Monday start goes back
         ' 6, to the Monday before.
-        Select Case myWeekDate
+        Select Case myWeekDay
             Case 0
                 If mWeekStart = MyWeekStart.Sunday Then
                     myFirstDate = mCurrentDate

@@ -120,7 +120,7 @@ Public Class c_UpDownButton
 
     Private Sub btnMoveUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveUp.Click
 
-        Dim intThisOrder, intThatOrder As Integer
+        Dim intThisNo, intThatNo As Integer
         If MyList.Items.Count > 1 Then
             If MyList.SelectedItems.Count > 0 Then
 
@@ -132,8 +132,8 @@ Public Class c_UpDownButton
                     MoveItem = MyList.Items(intThis - 1)
                     ' The first column is a two-character prefix followed by the item number, so
                     ' "NA15" gives 15. CInt throws if the remainder is not numeric.
-                    intThisOrder = CInt(MyList.Items(intThis).SubItems(0).Text.Substring(2, MyList.Items(intThis).SubItems(0).Text.Length - 2))
-                    intThatOrder = CInt(MyList.Items(intThis - 1).SubItems(0).Text.Substring(2, MyList.Items(intThis - 1).SubItems(0).Text.Length - 2))
+                    intThisNo = CInt(MyList.Items(intThis).SubItems(0).Text.Substring(2, MyList.Items(intThis).SubItems(0).Text.Length - 2))
+                    intThatNo = CInt(MyList.Items(intThis - 1).SubItems(0).Text.Substring(2, MyList.Items(intThis - 1).SubItems(0).Text.Length - 2))
 
                     ' Once the previous entry is removed, the selected entry shifts to intThis -
                     ' 1. Inserting at intThis puts the removed entry straight after it. For
@@ -148,17 +148,17 @@ Public Class c_UpDownButton
 
         ' Both stored order numbers are read before either is written, so the second write still
         ' gets the old value.
-        Dim ThisNo, ThatNo As Double
+        Dim dblThisOrder, dblThatOrder As Double
         If MyList.ItemType = RListview.MyListType.Action Then
-            ThisNo = cMyMethod.GetData.GetActOrderNoByItemNo(intThisOrder)
-            ThatNo = cMyMethod.GetData.GetActOrderNoByItemNo(intThatOrder)
-            cMyMethod.SaveData.UpdateActionOrder(intThisOrder, ThatNo)
-            cMyMethod.SaveData.UpdateActionOrder(intThatOrder, ThisNo)
+            dblThisOrder = cMyMethod.GetData.GetActOrderNoByItemNo(intThisNo)
+            dblThatOrder = cMyMethod.GetData.GetActOrderNoByItemNo(intThatNo)
+            cMyMethod.SaveData.UpdateActionOrder(intThisNo, dblThatOrder)
+            cMyMethod.SaveData.UpdateActionOrder(intThatNo, dblThisOrder)
         ElseIf MyList.ItemType = RListview.MyListType.Project Then
-            ThisNo = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThisOrder)
-            ThatNo = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThatOrder)
-            cMyMethod.SaveData.UpdatePrjOrder(intThisOrder, ThatNo)
-            cMyMethod.SaveData.UpdatePrjOrder(intThatOrder, ThisNo)
+            dblThisOrder = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThisNo)
+            dblThatOrder = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThatNo)
+            cMyMethod.SaveData.UpdatePrjOrder(intThisNo, dblThatOrder)
+            cMyMethod.SaveData.UpdatePrjOrder(intThatNo, dblThisOrder)
         End If
         TableLayoutPanel1.Focus()
         ' The selection has changed position, so the allowed moves are worked out again.
@@ -168,7 +168,7 @@ Public Class c_UpDownButton
 
     Private Sub btnMoveDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveDown.Click
 
-        Dim intThisOrder, intThatOrder As Integer
+        Dim intThisNo, intThatNo As Integer
         If MyList.Items.Count > 1 Then
             If MyList.SelectedItems.Count > 0 Then
 
@@ -177,8 +177,8 @@ Public Class c_UpDownButton
 
                 If intThis < MyList.Items.Count - 1 Then
                     MoveItem = MyList.Items(intThis + 1)
-                    intThisOrder = CInt(MyList.Items(intThis).SubItems(0).Text.Substring(2, MyList.Items(intThis).SubItems(0).Text.Length - 2))
-                    intThatOrder = CInt(MyList.Items(intThis + 1).SubItems(0).Text.Substring(2, MyList.Items(intThis + 1).SubItems(0).Text.Length - 2))
+                    intThisNo = CInt(MyList.Items(intThis).SubItems(0).Text.Substring(2, MyList.Items(intThis).SubItems(0).Text.Length - 2))
+                    intThatNo = CInt(MyList.Items(intThis + 1).SubItems(0).Text.Substring(2, MyList.Items(intThis + 1).SubItems(0).Text.Length - 2))
 
                     ' Inserting the next entry at intThis places it before the selection, which
                     ' shifts down to intThis + 1.
@@ -188,17 +188,17 @@ Public Class c_UpDownButton
             End If
         End If
 
-        Dim ThisNo, ThatNo As Double
+        Dim dblThisOrder, dblThatOrder As Double
         If MyList.ItemType = RListview.MyListType.Action Then
-            ThisNo = cMyMethod.GetData.GetActOrderNoByItemNo(intThisOrder)
-            ThatNo = cMyMethod.GetData.GetActOrderNoByItemNo(intThatOrder)
-            cMyMethod.SaveData.UpdateActionOrder(intThisOrder, ThatNo)
-            cMyMethod.SaveData.UpdateActionOrder(intThatOrder, ThisNo)
+            dblThisOrder = cMyMethod.GetData.GetActOrderNoByItemNo(intThisNo)
+            dblThatOrder = cMyMethod.GetData.GetActOrderNoByItemNo(intThatNo)
+            cMyMethod.SaveData.UpdateActionOrder(intThisNo, dblThatOrder)
+            cMyMethod.SaveData.UpdateActionOrder(intThatNo, dblThisOrder)
         ElseIf MyList.ItemType = RListview.MyListType.Project Then
-            ThisNo = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThisOrder)
-            ThatNo = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThatOrder)
-            cMyMethod.SaveData.UpdatePrjOrder(intThisOrder, ThatNo)
-            cMyMethod.SaveData.UpdatePrjOrder(intThatOrder, ThisNo)
+            dblThisOrder = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThisNo)
+            dblThatOrder = cMyMethod.GetData.GetPrjOrderNoByItemNo(intThatNo)
+            cMyMethod.SaveData.UpdatePrjOrder(intThisNo, dblThatOrder)
+            cMyMethod.SaveData.UpdatePrjOrder(intThatNo, dblThisOrder)
         End If
         TableLayoutPanel1.Focus()
         UpdateMoveButtonEnabled()

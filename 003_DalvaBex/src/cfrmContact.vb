@@ -182,7 +182,7 @@ Public Class cfrmContact
     ''' <summary>
     ''' Esc in the contact list clears the filter the same way Cancel does.
     ''' </summary>
-    Private Sub cDgvContact_ESCEvent() Handles rlstContact.ESCEvent
+    Private Sub rlstContact_ESCEvent() Handles rlstContact.ESCEvent
 
         If Me.txtFilter.Text = "" Then Exit Sub
 

@@ -134,10 +134,10 @@ Public Class cfrmSMaybe
 
         If cmbCat.Text = strLng_General(19) Then
 
-            Dim i As New frmPopCategory("SM")
+            Dim frmCat As New frmPopCategory("SM")
             ' On cancel the previous category is restored; otherwise the list is not reloaded
             ' here.
-            If i.ShowDialog() = DialogResult.Cancel Then
+            If frmCat.ShowDialog() = DialogResult.Cancel Then
                 IsInitializing = True
                 cmbCat.Text = CStr(cmbCat.Tag)
                 IsInitializing = False

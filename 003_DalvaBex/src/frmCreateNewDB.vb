@@ -26,7 +26,7 @@ Public Class frmCreateNewDB
     End Sub
 
 
-    Private Sub frmGetFirstPassword_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCreateNewDB_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If My.Computer.FileSystem.DirectoryExists(p_MyDocPath & "\LMData") = False Then
             My.Computer.FileSystem.CreateDirectory(p_MyDocPath & "\LMData")

@@ -204,14 +204,14 @@ Public Class frmDBSetting
         Dim m_FTPID As String = ""
         Dim m_FTPPass As String = ""
 
-        Dim m_InsertSQL As String = "UPDATE DBInfoTable Set " & _
+        Dim m_UpdateSQL As String = "UPDATE DBInfoTable Set " & _
                                         "DBPassword = ?, DBPassHint  = ?, AskPassword = ?, " & _
                                         "HidePrivate = ?, EvrJnalPassChk = ?, FTPAdd = ?, " & _
                                         "FTPID = ?, FTPPass = ? " & _
                                     "Where DBNo = 1"
         ' OLE DB binds ? placeholders by position, not by name, so the Add calls must stay in the
         ' same order as the placeholders in the SQL.
-        sqlCmd = New OleDb.OleDbCommand(m_InsertSQL, dbCon)
+        sqlCmd = New OleDb.OleDbCommand(m_UpdateSQL, dbCon)
         sqlCmd.Parameters.Add("DBPassword", OleDb.OleDbType.VarWChar).Value = cMyMethod.Change.EncodePassword(Me.txtNewPass.Text, 4)
         sqlCmd.Parameters.Add("DBPassHint", OleDb.OleDbType.VarWChar, 255).Value = Me.txtHintPass.Text.Trim
         ' A password is stored, but AskPassword is False, so the new file does not prompt for it.

@@ -644,13 +644,13 @@ Public Class frmPopSDay
 
         Dim CONNECTION_STRING As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strSaveFile & ";Persist Security Info=False;Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD"
 
-        Dim dbAcImport = New OleDbConnection(CONNECTION_STRING)
-        dbAcImport.Open()
+        Dim dbAcExport = New OleDbConnection(CONNECTION_STRING)
+        dbAcExport.Open()
 
 
         Dim sqlstr As String
 
-        Dim sqlcmdimport As OleDbCommand
+        Dim sqlcmdExport As OleDbCommand
 
         sqlstr = "SELECT * "
         sqlstr += "FROM SDayTable WHERE SdNo = " & CInt(Me.rlstbSdayCat.SelectedItems(0).Tag)
@@ -661,14 +661,14 @@ Public Class frmPopSDay
         If DR.Read Then
             sqlstr = " INSERT  INTO  SDayTable  VALUES  (SdNo, SdTitle, SdMemo, SdShowCal)"
 
-            sqlcmdimport = New OleDbCommand(sqlstr, dbAcImport)
-            sqlcmdimport.Parameters.Add("SdNo", OleDbType.Integer).Value = 1
-            sqlcmdimport.Parameters.Add("SdTitle", OleDbType.VarWChar, 200).Value = DR("SdTitle")
-            sqlcmdimport.Parameters.Add("SdMemo", OleDbType.VarWChar).Value = DR("SdMemo")
+            sqlcmdExport = New OleDbCommand(sqlstr, dbAcExport)
+            sqlcmdExport.Parameters.Add("SdNo", OleDbType.Integer).Value = 1
+            sqlcmdExport.Parameters.Add("SdTitle", OleDbType.VarWChar, 200).Value = DR("SdTitle")
+            sqlcmdExport.Parameters.Add("SdMemo", OleDbType.VarWChar).Value = DR("SdMemo")
             ' Exported categories are always marked as shown on the calendar.
-            sqlcmdimport.Parameters.Add("SdShowCal", OleDbType.Boolean).Value = True
+            sqlcmdExport.Parameters.Add("SdShowCal", OleDbType.Boolean).Value = True
 
-            sqlcmdimport.ExecuteNonQuery()
+            sqlcmdExport.ExecuteNonQuery()
 
         End If
 
@@ -687,28 +687,28 @@ Public Class frmPopSDay
 
             sqlstr = " INSERT  INTO  SDayItemTable  VALUES  (SiNo, SiLinkNo, SiTitle, SiByDate, SiMonth, SiDay, SiLunar, SiLunarType, SiWeekNo, SiWeekName, SiHday)"
 
-            sqlcmdimport = New OleDbCommand(sqlstr, dbAcImport)
-            sqlcmdimport.Parameters.Add("SiNo", OleDbType.Integer).Value = i
-            sqlcmdimport.Parameters.Add("SiLinkNo", OleDbType.Integer).Value = 1
-            sqlcmdimport.Parameters.Add("SiTitle", OleDbType.VarWChar, 200).Value = DR("SiTitle")
-            sqlcmdimport.Parameters.Add("SiByDate", OleDbType.Boolean).Value = DR("SiByDate")
-            sqlcmdimport.Parameters.Add("SiMonth", OleDbType.Integer).Value = DR("SiMonth")
-            sqlcmdimport.Parameters.Add("SiDay", OleDbType.Integer).Value = DR("SiDay")
-            sqlcmdimport.Parameters.Add("SiLunar", OleDbType.Boolean).Value = DR("SiLunar")
-            sqlcmdimport.Parameters.Add("SiLunarType", OleDbType.Integer).Value = DR("SiLunarType")
-            sqlcmdimport.Parameters.Add("SiWeekNo", OleDbType.Integer).Value = DR("SiWeekNo")
-            sqlcmdimport.Parameters.Add("SiWeekName", OleDbType.Integer).Value = DR("SiWeekName")
-            sqlcmdimport.Parameters.Add("SiHday", OleDbType.Boolean).Value = DR("SiHday")
+            sqlcmdExport = New OleDbCommand(sqlstr, dbAcExport)
+            sqlcmdExport.Parameters.Add("SiNo", OleDbType.Integer).Value = i
+            sqlcmdExport.Parameters.Add("SiLinkNo", OleDbType.Integer).Value = 1
+            sqlcmdExport.Parameters.Add("SiTitle", OleDbType.VarWChar, 200).Value = DR("SiTitle")
+            sqlcmdExport.Parameters.Add("SiByDate", OleDbType.Boolean).Value = DR("SiByDate")
+            sqlcmdExport.Parameters.Add("SiMonth", OleDbType.Integer).Value = DR("SiMonth")
+            sqlcmdExport.Parameters.Add("SiDay", OleDbType.Integer).Value = DR("SiDay")
+            sqlcmdExport.Parameters.Add("SiLunar", OleDbType.Boolean).Value = DR("SiLunar")
+            sqlcmdExport.Parameters.Add("SiLunarType", OleDbType.Integer).Value = DR("SiLunarType")
+            sqlcmdExport.Parameters.Add("SiWeekNo", OleDbType.Integer).Value = DR("SiWeekNo")
+            sqlcmdExport.Parameters.Add("SiWeekName", OleDbType.Integer).Value = DR("SiWeekName")
+            sqlcmdExport.Parameters.Add("SiHday", OleDbType.Boolean).Value = DR("SiHday")
 
-            sqlcmdimport.ExecuteNonQuery()
+            sqlcmdExport.ExecuteNonQuery()
 
 
         End While
 
         Call CloseDB()
 
-        dbAcImport.Close()
-        dbAcImport = Nothing
+        dbAcExport.Close()
+        dbAcExport = Nothing
 
     End Sub
 

@@ -6,7 +6,7 @@ Public Class frmPopTempChkList
 
     Private tip As ToolTip = New ToolTip()
 
-    Private Sub frmPopSDay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPopTempChkList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Me.Text = strLng_Menu(20)
 

@@ -19,7 +19,7 @@ Public Class frmSelectItem
         txtFind.Focus()
     End Sub
 
-    Private Sub frmSelectContact_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelectItem_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rlvList.ImageList = frmIcons.img16x16
         btnFind.Text = strLng_Btn(5)
         btnCancel.Text = strLng_Btn(1)
@@ -51,7 +51,7 @@ Public Class frmSelectItem
 
     Private Sub SetList(ByVal strFilter As String)
         rlvList.Items.Clear()
-        Dim itemCategory As RicherComponents.Controls.RichListViewNS.RLVItem
+        Dim listItem As RicherComponents.Controls.RichListViewNS.RLVItem
 
         Dim str As String = ""
         Select Case MyListItem
@@ -77,17 +77,17 @@ Public Class frmSelectItem
                 DR = sqlCmd.ExecuteReader
                 Do While DR.Read
                     If chkIncProject.Checked Then
-                        itemCategory = rlvList.Items.Add(DR("PrTitle"))
-                        itemCategory.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
-                        itemCategory.Tag = DR("PrNo")
+                        listItem = rlvList.Items.Add(DR("PrTitle"))
+                        listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
+                        listItem.Tag = DR("PrNo")
                     Else
                         ' A row with PrStatus 4 is listed only when chkIncProject is checked. The
                         ' filter runs here rather than in SQL, so toggling the box only needs a
                         ' re-query.
                         If DR("PrStatus") <> 4 Then
-                            itemCategory = rlvList.Items.Add(DR("PrTitle"))
-                            itemCategory.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
-                            itemCategory.Tag = DR("PrNo")
+                            listItem = rlvList.Items.Add(DR("PrTitle"))
+                            listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
+                            listItem.Tag = DR("PrNo")
                         End If
                     End If
                 Loop
@@ -110,9 +110,9 @@ Public Class frmSelectItem
                 OpenDB()
                 DR = sqlCmd.ExecuteReader
                 Do While DR.Read
-                    itemCategory = rlvList.Items.Add(DR("CoShownName"))
-                    itemCategory.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
-                    itemCategory.Tag = DR("CoNo")
+                    listItem = rlvList.Items.Add(DR("CoShownName"))
+                    listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
+                    listItem.Tag = DR("CoNo")
                 Loop
             Case "CHLTEMP"
                 rlvList.MultiSelect = False
@@ -131,9 +131,9 @@ Public Class frmSelectItem
                 OpenDB()
                 DR = sqlCmd.ExecuteReader
                 Do While DR.Read
-                    itemCategory = rlvList.Items.Add(DR("CtTitle"))
-                    itemCategory.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
-                    itemCategory.Tag = DR("CtNo")
+                    listItem = rlvList.Items.Add(DR("CtTitle"))
+                    listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
+                    listItem.Tag = DR("CtNo")
                 Loop
         End Select
 

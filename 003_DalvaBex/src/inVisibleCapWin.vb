@@ -8,9 +8,9 @@ Public Class inVisibleCapWin
     Dim startX, startY As Integer
     Dim drawRect As Rectangle
     ''' <summary>
-    ''' value1 is True with the image after a capture, and False with Nothing when Escape cancels.
+    ''' capSuccess is True with the image after a capture, and False with Nothing when Escape cancels.
     ''' </summary>
-    Public Event RetunValue(ByVal sender As Object, ByVal value1 As Boolean, ByVal Value As Drawing.Image)
+    Public Event RetunValue(ByVal sender As Object, ByVal capSuccess As Boolean, ByVal Value As Drawing.Image)
     Private Sub inVisibleCapWin_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Visible = True
         Me.TopMost = True

@@ -14,16 +14,16 @@ Module modINIFile
     ''' </summary>
     Public Sub PutIniFileString(ByVal Section As String, ByVal Key As String, ByVal Value As String, Optional ByVal IniFile As String = "")
         Try
-            Dim AppName As String
+            Dim FileName As String
             If Len(IniFile) = 0 Then
-                AppName = System.Reflection.Assembly.GetExecutingAssembly.Location()
+                FileName = System.Reflection.Assembly.GetExecutingAssembly.Location()
                 ' Swaps the extension for ".ini", e.g. "C:\App\DalvaBex.exe" becomes
                 ' "C:\App\DalvaBex.ini".
-                AppName = Microsoft.VisualBasic.Left(AppName, Len(AppName) - Len(IO.Path.GetExtension(AppName))) & ".ini"
+                FileName = Microsoft.VisualBasic.Left(FileName, Len(FileName) - Len(IO.Path.GetExtension(FileName))) & ".ini"
             Else
-                AppName = IniFile
+                FileName = IniFile
             End If
-            WritePrivateProfileString(Section, Key, Value, AppName)
+            WritePrivateProfileString(Section, Key, Value, FileName)
         Catch ex As Exception
             ' Errors are shown to the user and not rethrown.
             MsgBox("INI File Saving Error!")
@@ -33,16 +33,16 @@ Module modINIFile
     Public Function GetIniFileString(ByVal Section As String, ByVal Key As String, Optional ByVal DefaultValue As String = "", Optional ByVal IniFile As String = "") As String
         Dim strValue As New System.Text.StringBuilder(4096)
         Dim lValue As Integer
-        Dim AppName As String
+        Dim FileName As String
         Try
             If Len(IniFile) = 0 Then
-                AppName = System.Reflection.Assembly.GetExecutingAssembly.Location()
-                AppName = Microsoft.VisualBasic.Left(AppName, Len(AppName) - Len(IO.Path.GetExtension(AppName))) & ".ini"
+                FileName = System.Reflection.Assembly.GetExecutingAssembly.Location()
+                FileName = Microsoft.VisualBasic.Left(FileName, Len(FileName) - Len(IO.Path.GetExtension(FileName))) & ".ini"
             Else
-                AppName = IniFile
+                FileName = IniFile
             End If
             ' Values longer than the 4096-character buffer come back truncated.
-            lValue = GetPrivateProfileString(Section, Key, DefaultValue, strValue, 4096, AppName)
+            lValue = GetPrivateProfileString(Section, Key, DefaultValue, strValue, 4096, FileName)
             GetIniFileString = strValue.ToString
         Catch ex As Exception
             ' Callers get the literal "Error" here, not DefaultValue.

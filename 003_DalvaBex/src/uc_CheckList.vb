@@ -322,7 +322,7 @@ Public Class uc_CheckList
             Exit Sub
         End If
 
-        Dim ItemNumber As String = ""
+        Dim strTemplateList As String = ""
         Dim SaveName As String = InputBox(strLng_Message(9), strLng_Message(10))
         ' An empty return, such as from Cancel, saves nothing.
         If SaveName = "" Then
@@ -332,12 +332,12 @@ Public Class uc_CheckList
         ' Check state is not saved, so a template holds title/detail pairs ending with "<END>", as
         ' read back in the template RetunValue.
         For Each tmpItem As RLVItem In rlvChkList.Items
-            ItemNumber &= tmpItem.SubItems(0).Text & vbCrLf & tmpItem.SubItems(1).Text & vbCrLf
+            strTemplateList &= tmpItem.SubItems(0).Text & vbCrLf & tmpItem.SubItems(1).Text & vbCrLf
         Next
-        ItemNumber &= "<END>"
+        strTemplateList &= "<END>"
 
         mChkTemp.CtTitle = SaveName
-        mChkTemp.CtList = ItemNumber
+        mChkTemp.CtList = strTemplateList
         mChkTemp.CtCat = 0
 
         mChkTemp.AddData()

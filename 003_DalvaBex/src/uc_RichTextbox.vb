@@ -42,7 +42,7 @@ Public Class uc_RichTextbox
         rtbxEditer.Clear()
     End Sub
 
-    Private Sub RichTextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rtbxEditer.KeyDown
+    Private Sub rtbxEditer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rtbxEditer.KeyDown
         If e.Modifiers = Keys.Control Then
             If e.KeyCode = Keys.V Then
                 ' Inserts the clipboard as plain text, so formatting and images from other
