@@ -157,7 +157,7 @@ Public NotInheritable Class cSetItemToList
                 ' callers sort on. Column 4 is for display only and always uses format 1 here,
                 ' whatever the list's DateFormat.
                 m_action.SubItems.Add(strDueDate) '來源日期
-                m_action.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(strDueDate, 1)) '顯示日期
+                m_action.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(strDueDate, pf_nDateType.YYYYMMDD)) '顯示日期
                 m_action.SubItems.Add("")
                 If DR("NaMemo") <> "" Then
                     m_action.SubItems(5).ImageIndex = Mylist.ImageList.Images.IndexOfKey("Note")
@@ -1057,11 +1057,11 @@ Public NotInheritable Class cSetItemToList
                             m_item.SubItems.Add(DR("SmRemindDate"))
                             Select Case MyList.DateFormat
                                 Case RListview.DateFormating.YMDType
-                                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), 1))
+                                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), pf_nDateType.YYYYMMDD))
                                 Case RListview.DateFormating.MDYType
-                                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), 2))
+                                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), pf_nDateType.YYMMDD))
                                 Case RListview.DateFormating.DMYType
-                                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), 3))
+                                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), pf_nDateType.MMDD))
                             End Select
                         Else
                             m_item = MyList.Items.Add("SM" & DR("SmNo").ToString)
@@ -1092,11 +1092,11 @@ Public NotInheritable Class cSetItemToList
                         m_item.SubItems.Add(DR("SmRemindDate"))
                         Select Case MyList.DateFormat
                             Case RListview.DateFormating.YMDType
-                                m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), 1))
+                                m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), pf_nDateType.YYYYMMDD))
                             Case RListview.DateFormating.MDYType
-                                m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), 2))
+                                m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), pf_nDateType.YYMMDD))
                             Case RListview.DateFormating.DMYType
-                                m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), 3))
+                                m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), pf_nDateType.MMDD))
                         End Select
                     Else
                         m_item = MyList.Items.Add("SM" & DR("SmNo").ToString)
@@ -1559,8 +1559,8 @@ Public NotInheritable Class cSetItemToList
                     ' Tag carries the stored PrColor for the row.
                     m_item.Tag = DR("PrColor")
                     ' Project dates use format 3, while the other lists in this file use 1.
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrStartDate"), 3))
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrEndDate"), 3))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrStartDate"), pf_nDateType.MMDD))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrEndDate"), pf_nDateType.MMDD))
                     m_item.SubItems.Add("")
                     If DR("PrMemo") <> "" Then
                         m_item.SubItems(4).ImageIndex = MyList.ImageList.Images.IndexOfKey("Note")
@@ -1751,7 +1751,7 @@ Public NotInheritable Class cSetItemToList
                     m_item = MyList.Items.Add("IB" & DR("IbNo").ToString)
                     m_item.SubItems.Add(cMyMethod.GetData.GetTitle(DR("IbMemo")))
                     m_item.SubItems(1).ImageIndex = MyList.ImageList.Images.IndexOfKey("Inbox")
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("IbCollectDate"), 1))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("IbCollectDate"), pf_nDateType.YYYYMMDD))
                     m_item.SubItems.Add("")
                     If DR("IbAttachLink") <> "None" Then
                         m_item.SubItems(3).ImageIndex = MyList.ImageList.Images.IndexOfKey("Attach")
@@ -1829,8 +1829,8 @@ Public NotInheritable Class cSetItemToList
                     m_item = MyList.Items.Add("NT" & DR("NtNo").ToString)
                     m_item.SubItems.Add(cMyMethod.GetData.GetTitle(DR("NtMemo")))
                     m_item.SubItems(1).ImageIndex = MyList.ImageList.Images.IndexOfKey("refNote")
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NtCreateDate"), 1))
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NtModifiedDate"), 1))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NtCreateDate"), pf_nDateType.YYYYMMDD))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NtModifiedDate"), pf_nDateType.YYYYMMDD))
                     m_item.SubItems.Add("")
                     If DR("NtAttachLink") <> "None" Then
                         m_item.SubItems(4).ImageIndex = MyList.ImageList.Images.IndexOfKey("Attach")
@@ -1890,9 +1890,9 @@ Public NotInheritable Class cSetItemToList
                     Else
                         m_item.SubItems(1).ImageIndex = MyList.ImageList.Images.IndexOfKey("SM")
                     End If
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmCreateDate"), 1))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmCreateDate"), pf_nDateType.YYYYMMDD))
                     If DR("SmRemindChk") = True Then
-                        m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), 1))
+                        m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmRemindDate"), pf_nDateType.YYYYMMDD))
                     Else
                         m_item.SubItems.Add("")
                     End If
@@ -1943,8 +1943,8 @@ Public NotInheritable Class cSetItemToList
                 Else
                     m_item = MyList.Items.Add("HB" & DR("HbNo").ToString)
                     m_item.SubItems.Add(DR("HbTitle"))
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("HbStartDate"), 1))
-                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("HbEndDate"), 1))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("HbStartDate"), pf_nDateType.YYYYMMDD))
+                    m_item.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("HbEndDate"), pf_nDateType.YYYYMMDD))
                     m_item.SubItems.Add("")
                     If DR("HbMemo") <> "" Then
                         m_item.SubItems(4).ImageIndex = MyList.ImageList.Images.IndexOfKey("Note")

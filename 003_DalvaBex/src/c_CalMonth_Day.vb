@@ -104,7 +104,7 @@ Public Class c_CalMonth_Day
     Public Sub SetDayList(ByVal Ann As Boolean, ByVal CoAnn As Boolean, ByVal SM As Boolean, ByVal CMemo As Boolean)
         ' Entries are loaded for mCurrentDate, so CurrentDate must be set first or the list is
         ' built for the default Date.
-        Call DalvaBex.cSetItemToList.Action.AddMonthViewList(Me.rlstDay, 4, False, 0, Me.mCurrentDate, Ann, CoAnn, SM, CMemo)
+        Call DalvaBex.cSetItemToList.Action.AddMonthViewList(Me.rlstDay, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, 0, Me.mCurrentDate, Ann, CoAnn, SM, CMemo)
     End Sub
 
     Private Sub rlstDay_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rlstDay.Leave

@@ -37,7 +37,7 @@ Public Class c_CalWeek_Day
             Else
                 lblDay.Font = SystemFonts.MenuFont
                 If pf_ShowLunarDate Then
-                    lblLunDay.Text = cMyMethod.Change.DBStrToDateStrBySystemFormat(cMyMethod.Change.SunToLun(value, pf_LunarType), 2)
+                    lblLunDay.Text = cMyMethod.Change.DBStrToDateStrBySystemFormat(cMyMethod.Change.SunToLun(value, pf_LunarType), pf_nDateType.YYMMDD)
                 Else
                     lblLunDay.Text = ""
                 End If
@@ -117,14 +117,14 @@ Public Class c_CalWeek_Day
     ''' </summary>
     Public Sub SetDetailList(ByVal MyCat As Integer, ByVal MyAt As Integer)
         RListview1.Items.Clear()
-        cSetItemToList.Action.AddWeekViewList(RListview1, 4, False, MyCat, MyAt, mCurrentDate)
+        cSetItemToList.Action.AddWeekViewList(RListview1, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, MyCat, MyAt, mCurrentDate)
         If RListview1.SelectedItems.Count = 0 Then
             mSelectedITypeNo = "None"
         End If
     End Sub
     Public Sub SetUndatedList(ByVal MyCat As Integer, ByVal MyAt As Integer)
         RListview1.Items.Clear()
-        cSetItemToList.Action.AddUndatedActionList(RListview1, 4, False, MyCat, MyAt)
+        cSetItemToList.Action.AddUndatedActionList(RListview1, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, MyCat, MyAt)
         If RListview1.SelectedItems.Count = 0 Then
             mSelectedITypeNo = "None"
         End If

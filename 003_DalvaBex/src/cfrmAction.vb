@@ -96,18 +96,18 @@ Partial Public Class cfrmAction
         CheckBox2.Checked = True
         IsInitializing = False
         ' rlstWFor is passed to AddActionList, so every refresh fills it first.
-        cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
-        cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
+        cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
+        cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
     End Sub
 
     Public Sub UpdateScreen()
         UpdateCategory()
         If IngActionList = True Then
-            cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
-            cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 2, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
+            cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
+            cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.SELECTED, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
         Else
-            cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
-            cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 2, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
+            cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
+            cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.SELECTED, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
         End If
 
     End Sub
@@ -158,7 +158,7 @@ Partial Public Class cfrmAction
             rlstActinPrj.SelectedItemTypeNo = rlstAction.SelectedItems(0).SubItems(0).Text
             ' The item id is kept here for the project link and for the related-actions query.
             rlstActinPrj.Tag = rlstAction.SelectedItems(0).SubItems(0).Text
-            cSetItemToList.Action.AddActionsRelatedTo(rlstActinPrj, 3, False, 2, CheckBox2.Checked)
+            cSetItemToList.Action.AddActionsRelatedTo(rlstActinPrj, RowSelection.SELECTED_WITHOUT_DETAILS_UPADT, False, 2, CheckBox2.Checked)
         End If
     End Sub
 
@@ -193,11 +193,11 @@ Partial Public Class cfrmAction
                 cmbCat.Tag = cmbCat.Text
                 cmbContext.Tag = cmbContext.Text
                 If IngActionList = True Then
-                    cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
-                    cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
+                    cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
+                    cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
                 Else
-                    cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
-                    cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
+                    cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
+                    cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
                 End If
             End If
 
@@ -224,8 +224,8 @@ Partial Public Class cfrmAction
                 IngActionList = True
                 Label3.Visible = False
                 NumericUpDown1.Visible = False
-                cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
-                cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
+                cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
+                cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), False, 0)
 
                 rlstActinPrj.SelectedItemTypeNo = rlstAction.SelectedItems(0).SubItems(0).Text
 
@@ -239,8 +239,8 @@ Partial Public Class cfrmAction
                 IngActionList = False
                 Label3.Visible = True
                 NumericUpDown1.Visible = True
-                cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
-                cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
+                cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
+                cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
                 rlstActinPrj.SelectedItemTypeNo = rlstAction.SelectedItems(0).SubItems(0).Text
 
                 lblTab1.ForeColor = Color.Gray
@@ -254,7 +254,7 @@ Partial Public Class cfrmAction
     Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox2.CheckedChanged
         ' Skipped while Loading sets the initial checked state, before any action is selected.
         If IsInitializing = False Then
-            cSetItemToList.Action.AddActionsRelatedTo(rlstActinPrj, 3, False, 2, CheckBox2.Checked)
+            cSetItemToList.Action.AddActionsRelatedTo(rlstActinPrj, RowSelection.SELECTED_WITHOUT_DETAILS_UPADT, False, 2, CheckBox2.Checked)
         End If
     End Sub
 
@@ -265,8 +265,8 @@ Partial Public Class cfrmAction
             ' of "Recent %d Day(s)" with a value of 7 reads "Recent 7 Day(s)". NumericUpDown1 is
             ' limited to 1 to 1000000, so CInt cannot overflow.
             Label3.Text = strLng_Action(31).Replace("%d", NumericUpDown1.Value.ToString)
-            cSetItemToList.Action.AddWForList(rlstWFor, 4, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
-            cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
+            cSetItemToList.Action.AddWForList(rlstWFor, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, CInt(NumericUpDown1.Value))
+            cSetItemToList.Action.AddActionList(rlstAction, rlstWFor, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), cMyMethod.GetData.GetCatNoByCatName("AT", cmbContext.Text), True, CInt(NumericUpDown1.Value))
         End If
     End Sub
 

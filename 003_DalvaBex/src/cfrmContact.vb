@@ -67,7 +67,7 @@ Public Class cfrmContact
         cSetLst.ResizeColume(Me.rlstActInCont)
 
         ' Set Item in master List
-        cSetItemToList.Contact.AddContactList(Me.rlstContact, 1, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), "")
+        cSetItemToList.Contact.AddContactList(Me.rlstContact, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), "")
     End Sub
 
     Private Sub cfrmContact_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -80,7 +80,7 @@ Public Class cfrmContact
         UpdateCategory()
 
         'Insert contact that belong to the category  into master list
-        cSetItemToList.Contact.AddContactList(Me.rlstContact, 2, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
+        cSetItemToList.Contact.AddContactList(Me.rlstContact, RowSelection.SELECTED, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
     End Sub
 
     Private Sub LoadLangText()
@@ -127,7 +127,7 @@ Public Class cfrmContact
             Me.Uc_DetailContact1.SetDetail()
 
             ' Update Action List showing activity in contact
-            cSetItemToList.Action.AddActionsRelatedTo(rlstActInCont, 4, False, 3, True)
+            cSetItemToList.Action.AddActionsRelatedTo(rlstActInCont, RowSelection.LEAVE_SELETED_ROW_AS_IS, False, 3, True)
         End If
     End Sub
 
@@ -146,7 +146,7 @@ Public Class cfrmContact
 
             Else
                 Me.cmbCat.Tag = Me.cmbCat.Text
-                cSetItemToList.Contact.AddContactList(Me.rlstContact, 1, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
+                cSetItemToList.Contact.AddContactList(Me.rlstContact, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
             End If
 
         End If
@@ -162,7 +162,7 @@ Public Class cfrmContact
             Me.txtFilter.SelectionLength = Len(Me.txtFilter.Text)
         End If
 
-        cSetItemToList.Contact.AddContactList(Me.rlstContact, 1, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
+        cSetItemToList.Contact.AddContactList(Me.rlstContact, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
@@ -176,7 +176,7 @@ Public Class cfrmContact
 
 
         ' Query contact list
-        cSetItemToList.Contact.AddContactList(Me.rlstContact, 1, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
+        cSetItemToList.Contact.AddContactList(Me.rlstContact, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
     End Sub
 
     ''' <summary>
@@ -192,7 +192,7 @@ Public Class cfrmContact
 
 
         ' Query contact list
-        cSetItemToList.Contact.AddContactList(Me.rlstContact, 1, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
+        cSetItemToList.Contact.AddContactList(Me.rlstContact, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("CO", Me.cmbCat.Text), Me.txtFilter.Text.Trim)
     End Sub
 
     Private Sub txtFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFilter.Click

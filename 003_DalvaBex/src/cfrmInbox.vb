@@ -27,7 +27,7 @@ Public Class cfrmInbox
     End Sub
 
     Public Sub UpdateScreen()
-        cSetItemToList.Inbox.AddInboxList(rlstInbox, 2, True)
+        cSetItemToList.Inbox.AddInboxList(rlstInbox, RowSelection.SELECTED, True)
     End Sub
 
     Private Sub LoadLangText()
@@ -73,7 +73,7 @@ Public Class cfrmInbox
         rlstInbox.SelectedItemTypeNo = "IB" & mInbox.IbNo.ToString
         txtCollect.Text = ""
 
-        cSetItemToList.Inbox.AddInboxList(rlstInbox, 2, True)
+        cSetItemToList.Inbox.AddInboxList(rlstInbox, RowSelection.SELECTED, True)
         txtCollect.Focus()
     End Sub
 
@@ -102,7 +102,7 @@ Public Class cfrmInbox
     Private Sub SetInboxScreen(ByVal mode As Integer)
         Select Case mode
             Case 1 'show list
-                cSetItemToList.Inbox.AddInboxList(rlstInbox, 2, True)
+                cSetItemToList.Inbox.AddInboxList(rlstInbox, RowSelection.SELECTED, True)
                 pnlInboxList.Visible = True
                 pnlProcess.Visible = False
 

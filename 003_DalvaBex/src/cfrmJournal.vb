@@ -34,7 +34,7 @@ Public Class cfrmJournal
 
         lstJournal.BeginUpdate()
         Do While DR.Read = True
-            JoItem = lstJournal.Items.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("JoDate").ToString, 1))
+            JoItem = lstJournal.Items.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("JoDate").ToString, pf_nDateType.YYYYMMDD))
             JoItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("JoMemo"))))
             ' The full text rides on Tag, so selecting an entry needs no second query.
             JoItem.Tag = CStr(DR("JoMemo"))

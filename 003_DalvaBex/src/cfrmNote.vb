@@ -61,7 +61,7 @@ Public Class cfrmNote
         cSetLst.ResizeColume(rlstNote)
 
         ' Set Item in master List
-        cSetItemToList.Note.AddNoteList(rlstNote, 1, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
+        cSetItemToList.Note.AddNoteList(rlstNote, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
     End Sub
 
     Public Sub UpdateScreen()
@@ -69,7 +69,7 @@ Public Class cfrmNote
         UpdateCategory()
 
         ' The notes of the category whose text holds the filter word, if there is one.
-        cSetItemToList.Note.AddNoteList(rlstNote, 2, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
+        cSetItemToList.Note.AddNoteList(rlstNote, RowSelection.SELECTED, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
     End Sub
 
     Private Sub LoadLangText()
@@ -146,7 +146,7 @@ Public Class cfrmNote
 
             Else
                 cmbCat.Tag = cmbCat.Text
-                cSetItemToList.Note.AddNoteList(rlstNote, 1, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
+                cSetItemToList.Note.AddNoteList(rlstNote, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
             End If
 
         End If
@@ -162,7 +162,7 @@ Public Class cfrmNote
             txtFilter.SelectionLength = Len(txtFilter.Text)
         End If
 
-        cSetItemToList.Note.AddNoteList(rlstNote, 1, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
+        cSetItemToList.Note.AddNoteList(rlstNote, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
@@ -173,7 +173,7 @@ Public Class cfrmNote
         txtFilter.BackColor = Color.White
 
         ' Query note list
-        cSetItemToList.Note.AddNoteList(rlstNote, 1, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
+        cSetItemToList.Note.AddNoteList(rlstNote, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("NT", cmbCat.Text), txtFilter.Text.Trim)
     End Sub
 
     ''' <summary>

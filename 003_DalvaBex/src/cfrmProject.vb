@@ -63,12 +63,12 @@ Public Class cfrmProject
         cSetLst.ResizeColume(rlstProject)
 
         SetProjectPanel(1)
-        cSetItemToList.Project.AddProjectList(rlstProject, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
+        cSetItemToList.Project.AddProjectList(rlstProject, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
     End Sub
 
     Public Sub UpdateScreen()
         UpdateCategory()
-        cSetItemToList.Project.AddProjectList(rlstProject, 2, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), Not IngProjectList, 0)
+        cSetItemToList.Project.AddProjectList(rlstProject, RowSelection.SELECTED, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), Not IngProjectList, 0)
     End Sub
 
     ''' <summary>
@@ -153,21 +153,21 @@ Public Class cfrmProject
 
         ' Keep the accepted category so a cancelled category dialog can put it back.
         cmbCat.Tag = cmbCat.Text
-        cSetItemToList.Project.AddProjectList(rlstProject, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), Not IngProjectList, 0)
+        cSetItemToList.Project.AddProjectList(rlstProject, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), Not IngProjectList, 0)
     End Sub
 
     Private Sub lblTab1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblTab1.Click
         ' Clicking the tab that is already active does nothing, which avoids a needless reload.
         If IngProjectList = False Then
             SetProjectPanel(1)
-            cSetItemToList.Project.AddProjectList(rlstProject, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
+            cSetItemToList.Project.AddProjectList(rlstProject, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), False, 0)
         End If
     End Sub
 
     Private Sub lblTab2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblTab2.Click
         If IngProjectList Then
             SetProjectPanel(2)
-            cSetItemToList.Project.AddProjectList(rlstProject, 1, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, 0)
+            cSetItemToList.Project.AddProjectList(rlstProject, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("GE", cmbCat.Text), True, 0)
         End If
     End Sub
 

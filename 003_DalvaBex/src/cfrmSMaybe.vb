@@ -74,7 +74,7 @@ Public Class cfrmSMaybe
 
         ' The combo is refilled first so the category lookup below uses the current names.
         UpdateCategory()
-        cSetItemToList.SMaybe.AddSMList(rlstSM, 2, True, cMyMethod.GetData.GetCatNoByCatName("SM", cmbCat.Text))
+        cSetItemToList.SMaybe.AddSMList(rlstSM, RowSelection.SELECTED, True, cMyMethod.GetData.GetCatNoByCatName("SM", cmbCat.Text))
     End Sub
 
 #End Region
@@ -147,7 +147,7 @@ Public Class cfrmSMaybe
 
         ' Keep the accepted category so a cancelled category dialog can put it back.
         cmbCat.Tag = cmbCat.Text
-        cSetItemToList.SMaybe.AddSMList(rlstSM, 1, True, cMyMethod.GetData.GetCatNoByCatName("SM", cmbCat.Text))
+        cSetItemToList.SMaybe.AddSMList(rlstSM, RowSelection.FIRST_ROW, True, cMyMethod.GetData.GetCatNoByCatName("SM", cmbCat.Text))
 
 
     End Sub
@@ -158,7 +158,7 @@ Public Class cfrmSMaybe
     Private Sub SetSMScreen(ByVal mode As Integer)
         Select Case mode
             Case 1 'show list
-                cSetItemToList.SMaybe.AddSMList(rlstSM, 2, True, cMyMethod.GetData.GetCatNoByCatName("SM", cmbCat.Text))
+                cSetItemToList.SMaybe.AddSMList(rlstSM, RowSelection.SELECTED, True, cMyMethod.GetData.GetCatNoByCatName("SM", cmbCat.Text))
                 pnlSMList.Visible = True
                 pnlProcess.Visible = False
 

@@ -192,7 +192,7 @@ Partial Public Class cfrmSearch
                 NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
             End If
 
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NaDueDate").ToString, 1))
+            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NaDueDate").ToString, pf_nDateType.YYYYMMDD))
             NRItem.SubItems.Add(strLng_General(5))   'NextAction 
         Loop
 
@@ -225,7 +225,7 @@ Partial Public Class cfrmSearch
                 NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
                 NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
             End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrStartDate").ToString, 1))
+            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrStartDate").ToString, pf_nDateType.YYYYMMDD))
             NRItem.SubItems.Add(strLng_General(6))   'Project
         Loop
 
@@ -323,7 +323,7 @@ Partial Public Class cfrmSearch
                 NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
                 NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
             End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("CmDate").ToString, 1))
+            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("CmDate").ToString, pf_nDateType.YYYYMMDD))
             NRItem.SubItems.Add(strLng_General(13))   '13=>Calendar Memo, 8=>Journal
         Loop
 
@@ -353,7 +353,7 @@ Partial Public Class cfrmSearch
             NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("JoMemo"))))
             NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Journal")
             NRItem.SubItems.Add("")
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("JoDate").ToString, 1))
+            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("JoDate").ToString, pf_nDateType.YYYYMMDD))
             NRItem.SubItems.Add(strLng_General(8))   '13=>Calendar Memo, 8=>Journal
         Loop
 
@@ -383,7 +383,7 @@ Partial Public Class cfrmSearch
                 NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
                 NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
             End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("IbCollectDate").ToString, 1))
+            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("IbCollectDate").ToString, pf_nDateType.YYYYMMDD))
             NRItem.SubItems.Add(strLng_General(11))   'Inbox
         Loop
 
@@ -417,7 +417,7 @@ Partial Public Class cfrmSearch
                 NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
                 NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
             End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmCreateDate").ToString, 1))
+            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmCreateDate").ToString, pf_nDateType.YYYYMMDD))
             NRItem.SubItems.Add(strLng_General(12))   '13=>Calendar Memo, 12=>Someday
         Loop
 

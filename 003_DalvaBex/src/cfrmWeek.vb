@@ -194,7 +194,7 @@ Public Class cfrmWeek
             rlstActInPrj.SelectedItemTypeNo = C_CalWeek1.WeekSelectedTypeNo
             ' The type number is kept on Tag so that the project link can reopen this action.
             rlstActInPrj.Tag = C_CalWeek1.WeekSelectedTypeNo
-            cSetItemToList.Action.AddActionsRelatedTo(rlstActInPrj, 3, False, 2, CheckBox3.Checked)
+            cSetItemToList.Action.AddActionsRelatedTo(rlstActInPrj, RowSelection.SELECTED_WITHOUT_DETAILS_UPADT, False, 2, CheckBox3.Checked)
         End If
     End Sub
 #End Region
@@ -259,7 +259,7 @@ Public Class cfrmWeek
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         If Not IsInitializing Then
-            cSetItemToList.Action.AddActionsRelatedTo(rlstActInPrj, 3, False, 2, CheckBox3.Checked)
+            cSetItemToList.Action.AddActionsRelatedTo(rlstActInPrj, RowSelection.SELECTED_WITHOUT_DETAILS_UPADT, False, 2, CheckBox3.Checked)
         End If
     End Sub
 End Class

@@ -500,7 +500,7 @@ Public Class frmPopProject
     End Sub
 
     Private Sub RListview1_RefreshOutliner() Handles RListview1.RefreshOutliner
-        cSetItemToList.Action.AddActionsRelatedTo(RListview1, 2, False, 1, True)
+        cSetItemToList.Action.AddActionsRelatedTo(RListview1, RowSelection.SELECTED, False, 1, True)
     End Sub
 
 
@@ -557,7 +557,7 @@ Public Class frmPopProject
             RListview1.SelectedItemTypeNo = "NA" & Program.mAction.NaNo.ToString
             txtCollect.Text = ""
 
-            cSetItemToList.Action.AddActionsRelatedTo(RListview1, 2, False, 2, True)
+            cSetItemToList.Action.AddActionsRelatedTo(RListview1, RowSelection.SELECTED, False, 2, True)
             txtCollect.Focus()
         End If
     End Sub

@@ -126,25 +126,25 @@ Public Class uc_DetailContact
             End If
 
             If .CoSday1_Chk Then
-                strDetail &= vbNewLine & vbNewLine & .CoSday1_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday1_Date, 1) & " "
+                strDetail &= vbNewLine & vbNewLine & .CoSday1_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday1_Date, pf_nDateType.YYYYMMDD) & " "
             End If
             If .CoSday1_Lun Then strDetail &= " " & strLng_Contact(12) & " "
             If .CoSday1_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
             If .CoSday2_Chk Then
-                strDetail &= vbNewLine & vbNewLine & .CoSday2_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday2_Date, 1) & " "
+                strDetail &= vbNewLine & vbNewLine & .CoSday2_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday2_Date, pf_nDateType.YYYYMMDD) & " "
             End If
 
             If .CoSday2_Lun Then strDetail &= " " & strLng_Contact(12) & " "
             If .CoSday2_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
             If .CoSday3_Chk Then
-                strDetail &= vbNewLine & vbNewLine & .CoSday3_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday3_Date, 1) & " "
+                strDetail &= vbNewLine & vbNewLine & .CoSday3_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday3_Date, pf_nDateType.YYYYMMDD) & " "
             End If
             If .CoSday3_Lun Then strDetail &= " " & strLng_Contact(12) & " "
             If .CoSday3_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
             If .CoSday4_Chk Then
-                strDetail &= vbNewLine & vbNewLine & .CoSday4_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday4_Date, 1) & " "
+                strDetail &= vbNewLine & vbNewLine & .CoSday4_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday4_Date, pf_nDateType.YYYYMMDD) & " "
             End If
             If .CoSday4_Lun Then strDetail &= " " & strLng_Contact(12) & " "
             If .CoSday4_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"

@@ -112,7 +112,7 @@ Public Class uc_DetailProject
 
         ' Lists mProject's actions, completed ones included, and keeps the remembered action
         ' selected when it is still listed.
-        cSetItemToList.Action.AddActionsRelatedTo(rlstActInPrj, 2, False, 1, True)
+        cSetItemToList.Action.AddActionsRelatedTo(rlstActInPrj, RowSelection.SELECTED, False, 1, True)
     End Sub
 
     ''' <summary>
