@@ -267,12 +267,12 @@ Partial Public Class MainForm
         End If
 
         ' Version Check.
-        If CDbl(cDBI.DBVer.Trim) > CDbl("3.2") Then
+        If CDbl(cDBI.DBVer.Trim) > CDbl(CURRENT_DB_VERSION) Then
             ' If db is hight version, then Lifemanger is must upgraded.
             MsgError("Cannot open the data file." & vbNewLine & mStrFile & vbNewLine & vbNewLine & "Please upgrade the DalvaBex.")
             OpenDataFile()
             Exit Sub
-        ElseIf CDbl(cDBI.DBVer.Trim) < CDbl("3.2") Then
+        ElseIf CDbl(cDBI.DBVer.Trim) < CDbl(CURRENT_DB_VERSION) Then
             ' File is need to upgrade.
             MsgNotice(strLng_Message(54)) ' "The data file is older format. It will be updated with this opening.")
             OpenDataFile()
@@ -396,12 +396,12 @@ Partial Public Class MainForm
             End If
 
             ' Version Check.
-            If CDbl(cDBI.DBVer.Trim) > CDbl("3.2") Then
+            If CDbl(cDBI.DBVer.Trim) > CDbl(CURRENT_DB_VERSION) Then
                 ' If db is hight version, then Lifemanger is must upgraded.
                 MsgError("Cannot open the data file." & vbNewLine & mStrFileBK & vbNewLine & vbNewLine & "Please upgrade the DalvaBex.")
                 OpenDataFile()
                 Exit Sub
-            ElseIf CDbl(cDBI.DBVer.Trim) < CDbl("3.2") Then
+            ElseIf CDbl(cDBI.DBVer.Trim) < CDbl(CURRENT_DB_VERSION) Then
                 ' File is need to upgrade.
                 MsgNotice(strLng_Message(54)) ' "The data file is older format. It will be updated with this opening.")
                 OpenDataFile()

@@ -55,7 +55,7 @@ Partial Public Class MainForm
                 For Each RLI1 In rlvRightMenu.SelectedItems
                     ' Column 0 holds a two-letter type prefix followed by the record number, so
                     ' "PR12" gives project 12; a non-numeric remainder makes CInt throw.
-                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI1.SubItems(0).Text.Substring(2, RLI1.SubItems(0).Text.Length - 2)), 1)
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI1.SubItems(0).Text.Substring(2, RLI1.SubItems(0).Text.Length - 2)), ProjectStatus.Progress)
                     ' Column 9 keeps the status code (1 Progress, 2 Waiting, 3 Reserved, 4
                     ' Completed) that the colour commands read back later.
                     RLI1.SubItems(9).Text = "1"
@@ -69,7 +69,7 @@ Partial Public Class MainForm
                 ' Only the screen on view is refreshed; the project detail pane takes the new
                 ' status directly.
                 If IngDisplay = MyDisplay.NOW_PROJECT Then
-                    ctrProject.Uc_DetailProject1.ChangeStatusTo(1)
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(ProjectStatus.Progress)
                 End If
                 ' The Day screen's waiting-for and today lists are rebuilt, since the rows changed
                 ' above are only those in the right-click list.
@@ -85,7 +85,7 @@ Partial Public Class MainForm
                 cmsProject_Completed.Checked = False
 
                 For Each RLI2 In rlvRightMenu.SelectedItems
-                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI2.SubItems(0).Text.Substring(2, RLI2.SubItems(0).Text.Length - 2)), 2)
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI2.SubItems(0).Text.Substring(2, RLI2.SubItems(0).Text.Length - 2)), ProjectStatus.Waiting)
                     RLI2.SubItems(9).Text = "2"
                     RLI2.SubItems(9).ImageIndex = rlvRightMenu.ImageList.Images.IndexOfKey("Waiting")
                     If CInt(RLI2.Tag) = -1 Then
@@ -93,7 +93,7 @@ Partial Public Class MainForm
                     End If
                 Next
                 If IngDisplay = MyDisplay.NOW_PROJECT Then
-                    ctrProject.Uc_DetailProject1.ChangeStatusTo(2)
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(ProjectStatus.Waiting)
                 End If
                 If IngDisplay = MyDisplay.NOW_DAY Then
                     cSetItemToList.Action.AddDayWForList(ctrDay.rlstWFor, ModRecur.MyType.GE, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowWFin)
@@ -107,7 +107,7 @@ Partial Public Class MainForm
                 cmsProject_Completed.Checked = False
 
                 For Each RLI3 In rlvRightMenu.SelectedItems
-                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI3.SubItems(0).Text.Substring(2, RLI3.SubItems(0).Text.Length - 2)), 3)
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI3.SubItems(0).Text.Substring(2, RLI3.SubItems(0).Text.Length - 2)), ProjectStatus.Reserved)
                     RLI3.SubItems(9).Text = "3"
                     RLI3.SubItems(9).ImageIndex = rlvRightMenu.ImageList.Images.IndexOfKey("Stop")
                     If CInt(RLI3.Tag) = -1 Then
@@ -116,7 +116,7 @@ Partial Public Class MainForm
                 Next
 
                 If IngDisplay = MyDisplay.NOW_PROJECT Then
-                    ctrProject.Uc_DetailProject1.ChangeStatusTo(3)
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(ProjectStatus.Reserved)
                 End If
                 If IngDisplay = MyDisplay.NOW_DAY Then
                     cSetItemToList.Action.AddDayWForList(ctrDay.rlstWFor, ModRecur.MyType.GE, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowWFin)
@@ -130,7 +130,7 @@ Partial Public Class MainForm
                 cmsProject_Completed.Checked = True
 
                 For Each RLI4 In rlvRightMenu.SelectedItems
-                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI4.SubItems(0).Text.Substring(2, RLI4.SubItems(0).Text.Length - 2)), 4)
+                    cMyMethod.SaveData.UpdateProjectStatus(CInt(RLI4.SubItems(0).Text.Substring(2, RLI4.SubItems(0).Text.Length - 2)), ProjectStatus.Complete)
                     RLI4.SubItems(9).Text = "4"
                     RLI4.SubItems(9).ImageIndex = rlvRightMenu.ImageList.Images.IndexOfKey("Complete")
                     If CInt(RLI4.Tag) = -1 Then
@@ -139,7 +139,7 @@ Partial Public Class MainForm
                 Next
 
                 If IngDisplay = MyDisplay.NOW_PROJECT Then
-                    ctrProject.Uc_DetailProject1.ChangeStatusTo(4)
+                    ctrProject.Uc_DetailProject1.ChangeStatusTo(ProjectStatus.Complete)
                 End If
                 If IngDisplay = MyDisplay.NOW_DAY Then
                     cSetItemToList.Action.AddDayWForList(ctrDay.rlstWFor, ModRecur.MyType.GE, False, cMyMethod.GetData.GetCatNoByCatName("GE", ctrDay.cmbCat.Text), ctrDay.C_Calendar1.CurrentDate, pf_ShowWFin)
@@ -175,13 +175,13 @@ Partial Public Class MainForm
                 ' Tag is -1, or else its stored ARGB value.
                 If CInt(rlvRightMenu.SelectedItems(0).Tag) = -1 Then
                     Select Case CInt(rlvRightMenu.SelectedItems(0).SubItems(9).Text)
-                        Case 1
+                        Case ProjectStatus.Progress
                             ColorDialog1.Color = pf_PrjProgressColor
-                        Case 2
+                        Case ProjectStatus.Waiting
                             ColorDialog1.Color = pf_PrjWFColor
-                        Case 3
+                        Case ProjectStatus.Reserved
                             ColorDialog1.Color = pf_PrjReservedColor
-                        Case 4
+                        Case ProjectStatus.Complete
                             ColorDialog1.Color = pf_PrjCompletedColor
                     End Select
 
@@ -210,13 +210,13 @@ Partial Public Class MainForm
                     ' A status outside 1 to 4 leaves the text colour unchanged, but Tag and the
                     ' database are still reset to -1.
                     Select Case CInt(objItem.SubItems(9).Text)
-                        Case 1
+                        Case ProjectStatus.Progress
                             objItem.SubItems(1).ForeColor = pf_PrjProgressColor
-                        Case 2
+                        Case ProjectStatus.Waiting
                             objItem.SubItems(1).ForeColor = pf_PrjWFColor
-                        Case 3
+                        Case ProjectStatus.Reserved
                             objItem.SubItems(1).ForeColor = pf_PrjReservedColor
-                        Case 4
+                        Case ProjectStatus.Complete
                             objItem.SubItems(1).ForeColor = pf_PrjCompletedColor
                     End Select
                     objItem.Tag = -1

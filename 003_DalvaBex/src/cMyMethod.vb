@@ -8,10 +8,10 @@ Public NotInheritable Class cMyMethod
   ''' <remarks>Reserved.</remarks>
   Public Shared Function xUpgrading_DataFile(ByVal CheckingFile As String, ByVal CheckedDBInfo As DBInfo, Optional ByVal AskPass As Boolean = True) As Boolean
     Dim myDlg As frmDBUpgrade
-    If CDbl(CheckedDBInfo.DBVer.Trim) > CDbl("3.2") Then
+    If CDbl(CheckedDBInfo.DBVer.Trim) > CDbl(CURRENT_DB_VERSION) Then
       MsgError("Cannot open the data file." & vbCrLf & CheckingFile & vbCrLf & vbCrLf & "Please upgrade the DalvaBex.")
       Return False
-    ElseIf CDbl(CheckedDBInfo.DBVer.Trim) < CDbl("3.2") Then
+    ElseIf CDbl(CheckedDBInfo.DBVer.Trim) < CDbl(CURRENT_DB_VERSION) Then
       If CheckedDBInfo.AskPassword Then
         If Not GetData.CheckPassword(CheckedDBInfo.DBPassword, CheckedDBInfo.DBPassHint, strLng_Message(30), CheckingFile) Then
           Return False
@@ -900,7 +900,7 @@ Public NotInheritable Class cMyMethod
       mProject.PrTitle = MyPrjTitle
       mProject.PrStartDate = Now.Date
       mProject.PrEndDate = Now.Date.AddDays(intDaysFromStart)
-      mProject.PrStatus = 1
+      mProject.PrStatus = ProjectStatus.Progress
       mProject.PrProgress = 0
       mProject.AddData(True)
 

@@ -1594,13 +1594,13 @@ Public NotInheritable Class cSetItemToList
                     ' Column 9 holds the raw status number beside its icon.
                     m_item.SubItems.Add(DR("PrStatus"))
                     Select Case DR("PrStatus")
-                        Case 1
+                        Case ProjectStatus.Progress
                             m_item.SubItems(9).ImageIndex = MyList.ImageList.Images.IndexOfKey("Progress")
-                        Case 2
+                        Case ProjectStatus.Waiting
                             m_item.SubItems(9).ImageIndex = MyList.ImageList.Images.IndexOfKey("Waiting")
-                        Case 3
+                        Case ProjectStatus.Reserved
                             m_item.SubItems(9).ImageIndex = MyList.ImageList.Images.IndexOfKey("Stop")
-                        Case 4
+                        Case ProjectStatus.Complete
                             m_item.SubItems(9).ImageIndex = MyList.ImageList.Images.IndexOfKey("Complete")
                     End Select
                     m_item.SubItems(9).ImageAlignment = HorizontalAlignment.Center

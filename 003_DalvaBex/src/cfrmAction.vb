@@ -145,13 +145,13 @@ Partial Public Class cfrmAction
             Select Case cMyMethod.GetData.GetPrjStatusByPrjNo(mAction.NaPrjLinkNo)
                 Case 0 ' Not decide
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Status")
-                Case 1 ' Progress
+                Case ProjectStatus.Progress
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Progress")
-                Case 2 ' Waiting
+                Case ProjectStatus.Waiting
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Waiting")
-                Case 3 ' Stop
+                Case ProjectStatus.Reserved
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Stop")
-                Case 4 ' Completed
+                Case ProjectStatus.Complete
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Complete")
             End Select
 

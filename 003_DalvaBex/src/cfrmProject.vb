@@ -79,7 +79,7 @@ Public Class cfrmProject
         mProject.Set_m_DataByNo(MyPrjNo)
 
         ' A completed project is listed only on the second tab, every other status on the first.
-        If mProject.PrStatus = 4 Then
+        If mProject.PrStatus = ProjectStatus.Complete Then
             SetProjectPanel(2)
         Else
             SetProjectPanel(1)

@@ -182,13 +182,13 @@ Public Class cfrmWeek
             Select Case cMyMethod.GetData.GetPrjStatusByPrjNo(mAction.NaPrjLinkNo)
                 Case 0 '-- On Planing
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Status")
-                Case 1 '-- OnProgress
+                Case ProjectStatus.Progress
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Progress")
-                Case 2 '-- OnWaiting
+                Case ProjectStatus.Waiting
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Waiting")
-                Case 3 '-- Stop
+                Case ProjectStatus.Reserved
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Stop")
-                Case 4 '-- Complete
+                Case ProjectStatus.Complete
                     lblPrjStatusIcon.Image = frmIcons.imgForList.Images("Complete")
             End Select
             rlstActInPrj.SelectedItemTypeNo = C_CalWeek1.WeekSelectedTypeNo

@@ -157,12 +157,12 @@ Public Class frmDBSetting
         End If
 
         '3. Check Version
-        If CDbl(m_DBInfo.DBVer.Trim) > CDbl("3.2") Then
+        If CDbl(m_DBInfo.DBVer.Trim) > CDbl(CURRENT_DB_VERSION) Then
             ' Only version 3.2 is accepted; newer and older files are both rejected before any
             ' path is saved. Both sides go through CDbl with the same culture.
             MsgError("Cannot open the data file." & vbNewLine & Me.SelectedDBNamePath & vbNewLine & vbNewLine & "Please upgrade the DalvaBex.")
             Exit Sub
-        ElseIf CDbl(m_DBInfo.DBVer.Trim) < CDbl("3.2") Then
+        ElseIf CDbl(m_DBInfo.DBVer.Trim) < CDbl(CURRENT_DB_VERSION) Then
             '3.2 이상버젼만 가능..
             MsgNotice(strLng_Message(54))
             Exit Sub

@@ -443,25 +443,25 @@ Public Class frmPopProject
 
 
         Select Case cmbStatus.SelectedIndex + 1
-            Case 1
+            Case ProjectStatus.Progress
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Progress")
-            Case 2
+            Case ProjectStatus.Waiting
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Waiting")
-            Case 3
+            Case ProjectStatus.Reserved
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Stop")
-            Case 4
+            Case ProjectStatus.Complete
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Complete")
         End Select
 
         If btnColor.Text = Program.strLng_Project(12) Then
             Select Case cmbStatus.SelectedIndex + 1
-                Case 1
+                Case ProjectStatus.Progress
                     btnColor.BackColor = Program.pf_PrjProgressColor
-                Case 2
+                Case ProjectStatus.Waiting
                     btnColor.BackColor = Program.pf_PrjWFColor
-                Case 3
+                Case ProjectStatus.Reserved
                     btnColor.BackColor = Program.pf_PrjReservedColor
-                Case 4
+                Case ProjectStatus.Complete
                     btnColor.BackColor = Program.pf_PrjCompletedColor
             End Select
         End If
@@ -473,13 +473,13 @@ Public Class frmPopProject
     Private Sub btnColDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnColDelete.Click
         btnColor.Text = Program.strLng_Project(12)                  ' 0:Auto / 1:Setting
         Select Case cmbStatus.SelectedIndex + 1
-            Case 1
+            Case ProjectStatus.Progress
                 btnColor.BackColor = Program.pf_PrjProgressColor
-            Case 2
+            Case ProjectStatus.Waiting
                 btnColor.BackColor = Program.pf_PrjWFColor
-            Case 3
+            Case ProjectStatus.Reserved
                 btnColor.BackColor = Program.pf_PrjReservedColor
-            Case 4
+            Case ProjectStatus.Complete
                 btnColor.BackColor = Program.pf_PrjCompletedColor
         End Select
     End Sub

@@ -84,7 +84,7 @@ Public Class frmSelectItem
                         ' A row with PrStatus 4 is listed only when chkIncProject is checked. The
                         ' filter runs here rather than in SQL, so toggling the box only needs a
                         ' re-query.
-                        If DR("PrStatus") <> 4 Then
+                        If DR("PrStatus") <> ProjectStatus.Complete Then
                             listItem = rlvList.Items.Add(DR("PrTitle"))
                             listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
                             listItem.Tag = DR("PrNo")

@@ -158,16 +158,16 @@ Public Class uc_DetailProject
     ''' </summary>
     Private Sub SetStatus(ByVal MyStatus As Integer)
         Select Case MyStatus
-            Case 1 ' Progress
+            Case ProjectStatus.Progress
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Progress")
                 lblStatus.Text = strLng_ProjectStatus(1)
-            Case 2 ' Waiting
+            Case ProjectStatus.Waiting
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Waiting")
                 lblStatus.Text = strLng_ProjectStatus(2)
-            Case 3 ' Stop
+            Case ProjectStatus.Reserved
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Stop")
                 lblStatus.Text = strLng_ProjectStatus(3)
-            Case 4 ' Completed
+            Case ProjectStatus.Complete
                 lblStatusIcon.Image = frmIcons.imgForList.Images("Complete")
                 lblStatus.Text = strLng_ProjectStatus(4)
             Case Else
