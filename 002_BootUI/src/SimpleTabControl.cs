@@ -50,7 +50,7 @@ namespace Boot.UI
 			_Tabs = new SimpleTabPageCollection(this);
 			
 			InitializeComponent();
-			this.Font = new Font( "Tahoma" , (float)8 );
+			this.Font = new Font( "Tahoma" , 8 );
 			this.TabStop = true;
 			
 			selectedFont = new Font( this.Font , FontStyle.Bold );
@@ -67,9 +67,9 @@ namespace Boot.UI
 			Stream myStream = this.GetType().Assembly.GetManifestResourceStream("Boot.UI.Resources.TabIcons.bmp");
 			if (myStream!=null) 
 			{
-				Image Image1 = (Image)Image.FromStream(myStream);
-				((Bitmap)Image1).MakeTransparent( Color.White );
-				leftRightImages.Images.AddStrip(Image1);
+				Image arrowStrip = Image.FromStream(myStream);
+				((Bitmap)arrowStrip).MakeTransparent( Color.White );
+				leftRightImages.Images.AddStrip(arrowStrip);
 				myStream.Close();
 				myStream = null;
 			}

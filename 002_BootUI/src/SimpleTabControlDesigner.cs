@@ -214,7 +214,7 @@ namespace Boot.UI
 				// property grid shows the clicked page.
 				tabControl.SelectedItem = stnTabPage;
 				object[] objects = new object[1];
-				objects[0] = (object)(stnTabPage);
+				objects[0] = stnTabPage;
 				s.SetSelectedComponents(objects);
 				tabControl.Invalidate(true);
 			}

@@ -47,8 +47,8 @@ Public NotInheritable Class cMyMethod
       Dim MyStr As String = ""
 
       MyStr = MyDate.Year.ToString
-      MyStr &= Format(MyDate.Month, "00").ToString
-      MyStr &= Format(MyDate.Day, "00").ToString
+      MyStr &= Format(MyDate.Month, "00")
+      MyStr &= Format(MyDate.Day, "00")
 
       Return MyStr
     End Function
@@ -143,11 +143,11 @@ Public NotInheritable Class cMyMethod
       Dim MyStr As String = ""
 
       MyStr = MyDateTime.Year.ToString
-      MyStr &= Format(MyDateTime.Month, "00").ToString
-      MyStr &= Format(MyDateTime.Day, "00").ToString
-      MyStr &= Format(MyDateTime.Hour, "00").ToString
-      MyStr &= Format(MyDateTime.Minute, "00").ToString
-      If MySecont Then MyStr &= Format(MyDateTime.Second, "00").ToString
+      MyStr &= Format(MyDateTime.Month, "00")
+      MyStr &= Format(MyDateTime.Day, "00")
+      MyStr &= Format(MyDateTime.Hour, "00")
+      MyStr &= Format(MyDateTime.Minute, "00")
+      If MySecont Then MyStr &= Format(MyDateTime.Second, "00")
 
       Return MyStr
     End Function
@@ -217,7 +217,7 @@ Public NotInheritable Class cMyMethod
           End If
 
       End Select
-      Dim s As String = yy.ToString & Format(mm, "00").ToString & Format(dd, "00").ToString
+      Dim s As String = yy.ToString & Format(mm, "00") & Format(dd, "00")
       Return s
     End Function
 

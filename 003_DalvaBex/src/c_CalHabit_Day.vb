@@ -29,7 +29,7 @@ Public Class c_CalHabit_Day
         Set(ByVal Value As Date)
             mCurrentDate = Value
             ' An unset Date equals Nothing, the minimum date, and shows as a blank day number.
-            If Value.Date = CDate(Nothing) Then
+            If Value.Date = Nothing Then
                 lblDay.Text = ""
             Else
                 lblDay.Text = Value.Day.ToString

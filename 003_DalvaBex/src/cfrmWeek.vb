@@ -254,7 +254,7 @@ Public Class cfrmWeek
         ' The list's Tag holds the selected type number, for example "NA123". Dropping the
         ' two-letter prefix leaves 123, which is passed on as the action number. Tag is set only
         ' in the NA/WF branch of C_CalWeek1_NeedToUpdateDetails.
-        MainForm.ctrProject.SetProjectFromOutside(CInt(llblProject.Tag), CInt(rlstActInPrj.Tag.ToString.Substring(2, CInt(rlstActInPrj.Tag.ToString.Length - 2))))
+        MainForm.ctrProject.SetProjectFromOutside(CInt(llblProject.Tag), CInt(rlstActInPrj.Tag.ToString.Substring(2, rlstActInPrj.Tag.ToString.Length - 2)))
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged

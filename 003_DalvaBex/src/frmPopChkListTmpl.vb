@@ -40,7 +40,7 @@ Public Class frmPopChkListTmpl
                 For Each v As RLVItem In rlvChkList.Items
                     ' Reselects the row whose stored number matches mChkTemp.CtNo, so after an
                     ' import or rename the template just handled stays selected.
-                    If CInt(v.Tag) = CDbl(mChkTemp.CtNo.ToString) Then
+                    If CInt(v.Tag) = mChkTemp.CtNo Then
                         rlvChkList.EnsureVisible(v)
                         v.Selected = True
                         Exit For
@@ -63,7 +63,7 @@ Public Class frmPopChkListTmpl
         ' unpaired last line is skipped.
         For i As Integer = 0 To UBound(CtList) - 1 Step 2
             mItem = rlvChkDetail.Items.Add(CtList(i))
-            mItem.SubItems.Add(CtList(i + 1).ToString)
+            mItem.SubItems.Add(CtList(i + 1))
             mItem.SubItems(0).DisableCheckbox = True
         Next
         If rlvChkDetail.Items.Count > 0 Then rlvChkDetail.Items(0).Selected = True

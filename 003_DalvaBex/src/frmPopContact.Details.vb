@@ -536,7 +536,7 @@ Partial Public Class frmPopContact
         lbl = CType(sender, Label)
         ' The list's Tag holds the clicked label's name, so the row being edited is known when a
         ' title is picked.
-        Me.lvCallTitle.Tag = lbl.Name.ToString()
+        Me.lvCallTitle.Tag = lbl.Name
         ' The list opens just right of the label at 75 by 145 pixels. Its top is capped at 124, so
         ' a label at top 200 still opens the list at 124.
         Me.lvCallTitle.SetBounds(lbl.Left + lbl.Width, lbl.Top, 75, 145)

@@ -183,7 +183,7 @@ Public Class frmPopSDay
                 If DR("SiByDate") = True Then
                     ' The year is fixed at 2009 so only month and day matter; month 3, day 5 gives
                     ' "20090305" before formatting.
-                    strSdate = cMyMethod.Change.DBStrToDateStrBySystemFormat("2009" & Format(DR("SiMonth"), "00").ToString & Format(DR("SiDay"), "00").ToString, pf_nDateType.MMDD)
+                    strSdate = cMyMethod.Change.DBStrToDateStrBySystemFormat("2009" & Format(DR("SiMonth"), "00") & Format(DR("SiDay"), "00"), pf_nDateType.MMDD)
                     strName = strSdate
 
                     ' Lunar entries keep the stored month and day and only gain a label suffix.

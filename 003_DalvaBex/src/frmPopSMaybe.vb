@@ -173,7 +173,7 @@ Public Class frmPopSMaybe
         Dim iBtn As Button = CType(sender, Button)
         ' The match is on the control Name, so renaming any of Button1 to Button5 silently turns
         ' its click into a no-op.
-        Select Case iBtn.Name.ToString
+        Select Case iBtn.Name
             ' The offsets are added to the date already shown, not to today, so clicking 1Month
             ' twice moves it two months on. Button1 adds 14 days, matching the "2" put into its
             ' caption on load.

@@ -86,7 +86,7 @@ Public Class frmPopTempChkList
                 rlvChkList.Items(0).Selected = True
             Else
                 For Each Item In rlvChkList.Items
-                    If CInt(Item.Tag) = mChkTemp.CtNo.ToString Then
+                    If CInt(Item.Tag) = mChkTemp.CtNo Then
                         rlvChkList.EnsureVisible(Item)
                         Item.Selected = True
                         Exit For
@@ -117,11 +117,11 @@ Public Class frmPopTempChkList
         For i As Integer = 0 To UBound(strList) - 1 Step 2
             Item = rlvChkListItem.Items.Add(strList(i))
             Item.SubItems.Add("")
-            If strList(i + 1).ToString.Trim <> "" Then
+            If strList(i + 1).Trim <> "" Then
                 Item.SubItems(1).ImageIndex = rlvChkListItem.ImageList.Images.IndexOfKey("Note")
                 Item.SubItems(1).ImageAlignment = HorizontalAlignment.Center
             End If
-            Item.SubItems.Add(strList(i + 1).ToString)
+            Item.SubItems.Add(strList(i + 1))
         Next
 
         If rlvChkListItem.Items.Count > 0 Then

@@ -64,19 +64,19 @@ Public Class frmPopTimePicker
             ' Only the shown text depends on pf_Time24. The tags are always "00" to "23", which
             ' GetTimeFrom and GetTimeTo parse.
             For h1 = 0 To 11
-                MyItem = rlvHAMFrom.Items.Add(Format(h1, "00").ToString)
-                MyItem.Tag = Format(h1, "00").ToString
+                MyItem = rlvHAMFrom.Items.Add(Format(h1, "00"))
+                MyItem.Tag = Format(h1, "00")
 
-                MyItem = rlvHAMTo.Items.Add(Format(h1, "00").ToString)
-                MyItem.Tag = Format(h1, "00").ToString
+                MyItem = rlvHAMTo.Items.Add(Format(h1, "00"))
+                MyItem.Tag = Format(h1, "00")
             Next
 
             For h2 = 12 To 23
-                MyItem = rlvHPMFrom.Items.Add(Format(h2, "00").ToString)
-                MyItem.Tag = Format(h2, "00").ToString
+                MyItem = rlvHPMFrom.Items.Add(Format(h2, "00"))
+                MyItem.Tag = Format(h2, "00")
 
-                MyItem = rlvHPMTo.Items.Add(Format(h2, "00").ToString)
-                MyItem.Tag = Format(h2, "00").ToString
+                MyItem = rlvHPMTo.Items.Add(Format(h2, "00"))
+                MyItem.Tag = Format(h2, "00")
             Next
         Else
             ' In 12-hour style the first AM item reads "12" but stands for hour 0.
@@ -87,11 +87,11 @@ Public Class frmPopTimePicker
             MyItem.Tag = "00"
 
             For h1 = 1 To 11
-                MyItem = rlvHAMFrom.Items.Add(Format(h1, "00").ToString)
-                MyItem.Tag = Format(h1, "00").ToString
+                MyItem = rlvHAMFrom.Items.Add(Format(h1, "00"))
+                MyItem.Tag = Format(h1, "00")
 
-                MyItem = rlvHAMTo.Items.Add(Format(h1, "00").ToString)
-                MyItem.Tag = Format(h1, "00").ToString
+                MyItem = rlvHAMTo.Items.Add(Format(h1, "00"))
+                MyItem.Tag = Format(h1, "00")
             Next
 
             MyItem = rlvHPMFrom.Items.Add("12")
@@ -101,21 +101,21 @@ Public Class frmPopTimePicker
             MyItem.Tag = "12"
 
             For h2 = 1 To 11
-                MyItem = rlvHPMFrom.Items.Add(Format(h2, "00").ToString)
+                MyItem = rlvHPMFrom.Items.Add(Format(h2, "00"))
                 ' In the PM list, the displayed 1 to 11 stand for hours 13 to 23.
-                MyItem.Tag = Format(h2 + 12, "00").ToString
+                MyItem.Tag = Format(h2 + 12, "00")
 
-                MyItem = rlvHPMTo.Items.Add(Format(h2, "00").ToString)
-                MyItem.Tag = Format(h2 + 12, "00").ToString
+                MyItem = rlvHPMTo.Items.Add(Format(h2, "00"))
+                MyItem.Tag = Format(h2 + 12, "00")
             Next
         End If
 
         For mi = 0 To 55 Step 5
-            MyItem = rlvMFrom.Items.Add(Format(mi, "00").ToString)
-            MyItem.Tag = Format(mi, "00").ToString
+            MyItem = rlvMFrom.Items.Add(Format(mi, "00"))
+            MyItem.Tag = Format(mi, "00")
 
-            MyItem = rlvMTo.Items.Add(Format(mi, "00").ToString)
-            MyItem.Tag = Format(mi, "00").ToString
+            MyItem = rlvMTo.Items.Add(Format(mi, "00"))
+            MyItem.Tag = Format(mi, "00")
         Next
     End Sub
 
@@ -152,28 +152,28 @@ Public Class frmPopTimePicker
     Private Sub SetTimeFrom(ByVal MyTime As Date)
         IsInitializing = True
         If MyTime.Hour > 11 Then
-            SelectItemInList(rlvHPMFrom, Format(MyTime.Hour, "00").ToString)
+            SelectItemInList(rlvHPMFrom, Format(MyTime.Hour, "00"))
         Else
-            SelectItemInList(rlvHAMFrom, Format(MyTime.Hour, "00").ToString)
+            SelectItemInList(rlvHAMFrom, Format(MyTime.Hour, "00"))
         End If
 
-        SelectItemInList(rlvMFrom, SetMinuteByZero(Format(MyTime.Minute, "00").ToString))
+        SelectItemInList(rlvMFrom, SetMinuteByZero(Format(MyTime.Minute, "00")))
 
-        lblTimeFrom.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(MyTime.Hour, "00").ToString & ":" & Format(MyTime.Minute, "00").ToString)
+        lblTimeFrom.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(MyTime.Hour, "00") & ":" & Format(MyTime.Minute, "00"))
         IsInitializing = False
     End Sub
 
     Private Sub SetTimeTo(ByVal MyTime As Date)
         IsInitializing = True
         If MyTime.Hour > 11 Then
-            SelectItemInList(rlvHPMTo, Format(MyTime.Hour, "00").ToString)
+            SelectItemInList(rlvHPMTo, Format(MyTime.Hour, "00"))
         Else
-            SelectItemInList(rlvHAMTo, Format(MyTime.Hour, "00").ToString)
+            SelectItemInList(rlvHAMTo, Format(MyTime.Hour, "00"))
         End If
 
-        SelectItemInList(rlvMTo, SetMinuteByZero(Format(MyTime.Minute, "00").ToString))
+        SelectItemInList(rlvMTo, SetMinuteByZero(Format(MyTime.Minute, "00")))
 
-        lblTimeTo.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(MyTime.Hour, "00").ToString & ":" & Format(MyTime.Minute, "00").ToString)
+        lblTimeTo.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(MyTime.Hour, "00") & ":" & Format(MyTime.Minute, "00"))
         IsInitializing = False
     End Sub
 
@@ -233,7 +233,7 @@ Public Class frmPopTimePicker
             Dim myDate As Date
             myDate = GetTimeTo()
 
-            lblTimeTo.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(myDate.Hour, "00").ToString & ":" & Format(myDate.Minute, "00").ToString)
+            lblTimeTo.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(myDate.Hour, "00") & ":" & Format(myDate.Minute, "00"))
             ' Records the new span so later From changes keep it.
             mTimeInterval = DateDiff(DateInterval.Minute, GetTimeFrom, GetTimeTo)
         End If
@@ -270,8 +270,8 @@ Public Class frmPopTimePicker
             TimeToMyDate = GetTimeTo()
             TimeFromMyDate = GetTimeFrom()
 
-            lblTimeTo.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(TimeToMyDate.Hour, "00").ToString & ":" & Format(TimeToMyDate.Minute, "00").ToString)
-            lblTimeFrom.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(TimeFromMyDate.Hour, "00").ToString & ":" & Format(TimeFromMyDate.Minute, "00").ToString)
+            lblTimeTo.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(TimeToMyDate.Hour, "00") & ":" & Format(TimeToMyDate.Minute, "00"))
+            lblTimeFrom.Text = cMyMethod.Change.TimeStrToTimeStrByFormat(Format(TimeFromMyDate.Hour, "00") & ":" & Format(TimeFromMyDate.Minute, "00"))
         End If
     End Sub
 End Class

@@ -209,7 +209,7 @@ Public Class uc_RichTextbox
             Dim val As String = ""
             ' Finds the first line whose trimmed text is not empty. Blank and whitespace-only
             ' lines before it are skipped.
-            For i As Integer = 0 To (Me.rtbxEditer.Lines.Length.ToString - 1)
+            For i As Integer = 0 To Me.rtbxEditer.Lines.Length - 1
                 If Me.rtbxEditer.Lines(i).Trim() <> "" Then
                     StrFirstLine = Me.rtbxEditer.Lines(i).Trim
                     Exit For
