@@ -327,7 +327,6 @@ namespace Boot.UI
 					else
 						brush = new LinearGradientBrush( new Rectangle( 0 , this.PanelArea.Bottom ,  this.Width - 46 , this.TabHeight + this.UpperSpace ) ,  this.TabColor , this.TabGradientColor , LinearGradientMode.Vertical );
 				}
-				GraphicsPath path = new GraphicsPath();
 				Point[] points = new Point[5];
 				if( this._TabsLayout == TabsLayout.Top )
 				{
@@ -350,7 +349,6 @@ namespace Boot.UI
 				Pen pen = new Pen(this.BorderColor);
 				g.DrawPolygon( pen , points );
 				pen.Dispose();
-				path.Dispose();
 				brush.Dispose();
 			}
 			

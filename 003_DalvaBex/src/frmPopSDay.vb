@@ -478,7 +478,6 @@ Public Class frmPopSDay
             Exit Sub
         End Try
 
-        Dim OpenFile As String = strOpenFile
 
         Dim CONNECTION_STRING As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strOpenFile & ";Persist Security Info=False;Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD"
 
@@ -640,7 +639,6 @@ Public Class frmPopSDay
             End Try
         End If
 
-        Dim SaveFile As String = strSaveFile
 
         Dim CONNECTION_STRING As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strSaveFile & ";Persist Security Info=False;Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD"
 

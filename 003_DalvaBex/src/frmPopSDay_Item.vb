@@ -4,7 +4,6 @@ Imports VB = Microsoft.VisualBasic
 Public Class frmPopSDay_Item
     Dim EN As Integer
     Dim ItemNo As Integer
-    Dim ItemCatNo As Integer
     Event RetunItem(ByVal Mode As String, ByVal Value As Integer)
 
     ''' <summary>

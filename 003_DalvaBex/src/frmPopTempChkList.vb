@@ -307,7 +307,6 @@ Public Class frmPopTempChkList
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
 
         Dim MyOpenFileDialog As New OpenFileDialog()
-        Dim PickFilename As String
         Dim MyPath As String
         Dim MyConn As OleDb.OleDbConnection
         Dim MyCon As String
@@ -335,7 +334,6 @@ Public Class frmPopTempChkList
             Exit Sub
         End Try
 
-        PickFilename = MyPath
 
         ' This connection string must match the one in btnExport_Click, or exported files cannot
         ' be opened here.
@@ -394,7 +392,6 @@ Public Class frmPopTempChkList
         Dim MyPath As String
         Dim MySaveFileDialog As SaveFileDialog
         Dim res As DialogResult
-        Dim PickFilename As String
         Dim MyConn As OleDb.OleDbConnection
         Dim MyCon As String
         Dim MyCmd As OleDb.OleDbCommand
@@ -443,7 +440,6 @@ Public Class frmPopTempChkList
 
         End If
 
-        PickFilename = MyPath
 
         MyCon = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
         MyPath & _

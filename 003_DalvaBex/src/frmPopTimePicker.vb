@@ -58,7 +58,7 @@ Public Class frmPopTimePicker
 
     Private Sub SetTimeList()
         Dim MyItem As RLVItem
-        Dim m, h1, h2, mi As Integer
+        Dim h1, h2, mi As Integer
 
         If pf_Time24 Then
             ' Only the shown text depends on pf_Time24. The tags are always "00" to "23", which

@@ -1,5 +1,4 @@
 Public NotInheritable Class frmSplash
-    Dim Z As Byte
     Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Label1.Text = "DalvaBex II"
         Me.Label2.Text = ": 2.14 Beta"
