@@ -228,7 +228,7 @@ Public NotInheritable Class cSetItemToList
         ''' strSQL empty when it reaches AddActionsSQL.
         ''' </summary>
         Public Shared Sub AddActionsRelatedTo(ByVal MyList As RListview, ByVal RowSelection As Integer, ByVal Selection2m_Data As Boolean, ByVal RelatedType As Integer, ByVal IncludeCompleted As Boolean)
-            Dim filterLinkedProject As Integer
+            Dim filterLinkNo As Integer
             Dim m_action As RicherComponents.Controls.RichListViewNS.RLVItem
             Dim strSQL As String = ""
             Dim strToday As String = cMyMethod.Change.DateToDBStr(Now.Date)
@@ -236,7 +236,7 @@ Public NotInheritable Class cSetItemToList
             MyList.Items.Clear()
             Select Case RelatedType
                 Case 1
-                    filterLinkedProject = mProject.PrNo
+                    filterLinkNo = mProject.PrNo
                 Case 2
                     ' An action without a project has nothing related. The list stays empty and
                     ' the method returns before colouring and row selection.
@@ -244,11 +244,10 @@ Public NotInheritable Class cSetItemToList
                         MyList.OnlyRaise_NeedToUpdate()
                         Exit Sub
                     Else
-                        filterLinkedProject = mAction.NaPrjLinkNo
+                        filterLinkNo = mAction.NaPrjLinkNo
                     End If
                 Case 3
-                    ' For RelatedType 3 this variable holds a contact number.
-                    filterLinkedProject = mContact.CoNo
+                    filterLinkNo = mContact.CoNo
             End Select
 
             Select Case RelatedType
@@ -256,12 +255,12 @@ Public NotInheritable Class cSetItemToList
                     If IncludeCompleted Then
                         strSQL = "SELECT * "
                         strSQL = strSQL & "FROM ActionTable "
-                        strSQL = strSQL & " WHERE NaPrjLinkNo = " & filterLinkedProject
+                        strSQL = strSQL & " WHERE NaPrjLinkNo = " & filterLinkNo
                         strSQL = strSQL & " ORDER BY NaDueDate, NaStartTime, NaOrder"
                     Else
                         strSQL = "SELECT * "
                         strSQL = strSQL & "FROM ActionTable "
-                        strSQL = strSQL & " WHERE NaPrjLinkNo = " & filterLinkedProject
+                        strSQL = strSQL & " WHERE NaPrjLinkNo = " & filterLinkNo
                         strSQL = strSQL & " AND  NaCompleteChk = " & False
                         strSQL = strSQL & " ORDER BY NaDueDate, NaStartTime, NaOrder"
                     End If
@@ -272,7 +271,7 @@ Public NotInheritable Class cSetItemToList
                     ' The pattern expects each linked contact number wrapped in dollar signs, so
                     ' contact 1 does not match "$12$". This query ignores IncludeCompleted and
                     ' lists the latest due dates first.
-                    strSQL = strSQL & " WHERE NaContLink like '%$" & filterLinkedProject.ToString & "$%' "
+                    strSQL = strSQL & " WHERE NaContLink like '%$" & filterLinkNo.ToString & "$%' "
                     strSQL = strSQL & " ORDER BY NaDueDate DESC, NaStartTime, NaOrder"
             End Select
 

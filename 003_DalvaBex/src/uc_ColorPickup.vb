@@ -11,28 +11,28 @@ Public Class uc_ColorPickup
         For intCnt As Integer = 0 To 23
             picColor(intCnt) = New PictureBox()
         Next
-        Dim intCol As Integer
+        Dim intIndex As Integer
         Dim iPadding As Padding
-        intCol = 0
+        intIndex = 0
         ' Fills the 8 by 3 grid row by row, so a swatch's index is row * 8 + column; row 1, column
         ' 2 is picColor(10).
         For mRow As Integer = 0 To 2
             For mCol As Integer = 0 To 7
-                AddHandler picColor(intCol).MouseEnter, AddressOf ColorMouseOver
-                AddHandler picColor(intCol).MouseLeave, AddressOf ColorMouseLeave
-                AddHandler picColor(intCol).Click, AddressOf ColorMouseClick
-                picColor(intCol).Width = 20
-                picColor(intCol).Height = 20
-                TableLayoutPanel1.Controls.Add(picColor(intCol), mCol, mRow)
+                AddHandler picColor(intIndex).MouseEnter, AddressOf ColorMouseOver
+                AddHandler picColor(intIndex).MouseLeave, AddressOf ColorMouseLeave
+                AddHandler picColor(intIndex).Click, AddressOf ColorMouseClick
+                picColor(intIndex).Width = 20
+                picColor(intIndex).Height = 20
+                TableLayoutPanel1.Controls.Add(picColor(intIndex), mCol, mRow)
 
                 ' Dock Fill overrides the 20 by 20 size set above: each cell is 192 / 8 = 24 wide
                 ' and 72 / 3 = 24 high, and the 2 pixel margin on each side leaves a 20 by 20
                 ' swatch.
-                picColor(intCol).Dock = DockStyle.Fill
-                picColor(intCol).BorderStyle = Windows.Forms.BorderStyle.FixedSingle
+                picColor(intIndex).Dock = DockStyle.Fill
+                picColor(intIndex).BorderStyle = Windows.Forms.BorderStyle.FixedSingle
                 iPadding = New Padding(2, 2, 2, 2)
-                picColor(intCol).Margin = iPadding
-                intCol += 1
+                picColor(intIndex).Margin = iPadding
+                intIndex += 1
 
             Next
         Next
