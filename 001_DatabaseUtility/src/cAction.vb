@@ -379,7 +379,7 @@ Public Class cAction
         ' OleDb ignores parameter names, so this Add order must match the VALUES list exactly.
         sqlCmd.Parameters.Add("NaNo", OleDb.OleDbType.Integer).Value = m_NaNo
         sqlCmd.Parameters.Add("NaTitle", OleDb.OleDbType.VarWChar, 200).Value = m_NaTitle
-        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = 3
+        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = m_NaPriority
         sqlCmd.Parameters.Add("NaMemo", OleDb.OleDbType.VarWChar).Value = m_NaMemo
         sqlCmd.Parameters.Add("NaMemoRTF", OleDb.OleDbType.VarWChar).Value = m_NaMemoRTF
         sqlCmd.Parameters.Add("NaPrjLinkNo", OleDb.OleDbType.Integer).Value = m_NaPrjLinkNo
@@ -430,7 +430,7 @@ Public Class cAction
         sqlCmd = New OleDb.OleDbCommand(mySQL, dbCon)
 
         sqlCmd.Parameters.Add("NaTitle", OleDb.OleDbType.VarWChar, 200).Value = m_NaTitle
-        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = 3
+        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = m_NaPriority
         sqlCmd.Parameters.Add("NaMemo", OleDb.OleDbType.VarWChar).Value = m_NaMemo
         sqlCmd.Parameters.Add("NaMemoRTF", OleDb.OleDbType.VarWChar).Value = m_NaMemoRTF
         sqlCmd.Parameters.Add("NaPrjLinkNo", OleDb.OleDbType.Integer).Value = m_NaPrjLinkNo
