@@ -109,13 +109,16 @@ Public Class cChkTemp
         sqlCmd = New System.Data.OleDb.OleDbCommand(sqlText, dbCon)
         DR = sqlCmd.ExecuteReader()
 
-        If DR.Read Then
-            m_CtTitle = DR("CtTitle")
-            m_CtList = DR("CtList")
-            m_CtCat = DR("CtCat")
-        End If
-        DR.Close()
-        DR = Nothing
-        CloseDB()
+        Try
+            If DR.Read Then
+                m_CtTitle = Convert.ToString(DR("CtTitle"))
+                m_CtList = Convert.ToString(DR("CtList"))
+                m_CtCat = DR("CtCat")
+            End If
+        Finally
+            DR.Close()
+            DR = Nothing
+            CloseDB()
+        End Try
     End Sub
 End Class
