@@ -703,6 +703,7 @@ End Sub
       sqlCmd.Parameters.Add("NaContLink", OleDbType.VarWChar).Value = NewLink
       sqlCmd.ExecuteNonQuery()
      End While
+    DR.Close()
     'Project Table
     mySql = "SELECT * "
     mySql = mySql & "FROM ProjectTable"
@@ -722,6 +723,7 @@ End Sub
       sqlCmd.Parameters.Add("PrContLink", OleDbType.VarWChar).Value = NewLink
       sqlCmd.ExecuteNonQuery()
     End While
+    DR.Close()
 
     'Delete Record From Contact
     mySql = "DELETE * FROM ContactTable WHERE CoNo = " & DelNo
@@ -866,6 +868,7 @@ End Sub
         ImgStream = New MemoryStream(ImgBytes)
           pbBox.Image = Image.FromStream(ImgStream)
       End If
+    DR.Close()
     CloseDB()
   End Sub
   ''' <summary>
