@@ -133,7 +133,8 @@ Public Class cInbox
 
     ''' <summary>
     ''' IbNo is set before the query, so if no row matches, the object has the new number but keeps
-    ''' its old field values. A NULL column fails when assigned to these fields.
+    ''' its old field values. A NULL memo, RTF or attachment column loads as an empty string; a NULL
+    ''' date or check column fails when assigned to these fields.
     ''' </summary>
     Public Sub Set_m_DataByNo(ByVal MyNo As Integer)
         m_IbNo = MyNo
@@ -148,9 +149,9 @@ Public Class cInbox
         If DR.Read Then
             m_IbCollectDate = DR("IbCollectDate")
 
-            m_IbMemo = DR("IbMemo")
-            m_IbMemoRTF = DR("IbMemoRTF")
-            m_IbAttachLink = DR("IbAttachLink")
+            m_IbMemo = DR("IbMemo").ToString()
+            m_IbMemoRTF = DR("IbMemoRTF").ToString()
+            m_IbAttachLink = DR("IbAttachLink").ToString()
             m_IbPrivateChk = DR("IbPrivateChk")
 
         End If
