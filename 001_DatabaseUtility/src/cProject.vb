@@ -263,7 +263,7 @@ Public Class cProject
         sql = "UPDATE  ProjectTable  " _
         & " SET PrCreateDate= ?, PRTitle= ?, PRParent= ?, PRStatus= ?, PRProgress= ?, PRAutoCalc= ?, " _
         & "PRMemo= ?, PRMemoRTF= ?, PROutcome= ?, PROutcomeRTF= ?, PRCat= ?, PRStartDate= ?, PREndDate= ?, PROrder= ?, " _
-        & "PRColor= ?, PRContLink= ?, PRAttachLink= ?, PRPrivateChk= ?, PrActTotal= ?, PrActCompleted= ? WHERE PrNo =" & m_PrNo
+        & "PRColor= ?, PRContLink= ?, PRAttachLink= ?, PRPrivateChk= ?, PrActTotal= PrActTotal + ?, PrActCompleted= PrActCompleted + ? WHERE PrNo =" & m_PrNo
 
 
         sqlCmd = New OleDb.OleDbCommand(sql, dbCon)
