@@ -168,20 +168,23 @@ Public Class cSMaybe
         sqlCmd = New OleDbCommand(sqlstr, dbCon)
 
         DR = sqlCmd.ExecuteReader
-        If DR.Read Then
-            ' CStr and CBool raise on DBNull, so every column read here must hold a value.
-            m_SmCreateDate = CStr(DR("SmCreateDate"))
-            m_SmCat = CInt(DR("SmCat"))
-            m_SmMemo = CStr(DR("SmMemo"))
-            m_SmMemoRTF = CStr(DR("SmMemoRTF"))
-            m_SmRemindChk = CBool(DR("SmRemindChk"))
-            m_SmRemindDate = CStr(DR("SmRemindDate"))
-            m_SmAttachLink = CStr(DR("SmAttachLink"))
-            m_SmPrivateChk = CBool(DR("SmPrivateChk"))
-        End If
-        DR.Close()
-        DR = Nothing
-        CloseDB()
+        Try
+            If DR.Read Then
+                ' CStr and CBool raise on DBNull, so every column read here must hold a value.
+                m_SmCreateDate = CStr(DR("SmCreateDate"))
+                m_SmCat = CInt(DR("SmCat"))
+                m_SmMemo = CStr(DR("SmMemo"))
+                m_SmMemoRTF = CStr(DR("SmMemoRTF"))
+                m_SmRemindChk = CBool(DR("SmRemindChk"))
+                m_SmRemindDate = CStr(DR("SmRemindDate"))
+                m_SmAttachLink = CStr(DR("SmAttachLink"))
+                m_SmPrivateChk = CBool(DR("SmPrivateChk"))
+            End If
+        Finally
+            DR.Close()
+            DR = Nothing
+            CloseDB()
+        End Try
 
     End Sub
 
