@@ -11,7 +11,9 @@ Module modINI
             Else
                 FileName = IniFile
             End If
-            WritePrivateProfileString(Section, Key, Value, FileName)
+            If WritePrivateProfileString(Section, Key, Value, FileName) = 0 Then
+                MsgBox("INI File Saving Error!")
+            End If
         Catch ex As Exception
             MsgBox("INI File Saving Error!")
         End Try
