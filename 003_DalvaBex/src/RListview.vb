@@ -596,6 +596,8 @@ Public Class RListview : Inherits RichListView
 
                     updateActionChk(True)
                 ElseIf args.NewCheckValue.ToString = "Unchecked" Then
+                    args.Item.SubItems(2).ForeColor = Me.ForeColor
+                    args.Item.SubItems(4).ForeColor = Me.ForeColor
                     If pf_StrikeoutLine Then
                         args.Item.SubItems(2).Font = New Font(Me.Font, Me.Font.Style Or FontStyle.Regular)
                         args.Item.SubItems(4).Font = New Font(Me.Font, Me.Font.Style Or FontStyle.Regular)
@@ -614,6 +616,8 @@ Public Class RListview : Inherits RichListView
 
                     UpdateLinkChk(True)
                 ElseIf args.NewCheckValue.ToString = "Unchecked" Then
+                    args.Item.SubItems(2).ForeColor = Me.ForeColor
+                    args.Item.SubItems(4).ForeColor = Me.ForeColor
                     If pf_StrikeoutLine Then
                         args.Item.SubItems(2).Font = New Font(Me.Font, Me.Font.Style Or FontStyle.Regular)
                         args.Item.SubItems(4).Font = New Font(Me.Font, Me.Font.Style Or FontStyle.Regular)
