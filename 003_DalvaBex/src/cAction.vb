@@ -445,7 +445,7 @@ Public Class cAction
         sqlCmd = New OleDb.OleDbCommand(Sql, dbCon)
         sqlCmd.Parameters.Add("NaNo", OleDb.OleDbType.Integer).Value = Me.m_NaNo
         sqlCmd.Parameters.Add("NaTitle", OleDb.OleDbType.VarWChar, 200).Value = Me.m_NaTitle
-        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = 3
+        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = Me.m_NaPriority
         sqlCmd.Parameters.Add("NaMemo", OleDb.OleDbType.VarWChar).Value = Me.m_NaMemo
         sqlCmd.Parameters.Add("NaMemoRTF", OleDb.OleDbType.VarWChar).Value = Me.m_NaMemoRTF
         sqlCmd.Parameters.Add("NaPrjLinkNo", OleDb.OleDbType.Integer).Value = Me.m_NaPrjLinkNo
@@ -510,7 +510,7 @@ Public Class cAction
         ' As in AddData, this expects the caller to have opened dbCon.
         sqlCmd = New OleDb.OleDbCommand(Sql, dbCon)
         sqlCmd.Parameters.Add("NaTitle", OleDb.OleDbType.VarWChar, 200).Value = Me.m_NaTitle
-        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = 3
+        sqlCmd.Parameters.Add("NaPriority", OleDb.OleDbType.Integer).Value = Me.m_NaPriority
         sqlCmd.Parameters.Add("NaMemo", OleDb.OleDbType.VarWChar).Value = Me.m_NaMemo
         sqlCmd.Parameters.Add("NaMemoRTF", OleDb.OleDbType.VarWChar).Value = Me.m_NaMemoRTF
         sqlCmd.Parameters.Add("NaPrjLinkNo", OleDb.OleDbType.Integer).Value = Me.m_NaPrjLinkNo
