@@ -839,6 +839,7 @@ Public Class cContact
             sqlCmd.Parameters.Add("NaContLink", OleDbType.VarWChar).Value = TmpStr2
             sqlCmd.ExecuteNonQuery()
         End While
+        DR.Close()
         ' Action에서 Contact 지우는 부분 끝
 
         ' Project에서 Contact 지우기
@@ -860,6 +861,8 @@ Public Class cContact
             sqlCmd.Parameters.Add("PrContLink", OleDbType.VarWChar).Value = TmpStr2
             sqlCmd.ExecuteNonQuery()
         End While
+        DR.Close()
+        DR = Nothing
         '프로젝트에서 지우는 부분 끝
 
         strSQL = "DELETE * FROM ContactTable WHERE CoNo = " & DelNo
@@ -1036,6 +1039,8 @@ Public Class cContact
             ' long as the image is in use.
             pbBox.Image = Image.FromStream(ms)
         End If
+        DR.Close()
+        DR = Nothing
         CloseDB()
 
     End Sub
