@@ -139,28 +139,32 @@ Public Class cInbox
 
         OpenDB()
 
-        Dim strSQL As String = "SELECT * FROM InboxTable "
-        strSQL &= "WHERE IbNo = " & m_IbNo
+        Try
+            Dim strSQL As String = "SELECT * FROM InboxTable "
+            strSQL &= "WHERE IbNo = " & m_IbNo
 
-        sqlCmd = New OleDb.OleDbCommand(strSQL, dbCon)
-        DR = sqlCmd.ExecuteReader
+            sqlCmd = New OleDb.OleDbCommand(strSQL, dbCon)
+            DR = sqlCmd.ExecuteReader
 
-        If DR.Read Then
+            If DR.Read Then
 
-            m_IbCollectDate = DR("IbCollectDate")
-            m_IbMemo = DR("IbMemo")
-            m_IbMemoRTF = DR("IbMemoRTF")
-            m_IbAttachLink = DR("IbAttachLink")
-            m_IbPrivateChk = DR("IbPrivateChk")
+                m_IbCollectDate = DR("IbCollectDate")
+                m_IbMemo = DR("IbMemo").ToString()
+                m_IbMemoRTF = DR("IbMemoRTF").ToString()
+                m_IbAttachLink = DR("IbAttachLink").ToString()
+                m_IbPrivateChk = DR("IbPrivateChk")
 
-        Else
-            MsgError(strLng_Message(MsgReturnNo.msgReturn46))
-        End If
+            Else
+                MsgError(strLng_Message(MsgReturnNo.msgReturn46))
+            End If
+        Finally
+            If DR IsNot Nothing Then
+                DR.Close()
+                DR = Nothing
+            End If
 
-        DR.Close()
-        DR = Nothing
-
-        CloseDB()
+            CloseDB()
+        End Try
 
     End Sub
 
