@@ -233,7 +233,13 @@ Public NotInheritable Class cMyMethod
                                     ByVal dd As Integer, _
                                     ByVal MyType As Integer) As Date
 
-      Dim KorraLuar As New System.Globalization.KoreanLunisolarCalendar
+      Dim KorraLuar As System.Globalization.EastAsianLunisolarCalendar
+      Select Case MyType
+        Case 1 : KorraLuar = New System.Globalization.ChineseLunisolarCalendar
+        Case 2 : KorraLuar = New System.Globalization.JapaneseLunisolarCalendar
+        Case 4 : KorraLuar = New System.Globalization.TaiwanLunisolarCalendar
+        Case Else : KorraLuar = New System.Globalization.KoreanLunisolarCalendar
+      End Select
       Dim leap As Integer
       Dim ChgLeap As Boolean = False
       Dim ChgYY As Integer = yy
@@ -802,12 +808,13 @@ Public NotInheritable Class cMyMethod
                                          ByVal RightPasswordHint As String, _
                                          ByVal EnterPassMsg As String, _
                                          ByVal DBName As String) As Boolean
-      Dim myDlg As New frmLogin(RightPassword, RightPasswordHint, EnterPassMsg, DBName)
-      If myDlg.ShowDialog() = DialogResult.OK Then
-        Return True
-      Else
-        Return False
-      End If
+      Using myDlg As New frmLogin(RightPassword, RightPasswordHint, EnterPassMsg, DBName)
+        If myDlg.ShowDialog() = DialogResult.OK Then
+          Return True
+        Else
+          Return False
+        End If
+      End Using
     End Function
 
     ''' <summary>Get Preference from Ini.</summary>
