@@ -276,8 +276,8 @@ Public Class cProject
                   "PRContLink= ?, " & _
                   "PRAttachLink= ?, " & _
                   "PRPrivateChk= ?, " & _
-                  "PrActTotal= ?, " & _
-                  "PrActCompleted= ? " & _
+                  "PrActTotal= PrActTotal + ?, " & _
+                  "PrActCompleted= PrActCompleted + ? " & _
                   "WHERE PrNo =" & m_PrNo
 
         sqlCmd = New OleDb.OleDbCommand(strSQL, dbCon)
@@ -300,8 +300,8 @@ Public Class cProject
         sqlCmd.Parameters.Add("PrContLink", OleDb.OleDbType.VarWChar).Value = m_PrContLink
         sqlCmd.Parameters.Add("PrAttachLink", OleDb.OleDbType.VarWChar).Value = m_PrAttachLink
         sqlCmd.Parameters.Add("PrPrivateChk", OleDb.OleDbType.Boolean).Value = m_PrPrivateChk
-        ' Every update writes 0 to both counters, whatever the table held. The class keeps no
-        ' value for them that it could send back.
+        ' Both counters are sent 0, which is added to what the table holds, so they keep their
+        ' values. The class keeps no value for them that it could send back.
         sqlCmd.Parameters.Add("PrActTotal", OleDb.OleDbType.Integer).Value = 0
         sqlCmd.Parameters.Add("PrActCompleted", OleDb.OleDbType.Integer).Value = 0
 
@@ -326,7 +326,7 @@ Public Class cProject
         strSQL = "DELETE * "
         strSQL &= "FROM ActionTable  WHERE NaPrjLinkNo = " & DelNo
         sqlCmd = New OleDb.OleDbCommand(strSQL, dbCon)
-        DR = sqlCmd.ExecuteReader
+        sqlCmd.ExecuteNonQuery()
 
         Call CloseDB()
 
