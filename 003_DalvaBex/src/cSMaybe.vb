@@ -179,28 +179,31 @@ Public Class cSMaybe
         m_SmNo = MyNo
         Dim SqlState As String
         OpenDB()
-        SqlState = "SELECT * FROM SMaybeTable "
-        SqlState = SqlState & "WHERE SmNo = ?"
-        sqlCmd = New System.Data.OleDb.OleDbCommand(SqlState, dbCon)
-        sqlCmd.Parameters.Add("SmNo", OleDb.OleDbType.Integer).Value = m_SmNo
-        DR = sqlCmd.ExecuteReader
-        If DR.Read() Then
-            m_SmCreateDate = CStr(DR("SmCreateDate"))
-            m_SmCat = CInt(DR("SmCat"))
-            m_SmMemo = CStr(DR("SmMemo"))
-            m_SmMemoRTF = CStr(DR("SmMemoRTF"))
-            m_SmRemindChk = CBool(DR("SmRemindChk"))
-            m_SmRemindDate = CStr(DR("SmRemindDate"))
-            m_SmAttachLink = CStr(DR("SmAttachLink"))
-            m_SmPrivateChk = CBool(DR("SmPrivateChk"))
-        Else
-            ' No row has this number. An error is shown, and nothing is thrown.
-            MsgError(strLng_Message(46))
-        End If
-        ' The reader is closed before the connection is closed.
-        DR.Close()
-        DR = Nothing
-        CloseDB()
+        Try
+            SqlState = "SELECT * FROM SMaybeTable "
+            SqlState = SqlState & "WHERE SmNo = ?"
+            sqlCmd = New System.Data.OleDb.OleDbCommand(SqlState, dbCon)
+            sqlCmd.Parameters.Add("SmNo", OleDb.OleDbType.Integer).Value = m_SmNo
+            DR = sqlCmd.ExecuteReader
+            If DR.Read() Then
+                m_SmCreateDate = CStr(DR("SmCreateDate"))
+                m_SmCat = CInt(DR("SmCat"))
+                m_SmMemo = CStr(DR("SmMemo"))
+                m_SmMemoRTF = CStr(DR("SmMemoRTF"))
+                m_SmRemindChk = CBool(DR("SmRemindChk"))
+                m_SmRemindDate = CStr(DR("SmRemindDate"))
+                m_SmAttachLink = CStr(DR("SmAttachLink"))
+                m_SmPrivateChk = CBool(DR("SmPrivateChk"))
+            Else
+                ' No row has this number. An error is shown, and nothing is thrown.
+                MsgError(strLng_Message(46))
+            End If
+        Finally
+            ' The reader is closed before the connection is closed.
+            If DR IsNot Nothing Then DR.Close()
+            DR = Nothing
+            CloseDB()
+        End Try
     End Sub
 #End Region
 
