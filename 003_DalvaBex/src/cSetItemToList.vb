@@ -1069,6 +1069,8 @@ Public NotInheritable Class cSetItemToList
                         End If
                     End If
                 Loop
+                DR.Close()
+                DR = Nothing
             End If
 
             strSQL = "SELECT * "
