@@ -184,7 +184,9 @@ Public NotInheritable Class cSetLst
         End Select
         ' The due column is sized to the chosen date pattern plus 8 pixels of padding, so it is
         ' exactly as wide as one date.
-        MyList.Columns(4).Width = CInt(MyList.CreateGraphics.MeasureString(strFormat, MyList.Font).Width + 8)
+        Using g As Graphics = MyList.CreateGraphics
+            MyList.Columns(4).Width = CInt(g.MeasureString(strFormat, MyList.Font).Width + 8)
+        End Using
 
         ' The match on the name "Action" must equal the name given in AddActionListCols. If it
         ' does not, the fill column counts its own width and shrinks on every resize.
@@ -475,6 +477,16 @@ End Sub
 #End Region
 
 #Region "Set List Item Color"
+    Private Shared ReadOnly mStrikeoutFonts As New Dictionary(Of Font, Font)
+    Private Shared Function GetStrikeoutFont(ByVal baseFont As Font) As Font
+        Dim f As Font = Nothing
+        If Not mStrikeoutFonts.TryGetValue(baseFont, f) Then
+            f = New Font(baseFont, baseFont.Style Or FontStyle.Strikeout)
+            mStrikeoutFonts.Add(CType(baseFont.Clone(), Font), f)
+        End If
+        Return f
+    End Function
+
     ''Set List Color With Use Action Color
     Public Shared Sub SetListColorWithActionColor(ByVal MyList As RListview, ByVal MyDate As Date)
         ' Due dates are compared as text against this string. This gives the right order only if
@@ -498,8 +510,8 @@ End Sub
                         If pf_StrikeoutLine Then
                             ' Each font is built from the list font, keeping its style and adding
                             ' Strikeout, so bold or italic list fonts stay that way.
-                            MyItem.SubItems(2).Font = New Font(MyList.Font, MyList.Font.Style Or FontStyle.Strikeout)
-                            MyItem.SubItems(4).Font = New Font(MyList.Font, MyList.Font.Style Or FontStyle.Strikeout)
+                            MyItem.SubItems(2).Font = GetStrikeoutFont(MyList.Font)
+                            MyItem.SubItems(4).Font = GetStrikeoutFont(MyList.Font)
                         End If
                     Else
                         ' An empty due key means no due date. It is tested first so that it never
@@ -527,7 +539,7 @@ End Sub
                 Case "SM"
                     ' Someday items change colour only when their date falls before the reference
                     ' date. Otherwise they keep their current colour.
-                    If MyItem.SubItems(3).Text < MyDateStr Then
+                    If MyItem.SubItems(3).Text <> "" AndAlso MyItem.SubItems(3).Text < MyDateStr Then
                         MyItem.SubItems(2).ForeColor = pf_PastDateColor
                         MyItem.SubItems(4).ForeColor = pf_PastDateColor
                     End If
@@ -565,8 +577,8 @@ End Sub
                         MyItem.SubItems(2).ForeColor = pf_CompleteColor
                         MyItem.SubItems(4).ForeColor = pf_CompleteColor
                         If pf_StrikeoutLine Then
-                            MyItem.SubItems(2).Font = New Font(MyList.Font, MyList.Font.Style Or FontStyle.Strikeout)
-                            MyItem.SubItems(4).Font = New Font(MyList.Font, MyList.Font.Style Or FontStyle.Strikeout)
+                            MyItem.SubItems(2).Font = GetStrikeoutFont(MyList.Font)
+                            MyItem.SubItems(4).Font = GetStrikeoutFont(MyList.Font)
                         End If
                     End If
             End Select
