@@ -224,57 +224,60 @@ Public Class c_CalHabit
 
         OpenDB()
         Dim strSQL As String
+        Try
+            For hi As Integer = 0 To ch.Length - 1
+                strSQL = "SELECT * FROM HabitItemTable "
+                strSQL = strSQL & "WHERE HiLinkNo = ?"
+                strSQL = strSQL & " AND HiTitleNo = ?"
+                strSQL = strSQL & " AND HiDate like ? "
+                strSQL = strSQL & " ORDER BY HiDate"
 
-        For hi As Integer = 0 To ch.Length - 1
-            strSQL = "SELECT * FROM HabitItemTable "
-            strSQL = strSQL & "WHERE HiLinkNo = ?"
-            strSQL = strSQL & " AND HiTitleNo = ?"
-            strSQL = strSQL & " AND HiDate like ? "
-            strSQL = strSQL & " ORDER BY HiDate"
 
+                sqlCmd = New System.Data.OleDb.OleDbCommand(strSQL, dbCon)
+                sqlCmd.Parameters.AddWithValue("?", mCheckList.HbNo)
+                sqlCmd.Parameters.AddWithValue("?", ch(hi).intTitleNo)
+                ' OLE DB binds "?" by position, so these three parameters must stay in the same order
+                ' as the placeholders. With year 2021 and month "03", the pattern is "%202103%".
+                sqlCmd.Parameters.AddWithValue("?", "%" & udYear.Value.ToString() & cmbMonth.Text & "%")
+                DR = sqlCmd.ExecuteReader()
+                Do While DR.Read()
+                    For ci As Integer = 0 To 41
+                        If Me.cDay(ci).CurrentDate <> Nothing Then
+                            ' This assumes HiDate holds a four-digit year and a two-digit month, with
+                            ' the day at positions 6-7. For example, "20210315" gives day 15. The LIKE
+                            ' pattern and the string compare against sToday rely on the same layout.
+                            If Me.cDay(ci).CurrentDate.Day = CInt(DR("HiDate").ToString().Substring(6, 2)) Then
+                                Me.cDay(ci).AddItem(CStr(DR("HiDate")), ch(hi).intTitleNo, ch(hi).strTitleText, CBool(DR("HiCheck")))
+                                ' The selected date gets a border only when it has a loaded item,
+                                ' because DrawCalendar clears the border on every cell.
+                                If Me.cDay(ci).CurrentDate.Date = Me.mCurrentDate.Date Then
+                                    Me.cDay(ci).SelectBorder = True
+                                End If
 
-            sqlCmd = New System.Data.OleDb.OleDbCommand(strSQL, dbCon)
-            sqlCmd.Parameters.AddWithValue("?", mCheckList.HbNo)
-            sqlCmd.Parameters.AddWithValue("?", ch(hi).intTitleNo)
-            ' OLE DB binds "?" by position, so these three parameters must stay in the same order
-            ' as the placeholders. With year 2021 and month "03", the pattern is "%202103%".
-            sqlCmd.Parameters.AddWithValue("?", "%" & udYear.Value.ToString() & cmbMonth.Text & "%")
-            DR = sqlCmd.ExecuteReader()
-            Do While DR.Read()
-                For ci As Integer = 0 To 41
-                    If Me.cDay(ci).CurrentDate <> Nothing Then
-                        ' This assumes HiDate holds a four-digit year and a two-digit month, with
-                        ' the day at positions 6-7. For example, "20210315" gives day 15. The LIKE
-                        ' pattern and the string compare against sToday rely on the same layout.
-                        If Me.cDay(ci).CurrentDate.Day = CInt(DR("HiDate").ToString().Substring(6, 2)) Then
-                            Me.cDay(ci).AddItem(CStr(DR("HiDate")), ch(hi).intTitleNo, ch(hi).strTitleText, CBool(DR("HiCheck")))
-                            ' The selected date gets a border only when it has a loaded item,
-                            ' because DrawCalendar clears the border on every cell.
-                            If Me.cDay(ci).CurrentDate.Date = Me.mCurrentDate.Date Then
-                                Me.cDay(ci).SelectBorder = True
+                                ' Days after today are disabled. This is a string comparison, so it
+                                ' only orders dates correctly when both sides use the same fixed-width
+                                ' format.
+                                If DR("HiDate").ToString() > sToday Then
+                                    Me.cDay(ci).Enabled = False '비활성화
+                                Else
+                                    Me.cDay(ci).Enabled = True '활성화
+                                End If
+                                ' Each row fills at most one cell, the cell whose day matches.
+                                Exit For
                             End If
-
-                            ' Days after today are disabled. This is a string comparison, so it
-                            ' only orders dates correctly when both sides use the same fixed-width
-                            ' format.
-                            If DR("HiDate").ToString() > sToday Then
-                                Me.cDay(ci).Enabled = False '비활성화
-                            Else
-                                Me.cDay(ci).Enabled = True '활성화
-                            End If
-                            ' Each row fills at most one cell, the cell whose day matches.
-                            Exit For
                         End If
-                    End If
-                Next
+                    Next
 
 
-            Loop
+                Loop
+                DR.Close()
 
-        Next
-        DR.Close()
-        DR = Nothing
-        CloseDB()
+            Next
+        Finally
+            If DR IsNot Nothing Then DR.Close()
+            DR = Nothing
+            CloseDB()
+        End Try
     End Sub
 
     Private Sub udYear_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udYear.ValueChanged
