@@ -347,7 +347,9 @@ Public Class c_Calendar
             SelRec.Width = Me.tlpCalendar.Width - 1
             SelRec.Height = lblDay(SelArray).Height + 1
         End If
-        e.Graphics.DrawRectangle(New Pen(Color.Red, 1), SelRec)
+        Using selPen As New Pen(Color.Red, 1)
+            e.Graphics.DrawRectangle(selPen, SelRec)
+        End Using
     End Sub
 
     Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevious.Click
