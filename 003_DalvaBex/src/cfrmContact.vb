@@ -143,6 +143,7 @@ Public Class cfrmContact
                     Me.cmbCat.Text = Me.cmbCat.Tag
                     IsInitializing = False
                 End If
+                frmC.Dispose()
 
             Else
                 Me.cmbCat.Tag = Me.cmbCat.Text
