@@ -145,61 +145,62 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
-
-        Do While DR.Read = True
-            ' In hide-private mode an action is left out when it is private itself or when it
-            ' links to a private project. A link number of 0 means no project and skips the
-            ' lookup.
-            If p_HidePrivateCurrent = True And DR("NaPrivateChk") = True Then Continue Do
-            If p_HidePrivateCurrent = True And DR("NaPrjLinkNo") <> 0 Then
-                If cMyMethod.GetData.GetPrjPrivateByPrjNo(CInt(DR("NaPrjLinkNo"))) = True Then Continue Do
-            End If
-
-            ' The hidden ID column holds a two-letter type prefix plus the row number, so items
-            ' from different tables stay apart even when their numbers match.
-            NRItem = Me.RListview1.Items.Add("NA" & DR("NaNo").ToString)
-            ' Context 12 uses the Tel icons and shows the bare title; timed actions get their
-            ' start time in front of the title.
-            If DR("NaContext") = 12 Then
-                NRItem.SubItems.Add(DR("NaTitle"))
-                If DR("NaRepChk") = True Then
-                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("TelR")
-                Else
-                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Tel")
+        Try
+            Do While DR.Read = True
+                ' In hide-private mode an action is left out when it is private itself or when it
+                ' links to a private project. A link number of 0 means no project and skips the
+                ' lookup.
+                If p_HidePrivateCurrent = True And DR("NaPrivateChk") = True Then Continue Do
+                If p_HidePrivateCurrent = True And DR("NaPrjLinkNo") <> 0 Then
+                    If cMyMethod.GetData.GetPrjPrivateByPrjNo(CInt(DR("NaPrjLinkNo"))) = True Then Continue Do
                 End If
-            ElseIf DR("NaTimedChk") = True Then
-                NRItem.SubItems.Add(cMyMethod.Change.TimeStrToTimeStrByFormat(CStr(DR("NaStartTime"))) & " " & DR("NaTitle"))
-                If DR("NaRepChk") = True Then
-                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ActionTR")
+
+                ' The hidden ID column holds a two-letter type prefix plus the row number, so items
+                ' from different tables stay apart even when their numbers match.
+                NRItem = Me.RListview1.Items.Add("NA" & DR("NaNo").ToString)
+                ' Context 12 uses the Tel icons and shows the bare title; timed actions get their
+                ' start time in front of the title.
+                If DR("NaContext") = 12 Then
+                    NRItem.SubItems.Add(DR("NaTitle"))
+                    If DR("NaRepChk") = True Then
+                        NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("TelR")
+                    Else
+                        NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Tel")
+                    End If
+                ElseIf DR("NaTimedChk") = True Then
+                    NRItem.SubItems.Add(cMyMethod.Change.TimeStrToTimeStrByFormat(CStr(DR("NaStartTime"))) & " " & DR("NaTitle"))
+                    If DR("NaRepChk") = True Then
+                        NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ActionTR")
+                    Else
+                        NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ActionT")
+                    End If
                 Else
-                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ActionT")
+                    NRItem.SubItems.Add(DR("NaTitle"))
+                    If DR("NaRepChk") = True Then
+                        NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ActionR")
+                    Else
+                        NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Action")
+                    End If
                 End If
-            Else
-                NRItem.SubItems.Add(DR("NaTitle"))
-                If DR("NaRepChk") = True Then
-                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ActionR")
-                Else
-                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Action")
+
+                ' Subitems must be added in column order: Item, Private, Date, Type. This empty cell
+                ' exists so the lock image has column 2 to sit in.
+                NRItem.SubItems.Add("")
+
+                If DR("NaPrivateChk") = True Then
+                    NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
+                    NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
                 End If
-            End If
 
-            ' Subitems must be added in column order: Item, Private, Date, Type. This empty cell
-            ' exists so the lock image has column 2 to sit in.
-            NRItem.SubItems.Add("")
-
-            If DR("NaPrivateChk") = True Then
-                NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
-                NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
-            End If
-
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NaDueDate").ToString, pf_nDateType.YYYYMMDD))
-            NRItem.SubItems.Add(strLng_General(5))   'NextAction 
-        Loop
-
-        ' Every search reuses the shared DR and sqlCmd fields, so the reader is closed here before
-        ' the next search assigns a new one on dbCon.
-        DR.Close()
-        DR = Nothing
+                NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("NaDueDate").ToString, pf_nDateType.YYYYMMDD))
+                NRItem.SubItems.Add(strLng_General(5))   'NextAction 
+            Loop
+        Finally
+            ' Every search reuses the shared DR and sqlCmd fields, so the reader is closed here
+            ' before the next search assigns a new one on dbCon.
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub SearchProject(ByVal strFind As String)
         Dim sqlString As String = ""
@@ -213,24 +214,25 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
+        Try
+            Do While DR.Read = True
+                If p_HidePrivateCurrent = True And DR("PrPrivateChk") = True Then Continue Do
+                NRItem = Me.RListview1.Items.Add("PR" & DR("PrNo").ToString)
+                NRItem.SubItems.Add(DR("PrTitle"))
+                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Project")
+                NRItem.SubItems.Add("")
 
-        Do While DR.Read = True
-            If p_HidePrivateCurrent = True And DR("PrPrivateChk") = True Then Continue Do
-            NRItem = Me.RListview1.Items.Add("PR" & DR("PrNo").ToString)
-            NRItem.SubItems.Add(DR("PrTitle"))
-            NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Project")
-            NRItem.SubItems.Add("")
-
-            If DR("PrPrivateChk") = True Then
-                NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
-                NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
-            End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrStartDate").ToString, pf_nDateType.YYYYMMDD))
-            NRItem.SubItems.Add(strLng_General(6))   'Project
-        Loop
-
-        DR.Close()
-        DR = Nothing
+                If DR("PrPrivateChk") = True Then
+                    NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
+                    NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
+                End If
+                NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("PrStartDate").ToString, pf_nDateType.YYYYMMDD))
+                NRItem.SubItems.Add(strLng_General(6))   'Project
+            Loop
+        Finally
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub SearchContact(ByVal strFind As String)
         Dim sqlString As String = ""
@@ -245,28 +247,29 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
-
-        Do While DR.Read = True
-            If p_HidePrivateCurrent = True And DR("CoPrivateChk") = True Then Continue Do
-            NRItem = Me.RListview1.Items.Add("CO" & DR("CoNo").ToString)
-            NRItem.SubItems.Add(DR("CoShownName"))
-            If DR("CoPicture") = False Then
-                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Contact")
-            Else
-                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ContPhoto")
-            End If
-            NRItem.SubItems.Add("")
-            If DR("CoPrivateChk") = True Then
-                NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
-                NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
-            End If
-            ' Contacts have no date; the empty cell keeps the type name in column 4.
-            NRItem.SubItems.Add("")
-            NRItem.SubItems.Add(strLng_General(9))   'Contact
-        Loop
-
-        DR.Close()
-        DR = Nothing
+        Try
+            Do While DR.Read = True
+                If p_HidePrivateCurrent = True And DR("CoPrivateChk") = True Then Continue Do
+                NRItem = Me.RListview1.Items.Add("CO" & DR("CoNo").ToString)
+                NRItem.SubItems.Add(DR("CoShownName"))
+                If DR("CoPicture") = False Then
+                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Contact")
+                Else
+                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("ContPhoto")
+                End If
+                NRItem.SubItems.Add("")
+                If DR("CoPrivateChk") = True Then
+                    NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
+                    NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
+                End If
+                ' Contacts have no date; the empty cell keeps the type name in column 4.
+                NRItem.SubItems.Add("")
+                NRItem.SubItems.Add(strLng_General(9))   'Contact
+            Loop
+        Finally
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub SearchNote(ByVal strFind As String)
         Dim sqlString As String = ""
@@ -282,23 +285,24 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
-
-        Do While DR.Read = True
-            If p_HidePrivateCurrent = True And DR("NtPrivateChk") = True Then Continue Do
-            NRItem = Me.RListview1.Items.Add("NT" & DR("NtNo").ToString)
-            NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("NtMemo"))))
-            NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("refNote")
-            NRItem.SubItems.Add("")
-            If DR("NtPrivateChk") = True Then
-                NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
-                NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
-            End If
-            NRItem.SubItems.Add("")
-            NRItem.SubItems.Add(strLng_General(10))   'Note
-        Loop
-
-        DR.Close()
-        DR = Nothing
+        Try
+            Do While DR.Read = True
+                If p_HidePrivateCurrent = True And DR("NtPrivateChk") = True Then Continue Do
+                NRItem = Me.RListview1.Items.Add("NT" & DR("NtNo").ToString)
+                NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("NtMemo"))))
+                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("refNote")
+                NRItem.SubItems.Add("")
+                If DR("NtPrivateChk") = True Then
+                    NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
+                    NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
+                End If
+                NRItem.SubItems.Add("")
+                NRItem.SubItems.Add(strLng_General(10))   'Note
+            Loop
+        Finally
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub SearchCMemo(ByVal strFind As String)
         Dim sqlString As String = ""
@@ -312,23 +316,24 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
-
-        Do While DR.Read = True
-            If p_HidePrivateCurrent = True And DR("CmPrivateChk") = True Then Continue Do
-            NRItem = Me.RListview1.Items.Add("CM" & DR("CmNo").ToString)
-            NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("CmMemo"))))
-            NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("CalMemo")
-            NRItem.SubItems.Add("")
-            If DR("CmPrivateChk") = True Then
-                NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
-                NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
-            End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("CmDate").ToString, pf_nDateType.YYYYMMDD))
-            NRItem.SubItems.Add(strLng_General(13))   '13=>Calendar Memo, 8=>Journal
-        Loop
-
-        DR.Close()
-        DR = Nothing
+        Try
+            Do While DR.Read = True
+                If p_HidePrivateCurrent = True And DR("CmPrivateChk") = True Then Continue Do
+                NRItem = Me.RListview1.Items.Add("CM" & DR("CmNo").ToString)
+                NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("CmMemo"))))
+                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("CalMemo")
+                NRItem.SubItems.Add("")
+                If DR("CmPrivateChk") = True Then
+                    NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
+                    NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
+                End If
+                NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("CmDate").ToString, pf_nDateType.YYYYMMDD))
+                NRItem.SubItems.Add(strLng_General(13))   '13=>Calendar Memo, 8=>Journal
+            Loop
+        Finally
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub SearchJournal(ByVal strFind As String)
         Dim sqlString As String = ""
@@ -346,19 +351,20 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
-
-        Do While DR.Read = True
-            ' Journal entries are keyed by their date instead of a number.
-            NRItem = Me.RListview1.Items.Add("JO" & DR("JoDate"))
-            NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("JoMemo"))))
-            NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Journal")
-            NRItem.SubItems.Add("")
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("JoDate").ToString, pf_nDateType.YYYYMMDD))
-            NRItem.SubItems.Add(strLng_General(8))   '13=>Calendar Memo, 8=>Journal
-        Loop
-
-        DR.Close()
-        DR = Nothing
+        Try
+            Do While DR.Read = True
+                ' Journal entries are keyed by their date instead of a number.
+                NRItem = Me.RListview1.Items.Add("JO" & DR("JoDate"))
+                NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("JoMemo"))))
+                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Journal")
+                NRItem.SubItems.Add("")
+                NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("JoDate").ToString, pf_nDateType.YYYYMMDD))
+                NRItem.SubItems.Add(strLng_General(8))   '13=>Calendar Memo, 8=>Journal
+            Loop
+        Finally
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub SearchInbox(ByVal strFind As String)
         Dim sqlString As String = ""
@@ -372,23 +378,24 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
-
-        Do While DR.Read = True
-            If p_HidePrivateCurrent = True And DR("IbPrivateChk") = True Then Continue Do
-            NRItem = Me.RListview1.Items.Add("IB" & DR("IbNo").ToString)
-            NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("IbMemo"))))
-            NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Inbox")
-            NRItem.SubItems.Add("")
-            If DR("IbPrivateChk") = True Then
-                NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
-                NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
-            End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("IbCollectDate").ToString, pf_nDateType.YYYYMMDD))
-            NRItem.SubItems.Add(strLng_General(11))   'Inbox
-        Loop
-
-        DR.Close()
-        DR = Nothing
+        Try
+            Do While DR.Read = True
+                If p_HidePrivateCurrent = True And DR("IbPrivateChk") = True Then Continue Do
+                NRItem = Me.RListview1.Items.Add("IB" & DR("IbNo").ToString)
+                NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("IbMemo"))))
+                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("Inbox")
+                NRItem.SubItems.Add("")
+                If DR("IbPrivateChk") = True Then
+                    NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
+                    NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
+                End If
+                NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("IbCollectDate").ToString, pf_nDateType.YYYYMMDD))
+                NRItem.SubItems.Add(strLng_General(11))   'Inbox
+            Loop
+        Finally
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub SearchSM(ByVal strFind As String)
         Dim sqlString As String = ""
@@ -402,27 +409,28 @@ Partial Public Class cfrmSearch
         sqlCmd = New Data.OleDb.OleDbCommand(sqlString, dbCon)
         sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFind
         DR = sqlCmd.ExecuteReader
-
-        Do While DR.Read = True
-            If p_HidePrivateCurrent = True And DR("SmPrivateChk") = True Then Continue Do
-            NRItem = Me.RListview1.Items.Add("SM" & DR("SmNo").ToString)
-            NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("SmMemo"))))
-            If DR("SmRemindChk") = True Then
-                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("SMChk")
-            Else
-                NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("SM")
-            End If
-            NRItem.SubItems.Add("")
-            If DR("SmPrivateChk") = True Then
-                NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
-                NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
-            End If
-            NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmCreateDate").ToString, pf_nDateType.YYYYMMDD))
-            NRItem.SubItems.Add(strLng_General(12))   '13=>Calendar Memo, 12=>Someday
-        Loop
-
-        DR.Close()
-        DR = Nothing
+        Try
+            Do While DR.Read = True
+                If p_HidePrivateCurrent = True And DR("SmPrivateChk") = True Then Continue Do
+                NRItem = Me.RListview1.Items.Add("SM" & DR("SmNo").ToString)
+                NRItem.SubItems.Add(cMyMethod.GetData.GetTitle(CStr(DR("SmMemo"))))
+                If DR("SmRemindChk") = True Then
+                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("SMChk")
+                Else
+                    NRItem.SubItems(1).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("SM")
+                End If
+                NRItem.SubItems.Add("")
+                If DR("SmPrivateChk") = True Then
+                    NRItem.SubItems(2).ImageIndex = Me.RListview1.ImageList.Images.IndexOfKey("LockOn")
+                    NRItem.SubItems(2).ImageAlignment = System.Windows.Forms.HorizontalAlignment.Center
+                End If
+                NRItem.SubItems.Add(cMyMethod.Change.DBStrToDateStrBySystemFormat(DR("SmCreateDate").ToString, pf_nDateType.YYYYMMDD))
+                NRItem.SubItems.Add(strLng_General(12))   '13=>Calendar Memo, 12=>Someday
+            Loop
+        Finally
+            DR.Close()
+            DR = Nothing
+        End Try
     End Sub
     Private Sub RListview1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles RListview1.Resize
         ' The three fixed columns take 21+100+200=321 px, and 19 px more is held back; the item
