@@ -480,7 +480,7 @@ Partial Class cfrmWeek
         Me.TableLayoutPanel8.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 10.0!))
         Me.TableLayoutPanel8.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle)
         Me.TableLayoutPanel8.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel8.Controls.Add(Me.Label11, 0, 0)
+        Me.TableLayoutPanel8.Controls.Add(Me.Label11, 1, 0)
         Me.TableLayoutPanel8.Controls.Add(Me.lblTab1, 0, 0)
         Me.TableLayoutPanel8.Controls.Add(Me.lblTab2, 2, 0)
         Me.TableLayoutPanel8.Dock = System.Windows.Forms.DockStyle.Fill
