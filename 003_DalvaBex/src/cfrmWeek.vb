@@ -133,6 +133,7 @@ Public Class cfrmWeek
                 cmbCat.Text = CStr(cmbCat.Tag)
                 IsInitializing = False
             End If
+            mFrmPopCategory.Dispose()
             Exit Sub
         ElseIf cmbContext.Text = strLng_General(19) Then
             Dim mFrmPopCategory As New frmPopCategory("AT")
@@ -141,6 +142,7 @@ Public Class cfrmWeek
                 cmbContext.Text = CStr(cmbContext.Tag)
                 IsInitializing = False
             End If
+            mFrmPopCategory.Dispose()
             Exit Sub
         End If
 
