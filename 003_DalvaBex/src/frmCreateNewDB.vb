@@ -90,6 +90,7 @@ Public Class frmCreateNewDB
             My.Computer.FileSystem.CopyFile(Application.StartupPath() & "\tlmbas.emp", SelectedDBNamePath, True)
         Catch ex As Exception
             MsgError(strLng_Message(1) & vbCrLf & Application.StartupPath() & "\tlmbas.emp")
+            OpenDataFile()
             Exit Sub
         End Try
 
