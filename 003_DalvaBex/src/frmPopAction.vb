@@ -330,7 +330,7 @@ Public Class frmPopAction
                     .NaRepType = 0
                 End If
             ElseIf isNewItem = False Then
-                If lvRepeat.Items.Count > 1 Then
+                If lvRepeat.Items.Count > 1 Or .NaRepChk = True Then
                 Else
                     .NaRepChk = False
                     .NaRepEndDate = Nothing
@@ -577,9 +577,9 @@ Public Class frmPopAction
                     .NaRepType = 0
                 End If
             ElseIf isNewItem = False Then
-                ' When an existing item has more than one preview entry, its stored repeat fields
-                ' are left as they are.
-                If lvRepeat.Items.Count > 1 Then
+                ' When an existing item has more than one preview entry or is still marked as
+                ' repeating, its stored repeat fields are left as they are.
+                If lvRepeat.Items.Count > 1 Or chkRepeat.Checked = True Then
                 Else
                     .NaRepChk = False
                     .NaRepEndDate = Nothing
@@ -625,13 +625,6 @@ Public Class frmPopAction
             rdoUntimed.Enabled = True
             chkAlarm.Enabled = True
         Else
-            chkWFor.Checked = False
-            chkWFor.Enabled = False
-            rdoTimed.Enabled = False
-            rdoUntimed.Checked = True
-            rdoUntimed.Enabled = False
-            chkAlarm.Enabled = False
-            pnAlarm.Visible = False
             ' Generated repeat entries would be lost, so the user is asked first. Declining checks
             ' Dated again, which runs the dated branch of this handler.
             If chkRepeat.Checked = True And lvRepeat.Items.Count > 0 Then
@@ -642,6 +635,7 @@ Public Class frmPopAction
                     lblRepeat.Text = strLng_Action(16) & ": "
                 Else
                     rdoDated.Checked = True
+                    Exit Sub
                 End If
             Else
                 dtpDue.Enabled = False
@@ -649,6 +643,13 @@ Public Class frmPopAction
                 chkRepeat.Enabled = False
                 lblRepeat.Text = strLng_Action(16) & ": "
             End If
+            chkWFor.Checked = False
+            chkWFor.Enabled = False
+            rdoTimed.Enabled = False
+            rdoUntimed.Checked = True
+            rdoUntimed.Enabled = False
+            chkAlarm.Enabled = False
+            pnAlarm.Visible = False
         End If
     End Sub
 

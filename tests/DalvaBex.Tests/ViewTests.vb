@@ -49,6 +49,19 @@ Public Class ViewTests
 
             Assert.Equal({"NA" & act.NaNo}, lst.SelectedItems.Select(Function(i) i.SubItems(0).Text).ToArray())
             Assert.Equal("Pay rent and bills", lst.SelectedItems(0).SubItems(2).Text)
+
+            ' A repeating action stays repeating when it is edited and saved.
+            act.Set_m_DataByNo(act.NaNo)
+            act.NaRepChk = True
+            act.NaRepFNo = act.NaNo
+            act.NaRepType = 1
+            act.NaRepEndDate = Now.Date.AddDays(7)
+            act.UpdateData()
+            ClickRow(lst, lst.SelectedItems(0))
+            WhenDialogShown(Of frmPopAction)(Sub(dlg) dlg.btnSave.PerformClick())
+            Raise(lst, "OnDoubleClick", EventArgs.Empty)
+
+            Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM ActionTable WHERE NaRepChk = True AND NaRepType = 1 AND NaRepFNo = " & act.NaNo))
         End Using
     End Sub
 
