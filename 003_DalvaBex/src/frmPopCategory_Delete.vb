@@ -56,6 +56,7 @@ Public Class frmPopCategory_Delete
                         sqlCmd = New System.Data.OleDb.OleDbCommand(strSQL, dbCon)
                         sqlCmd.ExecuteNonQuery()
                     End While
+                    DR.Close()
                     'ProjectTable - Move to 'Unfiled'
                     strSQL = "SELECT * FROM ProjectTable "
                     strSQL = strSQL & "WHERE PrCat = " & MyNo
@@ -66,6 +67,7 @@ Public Class frmPopCategory_Delete
                         sqlCmd = New System.Data.OleDb.OleDbCommand(strSQL, dbCon)
                         sqlCmd.ExecuteNonQuery()
                     End While
+                    DR.Close()
                     'CalMemoTable - Move to 'Unfiled'
                     strSQL = "SELECT * FROM CalMemoTable "
                     strSQL = strSQL & "WHERE CmCat = " & MyNo
