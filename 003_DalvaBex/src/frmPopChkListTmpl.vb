@@ -106,7 +106,7 @@ Public Class frmPopChkListTmpl
         Dim mFD As New SaveFileDialog
         Dim mStr As String = "DalvaBex Template CheckList" + vbCrLf + rlvChkList.SelectedItems(0).Text.Trim + vbCrLf
         Dim RVItem As RLVItem
-        If rlvChkDetail.Items.Count > 1 Then
+        If rlvChkDetail.Items.Count > 0 Then
             For Each RVItem In rlvChkDetail.Items
                 mStr += RVItem.Text + vbCrLf + RVItem.SubItems(1).Text + vbCrLf
             Next
@@ -169,7 +169,7 @@ Public Class frmPopChkListTmpl
             ' list, in the same CrLf-pair layout that AfterSelect splits.
             mCtList = Split(mSplit(1).Trim, vbCrLf, 2)
             mChkTemp.CtTitle = mCtList(0)
-            mChkTemp.CtList = mCtList(1)
+            If mCtList.Length > 1 Then mChkTemp.CtList = mCtList(1) Else mChkTemp.CtList = ""
             ' Imported templates always get category 0.
             mChkTemp.CtCat = 0
             mChkTemp.AddData()
