@@ -253,7 +253,7 @@ Partial Public Class frmPopContact
         Try
             ' FileMode.Open fails when the file is missing; message 1 is shown for that case, and
             ' message 3 for a file that opens but does not decode.
-            Fs = IO.File.Open(path, IO.FileMode.Open)
+            Fs = IO.File.Open(path, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
         Catch ex As Exception
             Program.MsgError(Program.strLng_Message(1))
             Exit Sub
@@ -262,9 +262,12 @@ Partial Public Class frmPopContact
         Dim SizeX As Size
         Dim Img As Image
         Try
-            Img = New Bitmap(Fs)
+            Using Src As New Bitmap(Fs)
+                Img = New Bitmap(Src)
+            End Using
             Fs.Close()
         Catch ex As Exception
+            Fs.Close()
             Program.MsgError(Program.strLng_Message(3))
             Exit Sub
 
