@@ -313,7 +313,7 @@ Partial Class frmPopProject
         '
         'dtpStart
         '
-        Me.dtpStart.CustomFormat = "yyyy-mm-dd dddd"
+        Me.dtpStart.CustomFormat = "yyyy-MM-dd dddd"
         Me.dtpStart.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpStart.Location = New System.Drawing.Point(3, 3)
         Me.dtpStart.Margin = New System.Windows.Forms.Padding(0)
@@ -332,7 +332,7 @@ Partial Class frmPopProject
         '
         'dtpEnd
         '
-        Me.dtpEnd.CustomFormat = "yyyy-mm-dd dddd"
+        Me.dtpEnd.CustomFormat = "yyyy-MM-dd dddd"
         Me.dtpEnd.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpEnd.Location = New System.Drawing.Point(216, 3)
         Me.dtpEnd.Margin = New System.Windows.Forms.Padding(0)
