@@ -194,6 +194,8 @@ Public Class frmPopSDay_Item
             End If
         End If
 
+        DR.Close()
+        DR = Nothing
         CloseDB()
     End Sub
 
