@@ -144,7 +144,7 @@ Partial Class frmPopSMaybe
         '
         Me.dtpDate.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.dtpDate.CustomFormat = "yyyy-mm-dd dddd"
+        Me.dtpDate.CustomFormat = "yyyy-MM-dd dddd"
         Me.dtpDate.Enabled = False
         Me.dtpDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpDate.Location = New System.Drawing.Point(117, 23)
