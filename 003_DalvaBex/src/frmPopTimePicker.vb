@@ -254,7 +254,8 @@ Public Class frmPopTimePicker
         End Select
 
         ' Keeps the span: To becomes From plus mTimeInterval. If that passes midnight, To is held
-        ' at 23:55. For example, From 22:00 with a 180-minute span gives 23:55, not 01:00.
+        ' at 23:55, or at 00:00 when a negative span falls before the start of the day. For
+        ' example, From 22:00 with a 180-minute span gives 23:55, not 01:00.
         If Not IsInitializing Then
             TimeEndOfDayMyDate = GetTimeFrom()
             TimeEndOfDayMyDate = TimeEndOfDayMyDate.AddMinutes(mTimeInterval)
@@ -262,7 +263,11 @@ Public Class frmPopTimePicker
             ' Every time is built on the same fixed date, so a changed date means the span crossed
             ' a day boundary.
             If TimeEndOfDayMyDate.Date <> GetTimeFrom.Date Then
-                TimeEndOfDayMyDate = New Date(2009, 1, 1, 23, 55, 0)
+                If TimeEndOfDayMyDate.Date < GetTimeFrom.Date Then
+                    TimeEndOfDayMyDate = New Date(2009, 1, 1, 0, 0, 0)
+                Else
+                    TimeEndOfDayMyDate = New Date(2009, 1, 1, 23, 55, 0)
+                End If
             End If
 
             SetTimeTo(TimeEndOfDayMyDate)
