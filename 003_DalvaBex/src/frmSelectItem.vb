@@ -54,93 +54,96 @@ Public Class frmSelectItem
         Dim listItem As RicherComponents.Controls.RichListViewNS.RLVItem
 
         Dim str As String = ""
-        Select Case MyListItem
-            Case "PRJ"
-                ' An empty filter runs without WHERE and binds no parameter, so every row is
-                ' listed.
-                If strFilter = "" Then
-                    str = "SELECT * "
-                    str &= "FROM ProjectTable"
-                    str &= " ORDER BY PrTitle"
-                    sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
-                Else
-                    str = "SELECT * "
-                    str &= "FROM ProjectTable"
-                    ' Fields are joined with & so one LIKE searches title and memo together. A
-                    ' match can span the join: title "ab" and memo "cd" match the filter "bc".
-                    str &= " WHERE PrTitle & PrMemo like '%'+?+'%'"
-                    str &= " ORDER BY PrTitle"
-                    sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
-                    sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFilter
-                End If
-                OpenDB()
-                DR = sqlCmd.ExecuteReader
-                Do While DR.Read
-                    If chkIncProject.Checked Then
-                        listItem = rlvList.Items.Add(DR("PrTitle"))
-                        listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
-                        listItem.Tag = DR("PrNo")
+        Try
+            Select Case MyListItem
+                Case "PRJ"
+                    ' An empty filter runs without WHERE and binds no parameter, so every row is
+                    ' listed.
+                    If strFilter = "" Then
+                        str = "SELECT * "
+                        str &= "FROM ProjectTable"
+                        str &= " ORDER BY PrTitle"
+                        sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
                     Else
-                        ' A row with PrStatus 4 is listed only when chkIncProject is checked. The
-                        ' filter runs here rather than in SQL, so toggling the box only needs a
-                        ' re-query.
-                        If DR("PrStatus") <> ProjectStatus.Complete Then
+                        str = "SELECT * "
+                        str &= "FROM ProjectTable"
+                        ' Fields are joined with & so one LIKE searches title and memo together. A
+                        ' match can span the join: title "ab" and memo "cd" match the filter "bc".
+                        str &= " WHERE PrTitle & PrMemo like '%'+?+'%'"
+                        str &= " ORDER BY PrTitle"
+                        sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
+                        sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFilter
+                    End If
+                    OpenDB()
+                    DR = sqlCmd.ExecuteReader
+                    Do While DR.Read
+                        If chkIncProject.Checked Then
                             listItem = rlvList.Items.Add(DR("PrTitle"))
                             listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
                             listItem.Tag = DR("PrNo")
+                        Else
+                            ' A row with PrStatus 4 is listed only when chkIncProject is checked. The
+                            ' filter runs here rather than in SQL, so toggling the box only needs a
+                            ' re-query.
+                            If DR("PrStatus") <> ProjectStatus.Complete Then
+                                listItem = rlvList.Items.Add(DR("PrTitle"))
+                                listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Project")
+                                listItem.Tag = DR("PrNo")
+                            End If
                         End If
+                    Loop
+                Case "CONT"
+                    rlvList.MultiSelect = True
+                    If strFilter = "" Then
+                        str = "SELECT * "
+                        str &= "FROM ContactTable"
+                        str &= " ORDER BY CoShownName"
+                        sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
+                    Else
+                        str = "SELECT * "
+                        str &= "FROM ContactTable"
+                        str &= " WHERE CoCompany & CoShownName & CoName1 & CoName2 & CoMemo & CoAddHome & CoAddCompany & CoAddOther"
+                        str &= " & CoCall1_No & CoCall2_No & CoCall3_No & CoCall4_No & CoCall5_No & CoCall6_No & CoCall7_No & CoCall8_No & CoCall9_No like '%'+?+'%'"
+                        str &= " ORDER BY CoShownName"
+                        sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
+                        sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFilter
                     End If
-                Loop
-            Case "CONT"
-                rlvList.MultiSelect = True
-                If strFilter = "" Then
-                    str = "SELECT * "
-                    str &= "FROM ContactTable"
-                    str &= " ORDER BY CoShownName"
-                    sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
-                Else
-                    str = "SELECT * "
-                    str &= "FROM ContactTable"
-                    str &= " WHERE CoCompany & CoShownName & CoName1 & CoName2 & CoMemo & CoAddHome & CoAddCompany & CoAddOther"
-                    str &= " & CoCall1_No & CoCall2_No & CoCall3_No & CoCall4_No & CoCall5_No & CoCall6_No & CoCall7_No & CoCall8_No & CoCall9_No like '%'+?+'%'"
-                    str &= " ORDER BY CoShownName"
-                    sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
-                    sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFilter
-                End If
-                OpenDB()
-                DR = sqlCmd.ExecuteReader
-                Do While DR.Read
-                    listItem = rlvList.Items.Add(DR("CoShownName"))
-                    listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
-                    listItem.Tag = DR("CoNo")
-                Loop
-            Case "CHLTEMP"
-                rlvList.MultiSelect = False
-                If strFilter = "" Then
-                    str = "SELECT * "
-                    str &= "FROM ChkTempTable ORDER BY CtTitle"
-                    sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
-                Else
-                    str = "SELECT * "
-                    str &= "FROM ChkTempTable"
-                    str &= " WHERE CtTitle like '%'+?+'%'"
-                    str &= " ORDER BY CtTitle"
-                    sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
-                    sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFilter
-                End If
-                OpenDB()
-                DR = sqlCmd.ExecuteReader
-                Do While DR.Read
-                    listItem = rlvList.Items.Add(DR("CtTitle"))
-                    listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
-                    listItem.Tag = DR("CtNo")
-                Loop
-        End Select
-
-        ' DR and the connection are shared. They are closed once here, after whichever branch ran.
-        DR.Close()
-        DR = Nothing
-        CloseDB()
+                    OpenDB()
+                    DR = sqlCmd.ExecuteReader
+                    Do While DR.Read
+                        listItem = rlvList.Items.Add(DR("CoShownName"))
+                        listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
+                        listItem.Tag = DR("CoNo")
+                    Loop
+                Case "CHLTEMP"
+                    rlvList.MultiSelect = False
+                    If strFilter = "" Then
+                        str = "SELECT * "
+                        str &= "FROM ChkTempTable ORDER BY CtTitle"
+                        sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
+                    Else
+                        str = "SELECT * "
+                        str &= "FROM ChkTempTable"
+                        str &= " WHERE CtTitle like '%'+?+'%'"
+                        str &= " ORDER BY CtTitle"
+                        sqlCmd = New Data.OleDb.OleDbCommand(str, dbCon)
+                        sqlCmd.Parameters.Add("?", Data.OleDb.OleDbType.VarWChar).Value = strFilter
+                    End If
+                    OpenDB()
+                    DR = sqlCmd.ExecuteReader
+                    Do While DR.Read
+                        listItem = rlvList.Items.Add(DR("CtTitle"))
+                        listItem.SubItems(0).ImageIndex = rlvList.ImageList.Images.IndexOfKey("Contact")
+                        listItem.Tag = DR("CtNo")
+                    Loop
+            End Select
+        Finally
+            ' DR and the connection are shared. They are closed once here, after whichever branch
+            ' ran.
+            If DR IsNot Nothing Then DR.Close()
+            DR = Nothing
+            CloseDB()
+        End Try
         ' Preselecting the first row lets Enter or OK work without clicking.
         If rlvList.Items.Count > 0 Then rlvList.Items(0).Selected = True
     End Sub
