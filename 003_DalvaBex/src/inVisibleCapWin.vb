@@ -73,8 +73,9 @@ Public Class inVisibleCapWin
         makeRectangle.Height = Math.Abs(endY - stY)
     End Function
     Private Sub inVisibleCapWin_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Dim myPen As New Pen(Drawing.Color.Black, 2)
-        e.Graphics.DrawRectangle(myPen, drawRect)
+        Using myPen As New Pen(Drawing.Color.Black, 2)
+            e.Graphics.DrawRectangle(myPen, drawRect)
+        End Using
     End Sub
     Private Sub inVisibleCapWin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If Asc(e.KeyChar) = 27 Then ' press escape to quit capture
