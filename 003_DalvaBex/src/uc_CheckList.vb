@@ -293,7 +293,12 @@ Public Class uc_CheckList
 
         Dim index As Integer = -1
 
-        For Each item In rlvChkList.SelectedItems
+        Dim toDelete As New List(Of RLVItem)
+        For Each selItem As RLVItem In rlvChkList.SelectedItems
+            toDelete.Add(selItem)
+        Next
+
+        For Each item In toDelete
             mTotalCount -= 1
             If item.Checked = True Then
                 mChkCount -= 1
