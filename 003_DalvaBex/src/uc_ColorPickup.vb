@@ -1,7 +1,7 @@
 Public Class uc_ColorPickup
 
     Dim picColor(24) As PictureBox
-    Private Sub New()
+    Public Sub New()
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
