@@ -107,9 +107,9 @@ Public Class uc_ContactListView
             ' default width of 300 the list is 275 wide.
             lvContact.SetBounds(0, 0, Me.Width - 25, Me.Height)
             lvContact.Anchor = AnchorStyles.Top
-            lvContact.Anchor = AnchorStyles.Bottom
-            lvContact.Anchor = AnchorStyles.Left
-            lvContact.Anchor = AnchorStyles.Right
+            lvContact.Anchor = lvContact.Anchor Or AnchorStyles.Bottom
+            lvContact.Anchor = lvContact.Anchor Or AnchorStyles.Left
+            lvContact.Anchor = lvContact.Anchor Or AnchorStyles.Right
             lvContact.Columns(0).Width = lvContact.Width - 22
         Else
             lvContact.Dock = DockStyle.Fill
