@@ -128,26 +128,26 @@ Public Class uc_DetailContact
             If .CoSday1_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday1_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday1_Date, pf_nDateType.YYYYMMDD) & " "
             End If
-            If .CoSday1_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday1_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
+            If .CoSday1_Chk AndAlso .CoSday1_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+            If .CoSday1_Chk AndAlso .CoSday1_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
             If .CoSday2_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday2_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday2_Date, pf_nDateType.YYYYMMDD) & " "
             End If
 
-            If .CoSday2_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday2_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
+            If .CoSday2_Chk AndAlso .CoSday2_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+            If .CoSday2_Chk AndAlso .CoSday2_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
             If .CoSday3_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday3_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday3_Date, pf_nDateType.YYYYMMDD) & " "
             End If
-            If .CoSday3_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday3_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
+            If .CoSday3_Chk AndAlso .CoSday3_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+            If .CoSday3_Chk AndAlso .CoSday3_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
             If .CoSday4_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday4_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday4_Date, pf_nDateType.YYYYMMDD) & " "
             End If
-            If .CoSday4_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday4_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
+            If .CoSday4_Chk AndAlso .CoSday4_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+            If .CoSday4_Chk AndAlso .CoSday4_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
 
             txtDetail.Text = strDetail
@@ -189,7 +189,7 @@ Public Class uc_DetailContact
         Dim sizeHolder As New Size, zoomRate As Double
         Dim fs As System.IO.FileStream
         Try
-            fs = System.IO.File.Open(path, IO.FileMode.Open)
+            fs = System.IO.File.Open(path, IO.FileMode.Open, IO.FileAccess.Read)
         Catch ex As Exception
             MsgError(strLng_Message(1))
             Exit Sub
@@ -198,9 +198,12 @@ Public Class uc_DetailContact
         Dim image As Image
 
         Try
-            image = New Bitmap(fs)
+            Using tmp As New Bitmap(fs)
+                image = New Bitmap(tmp)
+            End Using
             fs.Close()
         Catch ex As Exception
+            fs.Close()
             MsgError(strLng_Message(3))
             Exit Sub
         End Try
