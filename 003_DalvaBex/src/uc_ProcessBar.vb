@@ -241,6 +241,7 @@ Public Property ValueCompleted() As Integer
             Dim brush1 As New Drawing2D.LinearGradientBrush(rect2, Me.m_BgColorLight, Me.m_BgColorDark, Drawing2D.LinearGradientMode.Horizontal)
 
             g.FillRectangle(brush1, rect2)
+            brush1.Dispose()
         End If
 
         brush.Color = Color.Black
@@ -270,11 +271,12 @@ Public Property ValueCompleted() As Integer
 
         pen1.Dispose()
         brush.Dispose()
+        Font1.Dispose()
 
     End Sub
 
 
-    Private mTempCurrent As Integer
+    Private mTempCurrent As Double
     Private Sub ProcessBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         mDown = True
         ' Remembers the value at the moment of pressing, so MouseUp can tell whether a drag
@@ -299,10 +301,10 @@ Public Property ValueCompleted() As Integer
 
         If mDown = True Then
             If e.X < tempX Then
-                ' Each move event shifts the value by exactly 1, however far the mouse travelled.
-                ' The range is enforced later, at paint time.
+                ' Each horizontal move event shifts the value by exactly 1, however far the mouse
+                ' travelled. The range is enforced later, at paint time.
                 mCurrent -= 1
-            Else
+            ElseIf e.X > tempX Then
                 mCurrent += 1
             End If
             Me.Invalidate()
