@@ -31,6 +31,7 @@ Public Class uc_RepeatItem
         Else
             lblRepEndDate.Text = calRepEndDate.SelectionStart.ToShortDateString
         End If
+        mEndDate = calRepEndDate.SelectionStart
 
     End Sub
 
