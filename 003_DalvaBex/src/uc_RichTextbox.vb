@@ -48,7 +48,7 @@ Public Class uc_RichTextbox
                 ' Inserts the clipboard as plain text, so formatting and images from other
                 ' programs are dropped. Handled = True stops the box's own Ctrl+V from pasting a
                 ' second, formatted copy.
-                rtbxEditer.SelectedText = Clipboard.GetText
+                If Not rtbxEditer.ReadOnly AndAlso Clipboard.ContainsText Then rtbxEditer.SelectedText = Clipboard.GetText
                 e.Handled = True
             End If
         End If
@@ -97,6 +97,7 @@ Public Class uc_RichTextbox
     End Sub
 
     Private Sub Bold_ToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bold_ToolStripButton.Click
+        If rtbxEditer.SelectionFont Is Nothing Then Exit Sub
         If rtbxEditer.SelectionFont.Bold = True Then
             ' Subtracting or adding the flag is only correct because the check above shows whether
             ' it is already set. Applying + to a set flag would carry into other style bits.
@@ -107,6 +108,7 @@ Public Class uc_RichTextbox
     End Sub
 
     Private Sub Italic_ToolstripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Italic_ToolStripButton.Click
+        If rtbxEditer.SelectionFont Is Nothing Then Exit Sub
         If rtbxEditer.SelectionFont.Italic = True Then
             rtbxEditer.SelectionFont = New System.Drawing.Font(rtbxEditer.SelectionFont, rtbxEditer.SelectionFont.Style - System.Drawing.FontStyle.Italic)
         Else
@@ -115,6 +117,7 @@ Public Class uc_RichTextbox
     End Sub
 
     Private Sub UnderLine_ToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnderLine_ToolStripButton.Click
+        If rtbxEditer.SelectionFont Is Nothing Then Exit Sub
         If rtbxEditer.SelectionFont.Underline = True Then
             rtbxEditer.SelectionFont = New System.Drawing.Font(rtbxEditer.SelectionFont, rtbxEditer.SelectionFont.Style - System.Drawing.FontStyle.Underline)
         Else
@@ -123,6 +126,7 @@ Public Class uc_RichTextbox
     End Sub
 
     Private Sub DelLine_ToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelLine_ToolStripButton.Click
+        If rtbxEditer.SelectionFont Is Nothing Then Exit Sub
         If rtbxEditer.SelectionFont.Strikeout = True Then
             rtbxEditer.SelectionFont = New System.Drawing.Font(rtbxEditer.SelectionFont, rtbxEditer.SelectionFont.Style - System.Drawing.FontStyle.Strikeout)
         Else
@@ -220,10 +224,10 @@ Public Class uc_RichTextbox
             If StrFirstLine = "" Then
                 Return Me.rtbxEditer.Text
             End If
-            ' Replace acts on every occurrence of the trimmed text, so each later place that
-            ' contains the same words also gets a line break after it. For example, "Call\r\nCall
-            ' back" becomes "Call\r\n\r\nCall\r\n back".
-            val = Me.rtbxEditer.Text.Replace(StrFirstLine, StrFirstLine & vbCrLf)
+            ' Only the first occurrence of the trimmed text gets a line break after it; later
+            ' places that contain the same words are left as they are. For example, "Call\r\nCall
+            ' back" becomes "Call\r\n\r\nCall back".
+            val = Me.rtbxEditer.Text.Insert(Me.rtbxEditer.Text.IndexOf(StrFirstLine, StringComparison.Ordinal) + StrFirstLine.Length, vbCrLf)
             Return val
         End Get
     End Property

@@ -50,6 +50,16 @@ Public Class WorkflowTests
             Assert.Equal(0, TestData.Count("SELECT COUNT(*) FROM InboxTable"))
             Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM NoteTable WHERE NtMemo LIKE 'Wifi password is on the router%'"))
         End Using
+
+        ' Only the first line is split off as the title; the same words later in the text stay as
+        ' they were.
+        AddInbox("Call Anna" & vbLf & "Call Anna back about the gate")
+        Using ctrInbox As cfrmInbox = LoadedInbox()
+            WhenDialogShown(Of frmPopNote)(Sub(dlg) dlg.btnSave.PerformClick())
+            ctrInbox.Uc_WorkFlow1.btnRefNote_Click(Nothing, EventArgs.Empty)
+
+            Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM NoteTable WHERE NtMemo LIKE '%Call Anna back about the gate%'"))
+        End Using
     End Sub
 
     ' A cancelled dialog saves nothing and leaves the inbox item where it was.
