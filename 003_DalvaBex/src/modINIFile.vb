@@ -23,7 +23,9 @@ Module modINIFile
             Else
                 FileName = IniFile
             End If
-            WritePrivateProfileString(Section, Key, Value, FileName)
+            If WritePrivateProfileString(Section, Key, Value, FileName) = 0 Then
+                MsgBox("INI File Saving Error!")
+            End If
         Catch ex As Exception
             ' Errors are shown to the user and not rethrown.
             MsgBox("INI File Saving Error!")
