@@ -177,6 +177,7 @@ Partial Public Class cfrmAction
                     cmbCat.Text = cmbCat.Tag
                     IsInitializing = False
                 End If
+                mfrmCat.Dispose()
             ElseIf cmbContext.Text = strLng_General(19) Then  ' 분류 추가
                 Dim mfrmCat As frmPopCategory
                 mfrmCat = New frmPopCategory("AT")
@@ -186,6 +187,7 @@ Partial Public Class cfrmAction
                     cmbContext.Text = cmbContext.Tag
                     IsInitializing = False
                 End If
+                mfrmCat.Dispose()
             Else
                 ' Both combos share this handler. Tag keeps the last real selection, so a
                 ' cancelled "add category" dialog can restore it. Tags are updated only when a

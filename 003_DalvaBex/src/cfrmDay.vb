@@ -97,6 +97,7 @@ Public Class cfrmDay
                 cmbCat.Text = CStr(cmbCat.Tag)
                 IsInitializing = False
             End If
+            mFrmPopCategory.Dispose()
             Exit Sub
         ElseIf cmbContext.Text = strLng_General(19) Then
             Dim mFrmPopCategory As New frmPopCategory("AT")
@@ -105,6 +106,7 @@ Public Class cfrmDay
                 cmbContext.Text = CStr(cmbContext.Tag)
                 IsInitializing = False
             End If
+            mFrmPopCategory.Dispose()
             Exit Sub
         End If
 

@@ -76,6 +76,7 @@ Public Class cfrmMonth
                 cmbCat.Text = CStr(cmbCat.Tag)
                 IsInitializing = False
             End If
+            mFrmPopCategory.Dispose()
             Exit Sub
         End If
 

@@ -143,6 +143,7 @@ Public Class cfrmNote
                     cmbCat.Text = CStr(cmbCat.Tag)
                     IsInitializing = False
                 End If
+                frmC.Dispose()
 
             Else
                 cmbCat.Tag = cmbCat.Text

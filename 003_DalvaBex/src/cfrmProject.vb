@@ -148,6 +148,7 @@ Public Class cfrmProject
                 cmbCat.Text = CStr(cmbCat.Tag)
                 IsInitializing = False
             End If
+            mfrmCat.Dispose()
             Exit Sub
         End If
 

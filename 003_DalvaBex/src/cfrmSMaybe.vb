@@ -142,6 +142,7 @@ Public Class cfrmSMaybe
                 cmbCat.Text = CStr(cmbCat.Tag)
                 IsInitializing = False
             End If
+            frmCat.Dispose()
             Exit Sub
         End If
 
