@@ -408,7 +408,7 @@ Partial Class cfrmAction
         Me.TableLayoutPanel4.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle)
         Me.TableLayoutPanel4.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 250.0!))
         Me.TableLayoutPanel4.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel4.Controls.Add(Me.Label8, 0, 0)
+        Me.TableLayoutPanel4.Controls.Add(Me.Label8, 1, 0)
         Me.TableLayoutPanel4.Controls.Add(Me.lblTab1, 0, 0)
         Me.TableLayoutPanel4.Controls.Add(Me.lblTab2, 2, 0)
         Me.TableLayoutPanel4.Controls.Add(Me.C_UpDownButton1, 4, 0)
