@@ -233,20 +233,20 @@ Public NotInheritable Class cMyMethod
                                     ByVal dd As Integer, _
                                     ByVal MyType As Integer) As Date
 
-      Dim KorraLuar As System.Globalization.EastAsianLunisolarCalendar
+      Dim LunarCal As System.Globalization.EastAsianLunisolarCalendar
       Select Case MyType
-        Case 1 : KorraLuar = New System.Globalization.ChineseLunisolarCalendar
-        Case 2 : KorraLuar = New System.Globalization.JapaneseLunisolarCalendar
-        Case 4 : KorraLuar = New System.Globalization.TaiwanLunisolarCalendar
-        Case Else : KorraLuar = New System.Globalization.KoreanLunisolarCalendar
+        Case 1 : LunarCal = New System.Globalization.ChineseLunisolarCalendar
+        Case 2 : LunarCal = New System.Globalization.JapaneseLunisolarCalendar
+        Case 4 : LunarCal = New System.Globalization.TaiwanLunisolarCalendar
+        Case Else : LunarCal = New System.Globalization.KoreanLunisolarCalendar
       End Select
       Dim leap As Integer
       Dim ChgLeap As Boolean = False
       Dim ChgYY As Integer = yy
       Dim ChgMM As Integer = mm
       Dim ChgDD As Integer = dd
-      If KorraLuar.GetMonthsInYear(ChgYY) > 12 Then
-        leap = KorraLuar.GetLeapMonth(ChgYY)
+      If LunarCal.GetMonthsInYear(ChgYY) > 12 Then
+        leap = LunarCal.GetLeapMonth(ChgYY)
         If ChgLeap Then
           ChgMM += 1
         Else
@@ -254,7 +254,7 @@ Public NotInheritable Class cMyMethod
         End If
       End If
 
-      Dim yresult = KorraLuar.ToDateTime(ChgYY, ChgMM, ChgDD, 0, 0, 0, 0)
+      Dim yresult = LunarCal.ToDateTime(ChgYY, ChgMM, ChgDD, 0, 0, 0, 0)
 
       Return yresult
     End Function
