@@ -127,27 +127,26 @@ Public Class uc_DetailContact
 
             If .CoSday1_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday1_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday1_Date, pf_nDateType.YYYYMMDD) & " "
+                If .CoSday1_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+                If .CoSday1_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
             End If
-            If .CoSday1_Chk AndAlso .CoSday1_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday1_Chk AndAlso .CoSday1_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
             If .CoSday2_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday2_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday2_Date, pf_nDateType.YYYYMMDD) & " "
+                If .CoSday2_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+                If .CoSday2_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
             End If
-
-            If .CoSday2_Chk AndAlso .CoSday2_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday2_Chk AndAlso .CoSday2_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
             If .CoSday3_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday3_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday3_Date, pf_nDateType.YYYYMMDD) & " "
+                If .CoSday3_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+                If .CoSday3_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
             End If
-            If .CoSday3_Chk AndAlso .CoSday3_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday3_Chk AndAlso .CoSday3_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
             If .CoSday4_Chk Then
                 strDetail &= vbNewLine & vbNewLine & .CoSday4_Title & ": " & cMyMethod.Change.DBStrToDateStrBySystemFormat(.CoSday4_Date, pf_nDateType.YYYYMMDD) & " "
+                If .CoSday4_Lun Then strDetail &= " " & strLng_Contact(12) & " "
+                If .CoSday4_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
             End If
-            If .CoSday4_Chk AndAlso .CoSday4_Lun Then strDetail &= " " & strLng_Contact(12) & " "
-            If .CoSday4_Chk AndAlso .CoSday4_Cal Then strDetail &= "(" & strLng_Contact(13) & ")"
 
 
             txtDetail.Text = strDetail
