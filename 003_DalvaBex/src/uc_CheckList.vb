@@ -293,12 +293,8 @@ Public Class uc_CheckList
 
         Dim index As Integer = -1
 
-        Dim toDelete As New List(Of RLVItem)
-        For Each selItem As RLVItem In rlvChkList.SelectedItems
-            toDelete.Add(selItem)
-        Next
-
-        For Each item In toDelete
+        ' The selection is copied first, because removing rows changes it.
+        For Each item In New List(Of RLVItem)(rlvChkList.SelectedItems)
             mTotalCount -= 1
             If item.Checked = True Then
                 mChkCount -= 1
