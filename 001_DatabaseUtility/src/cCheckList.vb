@@ -109,11 +109,11 @@ Public Class cCheckList
 		End Set
 	End Property
 	Private m_HbCat As Long
-	Public Overridable Property HbCat() As Boolean
+	Public Overridable Property HbCat() As Long
 		Get
 			HbCat = m_HbCat
 		End Get
-		Set(ByVal Value As Boolean)
+		Set(ByVal Value As Long)
 			m_HbCat = CInt(Value)
 		End Set
 	End Property

@@ -107,11 +107,11 @@ Public Class cCheckList
             Me.m_HbPrivateChk = Value
         End Set
     End Property
-    Public Overridable Property HbCat() As Boolean
+    Public Overridable Property HbCat() As Long
         Get
             Return Me.m_HbCat
         End Get
-        Set(ByVal Value As Boolean)
+        Set(ByVal Value As Long)
             Me.m_HbCat = Value
         End Set
     End Property

@@ -215,7 +215,8 @@ Public Class ViewTests
         End Using
     End Sub
 
-    ' A habit for every day of a week has one day row per day; a tick on today's item is stored.
+    ' A habit for every day of a week has one day row per day; a tick on today's item is stored, and
+    ' so is a category number.
     <Fact>
     Public Sub HabitHasARowForEachDayAndStoresADaysTick()
         TestData.NewDataFile()
@@ -239,6 +240,13 @@ Public Class ViewTests
         End Using
         Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM HabitItemTable WHERE HiCheck = True AND HiDate = '" & today & "'"))
         Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM HabitItemTable WHERE HiCheck = True"))
+
+        Dim habit As New cCheckList
+        habit.Set_m_DataByNo(TestData.Count("SELECT MAX(HbNo) FROM HabitTable"))
+        habit.HbCat = 3
+        habit.UpdateData()
+        habit.Set_m_DataByNo(habit.HbNo)
+        Assert.Equal(3, CInt(habit.HbCat))
     End Sub
 
     <Fact>
