@@ -163,7 +163,7 @@ Public Class frmPopTempChkList
 
         Dim mTitle As String
 
-        If rlvChkList.Items.Count = 0 Then Exit Sub
+        If rlvChkList.SelectedItems.Count = 0 Then Exit Sub
 
         mTitle = InputBox(strLng_Message(14), strLng_Message(15), rlvChkList.SelectedItems(0).Text)
 
@@ -187,6 +187,9 @@ Public Class frmPopTempChkList
         ' The Tag holds the CtNo string set in SetTempList.
         mChkTemp.DeleteDataByNo(rlvChkList.SelectedItems(0).Tag)
         rlvChkList.RemoveSelectedItem()
+        ' Selecting the first template left loads its items, so later edits are not saved to the
+        ' deleted one.
+        If rlvChkList.Items.Count > 0 Then rlvChkList.Items(0).Selected = True
 
         Call SetButtonEnabled()
 
@@ -201,6 +204,8 @@ Public Class frmPopTempChkList
     End Sub
 
     Private Sub rlvChkListItem_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles rlvChkListItem.DoubleClick
+
+        If rlvChkListItem.SelectedItems.Count = 0 Then Exit Sub
 
         Using frm As New frmPopTempChkList_Item(2, rlvChkListItem.SelectedItems(0).SubItems(0).Text, rlvChkListItem.SelectedItems(0).SubItems(2).Text)
             AddHandler frm.RetunItem, AddressOf Me.RetunItem

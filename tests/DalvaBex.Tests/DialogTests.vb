@@ -143,4 +143,25 @@ Public Class DialogTests
         mAction.Set_m_DataByNo(act.NaNo)
         Assert.Equal("CN" & vbCrLf & "Passport" & vbCrLf & vbCrLf & "CN" & vbCrLf & "Tickets" & vbCrLf & "In the inbox" & vbCrLf & "<END>", mAction.NaCheckList)
     End Sub
+
+    ' Deleting a template shows the next one, so an item added then is saved to it; a double-click
+    ' on either list with no row selected does nothing.
+    <Fact>
+    Public Sub DeletedTemplateLeavesTheNextOneToEdit()
+        TestData.NewDataFile()
+        For Each title As String In {"Alpha", "Beta"}
+            Dim template As New cChkTemp With {.CtTitle = title, .CtCat = 0, .CtList = title & " item" & vbCrLf & vbCrLf & "<END>"}
+            template.AddData()
+        Next
+        Using f As New frmPopTempChkList
+            f.Show()
+            Raise(f.btnDel, "OnClick", EventArgs.Empty)
+            f.RetunItem(1, "Gamma", "")
+            f.rlvChkList.ClearSelection()
+            Raise(f.rlvChkList, "OnDoubleClick", EventArgs.Empty)
+            f.rlvChkListItem.ClearSelection()
+            Raise(f.rlvChkListItem, "OnDoubleClick", EventArgs.Empty)
+        End Using
+        Assert.Equal(1, TestData.Count("SELECT COUNT(*) FROM ChkTempTable WHERE CtTitle = 'Beta' AND CtList LIKE 'Beta item%Gamma%'"))
+    End Sub
 End Class
