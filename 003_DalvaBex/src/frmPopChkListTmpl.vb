@@ -180,7 +180,7 @@ Public Class frmPopChkListTmpl
     End Sub
 
     Private Sub rlvChkList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles rlvChkList.DoubleClick
-        If rlvChkList.Items.Count = 0 Then Exit Sub
+        If rlvChkList.SelectedItems.Count = 0 Then Exit Sub
         Dim mStr As String = InputBox(strLng_Message(14), strLng_Message(15), rlvChkList.SelectedItems(0).Text)
         ' InputBox returns an empty string on cancel, so an empty or unchanged title writes
         ' nothing.
