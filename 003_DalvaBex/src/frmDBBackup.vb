@@ -78,11 +78,17 @@ Public Class frmDBBackup
             Exit Sub
         End If
 
-        ' The data file is closed for the copy and reopened afterwards.
+        ' The data file is closed for the copy and reopened afterwards, also when the copy or the
+        ' pruning fails.
         CloseDataFile()
-        BackupProcess(txtBackUpPath.Text)
-        MsgNotice(strLng_Message(38) & vbCrLf & vbCrLf & txtBackUpPath.Text & "\" & BackupFileName)
-        OpenDataFile()
+        Try
+            BackupProcess(txtBackUpPath.Text)
+            MsgNotice(strLng_Message(38) & vbCrLf & vbCrLf & txtBackUpPath.Text & "\" & BackupFileName)
+        Catch ex As Exception
+            MsgError(ex.Message)
+        Finally
+            OpenDataFile()
+        End Try
         Me.Close()
     End Sub
 
